@@ -1,4 +1,4 @@
-Imports OTSLibrary.Connessione
+Imports PRIRIMEXLibrary.Connessione
 
 Partial Module Generale
 
