@@ -376,6 +376,36 @@ Partial Module Generale
 
 
     End Function
+
+    ''' <summary>
+    ''' False when the movement, or the movements of the lot (of the association, when both lots
+    ''' are given), are already exported; empty codes are not checked.
+    ''' </summary>
+    Public Function possoModificareMovimento(ByVal codiceMovimento As String, ByVal codiceLottoIN As String, ByVal codiceLottoOUT As String) As Boolean
+        Dim esportato As Boolean = False
+        Dim apri As Boolean = Cnn(0).State = ConnectionState.Closed
+        If apri Then Cnn(0).Open()
+        Try
+            If codiceMovimento <> "" Then
+                cmdCTRLMovimento.Parameters("@Codice").Value = codiceMovimento
+                esportato = CInt(cmdCTRLMovimento.ExecuteScalar) <> 0
+            End If
+            If codiceLottoIN <> "" And codiceLottoOUT <> "" Then
+                cmdCTRLMovimentiAssociazione.Parameters("@CodiceLottoIN").Value = codiceLottoIN
+                cmdCTRLMovimentiAssociazione.Parameters("@CodiceLottoOUT").Value = codiceLottoOUT
+                esportato = esportato Or cmdCTRLMovimentiAssociazione.ExecuteScalar > 0
+            ElseIf codiceLottoIN <> "" Then
+                cmdCTRLMovimentiLottoIN.Parameters("@CodiceLottoIN").Value = codiceLottoIN
+                esportato = esportato Or cmdCTRLMovimentiLottoIN.ExecuteScalar > 0
+            ElseIf codiceLottoOUT <> "" Then
+                cmdCTRLMovimentiLottoOUT.Parameters("@CodiceLottoOUT").Value = codiceLottoOUT
+                esportato = esportato Or cmdCTRLMovimentiLottoOUT.ExecuteScalar > 0
+            End If
+        Finally
+            If apri Then Cnn(0).Close()
+        End Try
+        Return Not esportato
+    End Function
     ''' <summary>
     ''' Same as formattaDecimal with two decimals, so 3.456 gives "3.46".
     ''' </summary>

@@ -308,4 +308,13 @@ Partial Module Generale
     ''' </summary>
     Private streamToPrint As StreamReader
 
+    ''' <summary>
+    ''' What a picker returns: Valore_1 the code, Valore_2 the description; both empty when nothing
+    ''' was picked.
+    ''' </summary>
+    Public Class Selezionato
+        Public Valore_1 As String
+        Public Valore_2 As String
+    End Class
+
 End Module
