@@ -21,5 +21,5 @@ dotnet "$ROOT/stubs/SqlServerStandIn/bin/Release/net10.0/SqlServerStandIn.dll" -
 STANDIN_PID=$!
 for i in $(seq 120); do grep -q "listening" "$ROOT/.run/standin.log" && break; kill -0 $STANDIN_PID 2>/dev/null || break; sleep 0.5; done
 grep -q "listening" "$ROOT/.run/standin.log" || { cat "$ROOT/.run/standin.log"; exit 1; }
-export PATH="$ROOT/stubs:$PATH" MONO_IOMAP=all
+export PATH="$ROOT/stubs:$PATH" MONO_IOMAP=all LANG=it_IT.UTF-8
 XRUN=(); [ -n "$DISPLAY" ] || XRUN=(xvfb-run -a -s "-screen 0 1280x1024x24")
