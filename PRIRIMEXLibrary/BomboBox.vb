@@ -59,6 +59,26 @@ Public Class BomboBox
     End Sub
 
     ''' <summary>
+    ''' The chosen item's value, Nothing when none is chosen; setting it chooses the item whose value
+    ''' reads the same (none when no item does). The forms read and set the box by ID this way.
+    ''' </summary>
+    Public Shadows Property SelectedValue As Object
+        Get
+            If SelectedItem Is Nothing Then Return Nothing
+            Return CType(SelectedItem, Elemento).Valore
+        End Get
+        Set(ByVal value As Object)
+            For Each elemento As Elemento In Items
+                If Convert.ToString(elemento.Valore) = Convert.ToString(value) Then
+                    SelectedItem = elemento
+                    Return
+                End If
+            Next
+            SelectedIndex = -1
+        End Set
+    End Property
+
+    ''' <summary>
     ''' ValoreNullo is returned when no item is chosen (the typed text, for a description).
     ''' </summary>
     Public Function PRIRIMEX_GetValoreBomboBox(ByVal ValoreNullo As Object) As Object

@@ -75,7 +75,7 @@ Public Class frmLottiOUT
         DBGLottiOUT.Columns("Temperatura").Visible = False
         DBGLottiOUT.Columns("Additivi").Visible = True
 
-        DBGLottiOUT.Columns("Codicelotto").Width = 100
+        DBGLottiOUT.Columns("CodiceLotto").Width = 100
         DBGLottiOUT.Columns("DataProduzione").Width = 90
         DBGLottiOUT.Columns("Articolo").Width = 350
         DBGLottiOUT.Columns("Quantita").Width = 90
