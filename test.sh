@@ -3,7 +3,7 @@
 # set) against the stand-ins of stubs/, on a freshly loaded schema.
 set -e
 cd "$(dirname "$0")"
-source stubs/services.sh fresh
+STANDIN_DB=${STANDIN_DB:-standin_test} source stubs/services.sh fresh
 trap 'kill $STANDIN_PID' EXIT
 dotnet build tests/GestioneProduzione.Tests.vbproj -nologo -v q
 RUNNER=$(dotnet nuget locals global-packages --list | sed 's/^global-packages: //')nunit.consolerunner/3.16.3/tools/nunit3-console.exe
