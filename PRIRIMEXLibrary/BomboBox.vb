@@ -59,13 +59,13 @@ Public Class BomboBox
     End Sub
 
     ''' <summary>
-    ''' The chosen item's value, Nothing when none is chosen; setting it chooses the item whose value
-    ''' reads the same (none when no item does). The forms read and set the box by ID this way.
+    ''' The chosen item's value as text, Nothing when none is chosen; setting it chooses the item whose
+    ''' value reads the same (none when no item does). The forms read and set the box by ID this way.
     ''' </summary>
     Public Shadows Property SelectedValue As Object
         Get
             If SelectedItem Is Nothing Then Return Nothing
-            Return CType(SelectedItem, Elemento).Valore
+            Return Convert.ToString(CType(SelectedItem, Elemento).Valore)
         End Get
         Set(ByVal value As Object)
             For Each elemento As Elemento In Items

@@ -1,6 +1,5 @@
 Imports System.Data.SqlClient
 Imports PRIRIMEXLibrary.Connessione
-Imports Generale
 
 ''' <summary>
 ''' The incoming lots associated with a production lot, in their Sequenza order. Adding a lot draws

@@ -127,6 +127,7 @@ Partial Class frmLottiOUT
         Me.DBGLottiOUT.Name = "DBGLottiOUT"
         Me.DBGLottiOUT.ReadOnly = True
         Me.DBGLottiOUT.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.DBGLottiOUT.RowTemplate.Height = 28
         Me.DBGLottiOUT.Size = New System.Drawing.Size(597, 325)
         Me.DBGLottiOUT.TabIndex = 7
         '

@@ -1,5 +1,4 @@
 Imports PRIRIMEXLibrary.Connessione
-Imports Generale
 
 ''' <summary>
 ''' Picks an incoming lot that still has a residual quantity. avvia returns its code, or "" when
