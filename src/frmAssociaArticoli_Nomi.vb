@@ -20,7 +20,7 @@ Public Class frmAssociaArticoli_Nomi
     Private Sub btnCercaNomeItaliano_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCercaNomeItaliano.Click
         Dim selNome As Generale.Selezionato
 
-        frmArticoli = Nothing
+        frmNomi = Nothing
 
         selNome = frmNomi.avvia()
 
@@ -35,7 +35,7 @@ Public Class frmAssociaArticoli_Nomi
     Private Sub btnCercaNomeLatino_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCercaNomeLatino.Click
         Dim selNome As Generale.Selezionato
 
-        frmArticoli = Nothing
+        frmNomi = Nothing
 
         selNome = frmNomi.avvia()
 

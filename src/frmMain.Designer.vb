@@ -233,12 +233,14 @@ Partial Class frmMain
         '
         'QuantitaResidueNulleToolStripMenuItem
         '
+        Me.QuantitaResidueNulleToolStripMenuItem.CheckOnClick = True
         Me.QuantitaResidueNulleToolStripMenuItem.Name = "QuantitaResidueNulleToolStripMenuItem"
         Me.QuantitaResidueNulleToolStripMenuItem.Size = New System.Drawing.Size(230, 24)
         Me.QuantitaResidueNulleToolStripMenuItem.Text = "quantita residue nulle"
         '
         'StatoChiusoToolStripMenuItem
         '
+        Me.StatoChiusoToolStripMenuItem.CheckOnClick = True
         Me.StatoChiusoToolStripMenuItem.Name = "StatoChiusoToolStripMenuItem"
         Me.StatoChiusoToolStripMenuItem.Size = New System.Drawing.Size(230, 24)
         Me.StatoChiusoToolStripMenuItem.Text = "stato chiuso"

@@ -83,4 +83,142 @@ Public Class frmMain
         Me.Close()
     End Sub
 
+    '------------------------------- Strumenti -------------------------------
+
+    Private Sub SToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SToolStripMenuItem.Click
+        ' Each local table is emptied just before its copy from the ERP view; the probe on
+        ' Articoli_View runs before any of them.
+        Dim comandi() As SqlClient.SqlCommand = {Generale.cmdCancellaTabArticoli, Generale.cmdAggiornaTabArticoli, Generale.cmdCancellaTabClienti, Generale.cmdAggiornaTabClienti, _
+                                                  Generale.cmdCancellaTabFornitori, Generale.cmdAggiornaTabFornitori, Generale.cmdCancellaTabSediClienti, Generale.cmdAggiornaTabSediClienti, _
+                                                  Generale.cmdCancellaTabArtCli, Generale.cmdAggiornaTabArtCli, Generale.cmdCancellaTabCausale, Generale.cmdAggiornaTabCausale}
+        StatusStrip1.Visible = True
+        Messaggio.Text = "Carico i dati dal gestionale "
+        ProgBar.Value = 0
+        ProgBar.Maximum = comandi.Length
+        Try
+            Cnn(0).Open()
+            Generale.cmdTestLinkServer.ExecuteNonQuery()
+            For Each comando As SqlClient.SqlCommand In comandi
+                comando.ExecuteNonQuery()
+                ProgBar.PerformStep()
+            Next
+            MsgBox("Operazione Completata !")
+        Catch ex As Exception
+            MsgBox("Errore nel caricamento dei dati: " & vbNewLine & ex.Message, MsgBoxStyle.Exclamation)
+        Finally
+            If Cnn(0).State = ConnectionState.Open Then Cnn(0).Close()
+        End Try
+        StatusStrip1.Visible = False
+    End Sub
+
+    Private Sub AssociaNomiArticoliToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AssociaNomiArticoliToolStripMenuItem.Click
+        frmAssociaArticoli_Nomi = Nothing
+        frmAssociaArticoli_Nomi.ShowDialog()
+    End Sub
+
+    Private Sub BackupBaseDatiToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackupBaseDatiToolStripMenuItem.Click
+        If FolderBrowserDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
+        Dim cmdBackup As New SqlClient.SqlCommand("BACKUP DATABASE @Database TO DISK = @File", Cnn(0))
+        cmdBackup.Parameters.AddWithValue("@Database", Cnn(0).Database)
+        cmdBackup.Parameters.AddWithValue("@File", IO.Path.Combine(FolderBrowserDialog1.SelectedPath, Cnn(0).Database & "_" & Now.ToString("yyyyMMdd_HHmmss") & ".bak"))
+        Try
+            Cnn(0).Open()
+            cmdBackup.ExecuteNonQuery()
+            MsgBox("Copia di sicurezza eseguita in " & cmdBackup.Parameters("@File").Value)
+        Catch ex As Exception
+            MsgBox("Errore nella copia di sicurezza: " & ex.Message, MsgBoxStyle.Exclamation)
+        Finally
+            If Cnn(0).State = ConnectionState.Open Then Cnn(0).Close()
+        End Try
+    End Sub
+
+    Private Sub TraduzioneTerminiToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TraduzioneTerminiToolStripMenuItem.Click
+        Dim termine As String = InputBox("Termine da tradurre:", "Traduzione termini")
+        If termine = "" Then Exit Sub
+        frmAddTraduzione = Nothing
+        frmAddTraduzione.avvia(termine, True)
+    End Sub
+
+    Private Sub AggiornaDecrizioniArticoliToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AggiornaDecrizioniArticoliToolStripMenuItem.Click
+        Dim comandi() As SqlClient.SqlCommand = {Generale.cmdAggiornaDescArtIngredienti, Generale.cmdAggiornaDescArtLotto, Generale.cmdAggiornaDescArtLottoIN, Generale.cmdAggiornaDescArtLottoOUT, Generale.cmdAggiornaDescArtTracciabilita}
+        Dim rs As SqlClient.SqlDataReader
+        Try
+            ' Articles are read on Cnn(1) while the updates run on Cnn(0); each parameter takes the
+            ' column of its own name, @CodiceArticolo the ID.
+            Cnn(1).Open()
+            Cnn(0).Open()
+            rs = Generale.cmdLeggiDescArticoli.ExecuteReader
+            Do While rs.Read
+                For Each comando As SqlClient.SqlCommand In comandi
+                    For Each parametro As SqlClient.SqlParameter In comando.Parameters
+                        parametro.Value = rs.Item(If(parametro.ParameterName = "@CodiceArticolo", "ID", parametro.ParameterName.Substring(1)))
+                    Next
+                    comando.ExecuteNonQuery()
+                Next
+            Loop
+            rs.Close()
+            MsgBox("Operazione Completata !")
+        Catch ex As Exception
+            MsgBox("Errore nell'aggiornamento delle descrizioni: " & ex.Message, MsgBoxStyle.Exclamation)
+        Finally
+            If Cnn(1).State = ConnectionState.Open Then Cnn(1).Close()
+            If Cnn(0).State = ConnectionState.Open Then Cnn(0).Close()
+        End Try
+    End Sub
+
+    Private Sub RicalcolaIngredientiDeiLottiOUTToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RicalcolaIngredientiDeiLottiOUTToolStripMenuItem.Click
+        For Each riga As DataRow In lottiOUT().Rows
+            Generale.aggiornaIngredienti(riga("CodiceLotto"))
+        Next
+        MsgBox("Operazione Completata !")
+    End Sub
+
+    Private Sub RicalcolaQuantitaLottiOUTToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RicalcolaQuantitaLottiOUTToolStripMenuItem.Click
+        For Each riga As DataRow In lottiOUT().Rows
+            Generale.aggiornaQuantitaLottoOUT(riga("CodiceLotto"))
+        Next
+        MsgBox("Operazione Completata !")
+    End Sub
+
+    ''' <summary>
+    ''' Every production lot, read before the procedures that open Cnn(0) and Cnn(1) themselves.
+    ''' </summary>
+    Private Function lottiOUT() As DataTable
+        Dim tabella As New DataTable
+        Dim DBa As New SqlClient.SqlDataAdapter(Generale.cmdRptGiacenzaLottiOUT)
+        DBa.Fill(tabella)
+        Return tabella
+    End Function
+
+    Private Sub SyncMagoXPToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SyncMagoXPToolStripMenuItem.Click
+        Generale.SyncMagoXP()
+    End Sub
+
+    '------------------------------- Impostazioni -------------------------------
+
+    Private Sub mostraStampante(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' stampaEtichetta prints to the office device for any value other than LPTMagazzino.
+        MagazzinoToolStripMenuItem.Checked = My.Settings.LPTCorrente = "LPTMagazzino"
+        UfficioToolStripMenuItem.Checked = Not MagazzinoToolStripMenuItem.Checked
+    End Sub
+
+    Private Sub UfficioToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UfficioToolStripMenuItem.Click, MagazzinoToolStripMenuItem.Click
+        My.Settings.LPTCorrente = If(sender Is MagazzinoToolStripMenuItem, "LPTMagazzino", "LPTUfficio")
+        ' Mono's application base never raises Shutdown, so SaveMySettingsOnExit alone would keep
+        ' nothing for the next start.
+        My.Settings.Save()
+        mostraStampante(sender, e)
+    End Sub
+
+    Private Sub SettaPercentualeAllarmeQuantitaResidueToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SettaPercentualeAllarmeQuantitaResidueToolStripMenuItem.Click
+        Dim percentuale As String = InputBox("Percentuale allarme quantita residue:", "Impostazioni", My.Settings.PercentualeAllarmeQuantitaResidua)
+        If percentuale = "" Then Exit Sub
+        If Not IsNumeric(percentuale) Then
+            MsgBox("La percentuale deve essere un numero!", MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
+        My.Settings.PercentualeAllarmeQuantitaResidua = CInt(percentuale)
+        My.Settings.Save()
+    End Sub
+
 End Class
