@@ -118,8 +118,7 @@ Public Class frmMain
 
     Private Sub BackupBaseDatiToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackupBaseDatiToolStripMenuItem.Click
         If FolderBrowserDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
-        Dim cmdBackup As New SqlClient.SqlCommand("BACKUP DATABASE @Database TO DISK = @File", Cnn(0))
-        cmdBackup.Parameters.AddWithValue("@Database", Cnn(0).Database)
+        Dim cmdBackup As New SqlClient.SqlCommand("BACKUP DATABASE " & Cnn(0).Database & " TO DISK = @File", Cnn(0))
         cmdBackup.Parameters.AddWithValue("@File", IO.Path.Combine(FolderBrowserDialog1.SelectedPath, Cnn(0).Database & "_" & Now.ToString("yyyyMMdd_HHmmss") & ".bak"))
         Try
             Cnn(0).Open()

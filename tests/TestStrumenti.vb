@@ -32,6 +32,137 @@ Public Class TestStrumenti
     '------------------------------- Strumenti -------------------------------
 
     <Test>
+    Public Sub CaricaDatiCopiaLeTabelleDalGestionale()
+        Sql("DELETE FROM Articoli WHERE ID = 'T9-ART'", True)
+        Sql("DELETE FROM CliFor WHERE ID = 'T9-CF'", True)
+        Sql("DELETE FROM SediClienti WHERE ID = 'T9-CF'", True)
+        Sql("DELETE FROM ArtCli WHERE IDArticolo = 'T9-ART'", True)
+        Sql("DELETE FROM Causali WHERE ID = N'T9'", True)
+        Sql("INSERT INTO Articoli (ID, Descrizione, Natura, BaseUoMQty) VALUES ('T9-ART', N'Orata intera', 22413314, NULL)", True)
+        Sql("INSERT INTO CliFor (TipoUtente, ID, Descrizione) VALUES (3211264, 'T9-CF', N'Cliente T9'), (3211265, 'T9-CF', N'Fornitore T9')", True)
+        Sql("INSERT INTO SediClienti (ID, Sede, Descrizione) VALUES ('T9-CF', '01', N'Sede T9')", True)
+        Sql("INSERT INTO ArtCli (IDArticolo, IDCliente, PrzTipico) VALUES ('T9-ART', 'T9-CF', 3.5)", True)
+        Sql("INSERT INTO Causali (ID, Descrizione) VALUES (N'T9', N'Causale T9')", True)
+        ' A local row with the same ID: the copy succeeds only when it is deleted first.
+        Sql("DELETE FROM Articoli WHERE ID = 'T9-ART'")
+        Sql("INSERT INTO Articoli (ID, Descrizione) VALUES ('T9-ART', N'vecchia')")
+        principale.SToolStripMenuItem.PerformClick()
+        Assert.That(Dialoghi.Messaggi, Iz.EqualTo({"Operazione Completata !"}))
+        For Each tabella In {"Articoli", "Clienti", "Fornitori", "SediClienti", "ArtCli", "Causale"}
+            Assert.That(Sql("SELECT COUNT(*) FROM " & tabella), Iz.EqualTo(Sql("SELECT COUNT(*) FROM " & tabella & "_View")).And.GreaterThan(0), tabella)
+        Next
+        Assert.That(Sql("SELECT Descrizione FROM Articoli WHERE ID = 'T9-ART'"), Iz.EqualTo("Orata intera"))
+        Assert.That(principale.StatusStrip1.Visible, Iz.False)
+    End Sub
+
+    <Test>
+    Public Sub CaricaDatiConVistaIlleggibileNonSvuotaNulla()
+        Sql("DELETE FROM Articoli WHERE ID = 'T9-LOC'")
+        Sql("INSERT INTO Articoli (ID, Descrizione) VALUES ('T9-LOC', N'locale')")
+        Dim clienti As Object = Sql("SELECT COUNT(*) FROM Clienti")
+        ' The stand-in hands the statement to PostgreSQL as it is.
+        Sql("ALTER VIEW Articoli_View RENAME TO Articoli_View_T9")
+        Try
+            principale.SToolStripMenuItem.PerformClick()
+        Finally
+            Sql("ALTER VIEW Articoli_View_T9 RENAME TO Articoli_View")
+        End Try
+        Assert.That(Dialoghi.Messaggi.Single(), Does.StartWith("Errore nel caricamento dei dati"))
+        Assert.That(Sql("SELECT Descrizione FROM Articoli WHERE ID = 'T9-LOC'"), Iz.EqualTo("locale"))
+        Assert.That(Sql("SELECT COUNT(*) FROM Clienti"), Iz.EqualTo(clienti))
+    End Sub
+
+    <Test>
+    Public Sub AssociaNomiArticoliCollegaIlNomeScelto()
+        Sql("DELETE FROM Nomi WHERE NomeItaliano = 'Orata'")
+        Sql("INSERT INTO Nomi (NomeItaliano, NomeLatino) VALUES ('Orata', 'Sparus aurata')")
+        Sql("DELETE FROM Associa_Nomi_Articoli WHERE CodiceArticolo = 'T9-ORATA'")
+        ' The search button opens frmNomi, whose action Dialoghi runs once this one has returned.
+        Dialoghi.Quando(Of frmAssociaArticoli_Nomi)(Sub(f)
+                                                         f.BTCodiceArticolo.Text = "T9-ORATA"
+                                                         f.BeginInvoke(New MethodInvoker(AddressOf f.btnCercaNomeItaliano.PerformClick))
+                                                     End Sub)
+        Dialoghi.Quando(Of frmNomi)(Sub(f)
+                                        f.DBGNomi.CurrentCell = f.DBGNomi.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells("NomeItaliano").Value) = "Orata").Cells(0)
+                                        f.btnConferma.PerformClick()
+                                    End Sub)
+        Dialoghi.Quando(Of frmAssociaArticoli_Nomi)(Sub(f)
+                                                         f.btnAssocia.PerformClick()
+                                                         f.Close()
+                                                     End Sub)
+        principale.AssociaNomiArticoliToolStripMenuItem.PerformClick()
+        Assert.That(Sql("SELECT NomeItaliano + '|' + NomeLatino FROM Associa_Nomi_Articoli WHERE CodiceArticolo = 'T9-ORATA'"), Iz.EqualTo("Orata|Sparus aurata"))
+    End Sub
+
+    <Test>
+    Public Sub CopiaDiSicurezzaScriveIlFileNellaCartella()
+        Dim cartella As String = IO.Path.Combine(IO.Path.GetTempPath(), "copia_t9")
+        If IO.Directory.Exists(cartella) Then IO.Directory.Delete(cartella, True)
+        IO.Directory.CreateDirectory(cartella)
+        principale.FolderBrowserDialog1.SelectedPath = cartella
+        ' Mono shows FolderBrowserDialog in a form of a private type.
+        Dim finestra As Type = GetType(CommonDialog).GetNestedType("DialogForm", Reflection.BindingFlags.NonPublic)
+        GetType(Dialoghi).GetMethod("Quando").MakeGenericMethod(finestra).Invoke(Nothing, {New Action(Of Form)(Sub(f) f.DialogResult = DialogResult.OK)})
+        principale.BackupBaseDatiToolStripMenuItem.PerformClick()
+        Dim copie As String() = IO.Directory.GetFiles(cartella, "GestioneProduzione_*.bak")
+        Assert.That(copie.Length, Iz.EqualTo(1))
+        Assert.That(IO.File.ReadAllText(copie(0)), Does.Contain("tracciabilita"))
+    End Sub
+
+    <Test>
+    Public Sub AggiornaDescrizioneArticoliRaggiungeOgniTabella()
+        Sql("DELETE FROM Articoli WHERE ID = 'T9-DESC'")
+        Sql("DELETE FROM Associa_Nomi_Articoli WHERE CodiceArticolo = 'T9-DESC'")
+        Sql("DELETE FROM LottoIN WHERE CodiceLotto = 'T9-DIN'")
+        Sql("DELETE FROM LottoOUT WHERE CodiceLotto = 'T9-DOUT'")
+        Sql("DELETE FROM Ingredienti WHERE CodiceLotto = 'T9-DOUT'")
+        Sql("DELETE FROM Lotto WHERE CodiceLotto = 'T9-DOUT'")
+        Sql("DELETE FROM Tracciabilita WHERE ID = 990001")
+        Sql("INSERT INTO Articoli (ID, Descrizione) VALUES ('T9-DESC', N'Orata fresca')")
+        Sql("INSERT INTO Associa_Nomi_Articoli (CodiceArticolo, NomeItaliano, NomeLatino) VALUES ('T9-DESC', 'Orata', 'Sparus aurata')")
+        Sql("INSERT INTO LottoIN (CodiceLotto, CodiceArticolo, Articolo) VALUES ('T9-DIN', 'T9-DESC', N'vecchia')")
+        Sql("INSERT INTO LottoOUT (CodiceLotto, CodiceArticolo, Articolo) VALUES ('T9-DOUT', 'T9-DESC', N'vecchia')")
+        Sql("INSERT INTO Ingredienti (CodiceLotto, Italiano, Sequenza) VALUES ('T9-DOUT', N'vecchia', 0)")
+        Sql("INSERT INTO Lotto (CodiceLotto, CodiceArticolo, DescArticolo) VALUES ('T9-DOUT', 'T9-DESC', N'vecchia')")
+        Sql("INSERT INTO Tracciabilita (ID, CodiceLotto, CodiceArticolo, DescArticolo) VALUES (990001, 'T9-DOUT', 'T9-DESC', N'vecchia')")
+        principale.AggiornaDecrizioniArticoliToolStripMenuItem.PerformClick()
+        Assert.That(Dialoghi.Messaggi, Iz.EqualTo({"Operazione Completata !"}))
+        Assert.That(Sql("SELECT Articolo + '|' + NomeItaliano + '|' + NomeLatino FROM LottoIN WHERE CodiceLotto = 'T9-DIN'"), Iz.EqualTo("Orata fresca|Orata|Sparus aurata"))
+        Assert.That(Sql("SELECT Articolo + '|' + NomeItaliano + '|' + NomeLatino FROM LottoOUT WHERE CodiceLotto = 'T9-DOUT'"), Iz.EqualTo("Orata fresca|Orata|Sparus aurata"))
+        Assert.That(Sql("SELECT Italiano + '|' + Latino FROM Ingredienti WHERE CodiceLotto = 'T9-DOUT'"), Iz.EqualTo("Orata|Sparus aurata"))
+        Assert.That(Sql("SELECT DescArticolo + '|' + Descrizione1 + '|' + Descrizione2 FROM Lotto WHERE CodiceLotto = 'T9-DOUT'"), Iz.EqualTo("Orata fresca|Orata|Sparus aurata"))
+        Assert.That(Sql("SELECT DescArticolo FROM Tracciabilita WHERE ID = 990001"), Iz.EqualTo("Orata fresca"))
+    End Sub
+
+    <Test>
+    Public Sub RicalcolaIngredientiCopiaILottiINAssociati()
+        Sql("DELETE FROM LottoIN WHERE CodiceLotto = 'T9-RIN'")
+        Sql("DELETE FROM LottoOUT WHERE CodiceLotto = 'T9-ROUT'")
+        Sql("DELETE FROM AssociazioneLotti WHERE CodiceLottoOUT = 'T9-ROUT'")
+        Sql("DELETE FROM Ingredienti WHERE CodiceLotto = 'T9-ROUT'")
+        Sql("INSERT INTO LottoIN (CodiceLotto, NomeItaliano, NomeLatino, PaeseDiOrigine, ZonaFAO) VALUES ('T9-RIN', N'Tonno', N'Thunnus albacares', 'Spagna', '27')")
+        Sql("INSERT INTO LottoOUT (CodiceLotto) VALUES ('T9-ROUT')")
+        Sql("INSERT INTO AssociazioneLotti (CodiceLottoIN, CodiceLottoOUT, Sequenza) VALUES ('T9-RIN', 'T9-ROUT', 0)")
+        Sql("INSERT INTO Ingredienti (CodiceLotto, Italiano, Sequenza) VALUES ('T9-ROUT', N'vecchio', 0)")
+        principale.RicalcolaIngredientiDeiLottiOUTToolStripMenuItem.PerformClick()
+        Assert.That(Dialoghi.Messaggi, Iz.EqualTo({"Operazione Completata !"}))
+        Assert.That(Sql("SELECT COUNT(*) FROM Ingredienti WHERE CodiceLotto = 'T9-ROUT'"), Iz.EqualTo(1))
+        Assert.That(Sql("SELECT Italiano + '|' + Paese + '|' + Zona FROM Ingredienti WHERE CodiceLotto = 'T9-ROUT'"), Iz.EqualTo("Tonno|Spagna|27"))
+    End Sub
+
+    <Test>
+    Public Sub RicalcolaQuantitaLottiOUTSommaIMovimenti()
+        Sql("DELETE FROM LottoOUT WHERE CodiceLotto = 'T9-QOUT'")
+        Sql("DELETE FROM Movimento WHERE CodiceLottoOUT = 'T9-QOUT'")
+        Sql("INSERT INTO LottoOUT (CodiceLotto, Quantita, QuantitaResidua) VALUES ('T9-QOUT', 0, 0)")
+        Sql("INSERT INTO Movimento (Codice, CodiceLottoIN, CodiceLottoOUT, Quantita, Stato) VALUES (990001, '', 'T9-QOUT', 10, 'C'), (990002, '', 'T9-QOUT', -4, 'S')")
+        principale.RicalcolaQuantitaLottiOUTToolStripMenuItem.PerformClick()
+        Assert.That(Dialoghi.Messaggi, Iz.EqualTo({"Operazione Completata !"}))
+        Assert.That(Sql("SELECT Quantita FROM LottoOUT WHERE CodiceLotto = 'T9-QOUT'"), Iz.EqualTo(10))
+        Assert.That(Sql("SELECT QuantitaResidua FROM LottoOUT WHERE CodiceLotto = 'T9-QOUT'"), Iz.EqualTo(6))
+    End Sub
+
+    <Test>
     Public Sub TraduzioneTerminiInserisceLeTraduzioni()
         Sql("DELETE FROM Traduzioni WHERE [Desc] = N'Orata'")
         Digita("Orata")
@@ -65,7 +196,8 @@ Public Class TestStrumenti
         Sql("DELETE FROM Traduzioni WHERE [Desc] = N'Sogliola'")
         Sql("INSERT INTO Traduzioni ([Desc], DescEN, DescDE, DescSP, DescFR) VALUES (N'Sogliola', N'Sole', N'Seezunge', N'Lenguado', N'Sole')")
         Digita("Sogliola")
-        Dialoghi.Quando(Of frmAddTraduzione)(Sub(f) f.btnCancella.PerformClick())
+        ' The click opens a MsgBox, which Dialoghi answers only once this action has returned.
+        Dialoghi.Quando(Of frmAddTraduzione)(Sub(f) f.BeginInvoke(New MethodInvoker(AddressOf f.btnCancella.PerformClick)))
         Dialoghi.Rispondi(DialogResult.Yes)
         principale.TraduzioneTerminiToolStripMenuItem.PerformClick()
         Assert.That(Sql("SELECT COUNT(*) FROM Traduzioni WHERE [Desc] = N'Sogliola'"), Iz.EqualTo(0))
@@ -82,14 +214,19 @@ Public Class TestStrumenti
 
     <Test>
     Public Sub SyncMagoXPEsportaEMarcaInsieme()
-        ' Under Mono the second connection cannot join the TransactionScope (no distributed
-        ' transactions): the job reports the error and neither database changes. Elsewhere both do.
-        Dim pendenti As Integer = Sql("SELECT COUNT(*) FROM EXP_Movimenti_View WHERE ( Esportata IS NULL or Esportata = 0 )")
-        Dim esportati As Integer = Sql("SELECT COUNT(*) FROM EXP_Movimenti", True)
-        principale.SyncMagoXPToolStripMenuItem.PerformClick()
-        Dim nuovi As Integer = Sql("SELECT COUNT(*) FROM EXP_Movimenti", True) - esportati
-        Dim marcati As Integer = pendenti - Sql("SELECT COUNT(*) FROM EXP_Movimenti_View WHERE ( Esportata IS NULL or Esportata = 0 )")
-        Assert.That(nuovi, Iz.EqualTo(marcati))
+        Sql("DELETE FROM Movimento WHERE Codice = 990010")
+        Sql("DELETE FROM EXP_Movimenti WHERE Codice = 990010", True)
+        Sql("INSERT INTO Movimento (Codice, CodiceLottoIN, CodiceLottoOUT, Quantita, Stato, Esportata) VALUES (990010, '', 'T9-SOUT', 5, 'C', 0)")
+        ' Here (Mono) the second connection cannot join the TransactionScope, as that needs a
+        ' distributed transaction: the job shows the error and disposing the scope then throws
+        ' ObjectDisposedException from Mono's System.Transactions. Neither database changes.
+        Try
+            principale.SyncMagoXPToolStripMenuItem.PerformClick()
+        Catch ex As ObjectDisposedException
+        End Try
+        Dim esportato As Boolean = CInt(Sql("SELECT COUNT(*) FROM EXP_Movimenti WHERE Codice = 990010", True)) = 1
+        Dim marcato As Boolean = CInt(Sql("SELECT Esportata FROM Movimento WHERE Codice = 990010")) = 1
+        Assert.That(esportato, Iz.EqualTo(marcato))
         Assert.That(Dialoghi.Messaggi.Count, Iz.EqualTo(1))
     End Sub
 
