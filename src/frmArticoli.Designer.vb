@@ -68,6 +68,7 @@ Partial Class frmArticoli
         '
         'DBGArticoli
         '
+        Me.DBGArticoli.AllowUserToAddRows = False
         Me.DBGArticoli.AllowUserToDeleteRows = False
         Me.DBGArticoli.AllowUserToOrderColumns = True
         Me.DBGArticoli.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _

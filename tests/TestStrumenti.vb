@@ -77,11 +77,15 @@ Public Class TestStrumenti
         Sql("DELETE FROM Nomi WHERE NomeItaliano = 'Orata'")
         Sql("INSERT INTO Nomi (NomeItaliano, NomeLatino) VALUES ('Orata', 'Sparus aurata')")
         Sql("DELETE FROM Associa_Nomi_Articoli WHERE CodiceArticolo = 'T9-ORATA'")
-        ' The search button opens frmNomi, whose action Dialoghi runs once this one has returned.
-        Dialoghi.Quando(Of frmAssociaArticoli_Nomi)(Sub(f)
-                                                         f.BTCodiceArticolo.Text = "T9-ORATA"
-                                                         f.BeginInvoke(New MethodInvoker(AddressOf f.btnCercaNomeItaliano.PerformClick))
-                                                     End Sub)
+        Sql("DELETE FROM Articoli WHERE ID = 'T9-ORATA'")
+        Sql("INSERT INTO Articoli (ID, Descrizione) VALUES ('T9-ORATA', N'Orata T9')")
+        ' The search buttons open the pickers, whose actions Dialoghi runs once this one has returned.
+        Dialoghi.Quando(Of frmAssociaArticoli_Nomi)(Sub(f) f.BeginInvoke(New MethodInvoker(AddressOf f.btnCercaArticolo.PerformClick)))
+        Dialoghi.Quando(Of frmArticoli)(Sub(f)
+                                            f.DBGArticoli.CurrentCell = f.DBGArticoli.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells("Codice").Value) = "T9-ORATA").Cells(0)
+                                            f.btnConferma.PerformClick()
+                                        End Sub)
+        Dialoghi.Quando(Of frmAssociaArticoli_Nomi)(Sub(f) f.BeginInvoke(New MethodInvoker(AddressOf f.btnCercaNomeItaliano.PerformClick)))
         Dialoghi.Quando(Of frmNomi)(Sub(f)
                                         f.DBGNomi.CurrentCell = f.DBGNomi.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells("NomeItaliano").Value) = "Orata").Cells(0)
                                         f.btnConferma.PerformClick()
@@ -235,6 +239,8 @@ Public Class TestStrumenti
     <Test>
     Public Sub StampanteEtichetteMostraQuellaCorrente()
         principale.MagazzinoToolStripMenuItem.PerformClick()
+        ' Reload reads back what was saved for the next start.
+        GestioneProduzione.My.MySettings.Default.Reload()
         Assert.That(GestioneProduzione.My.MySettings.Default.LPTCorrente, Iz.EqualTo("LPTMagazzino"))
         Assert.That(principale.MagazzinoToolStripMenuItem.Checked And Not principale.UfficioToolStripMenuItem.Checked, Iz.True)
         principale.UfficioToolStripMenuItem.PerformClick()
@@ -255,8 +261,10 @@ Public Class TestStrumenti
         Dim prima As Integer = GestioneProduzione.My.MySettings.Default.PercentualeAllarmeQuantitaResidua
         Digita("25")
         principale.SettaPercentualeAllarmeQuantitaResidueToolStripMenuItem.PerformClick()
+        GestioneProduzione.My.MySettings.Default.Reload()
         Assert.That(GestioneProduzione.My.MySettings.Default.PercentualeAllarmeQuantitaResidua, Iz.EqualTo(25))
         GestioneProduzione.My.MySettings.Default.PercentualeAllarmeQuantitaResidua = prima
+        GestioneProduzione.My.MySettings.Default.Save()
     End Sub
 
     <Test>
