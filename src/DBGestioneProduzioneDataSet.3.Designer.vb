@@ -363,6 +363,8 @@ Partial Public Class DBGestioneProduzioneDataSet
         
         Private columnIDOrdineD As Global.System.Data.DataColumn
         
+        Private columnStato As Global.System.Data.DataColumn
+        
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Sub New()
             MyBase.New
@@ -413,6 +415,13 @@ Partial Public Class DBGestioneProduzioneDataSet
         Public ReadOnly Property IDOrdineDColumn() As Global.System.Data.DataColumn
             Get
                 Return Me.columnIDOrdineD
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property StatoColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnStato
             End Get
         End Property
         
@@ -480,6 +489,7 @@ Partial Public Class DBGestioneProduzioneDataSet
             Me.columnCodice = MyBase.Columns("Codice")
             Me.columnQtaOrdi = MyBase.Columns("QtaOrdi")
             Me.columnIDOrdineD = MyBase.Columns("IDOrdineD")
+            Me.columnStato = MyBase.Columns("Stato")
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
@@ -490,10 +500,13 @@ Partial Public Class DBGestioneProduzioneDataSet
             MyBase.Columns.Add(Me.columnQtaOrdi)
             Me.columnIDOrdineD = New Global.System.Data.DataColumn("IDOrdineD", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnIDOrdineD)
+            Me.columnStato = New Global.System.Data.DataColumn("Stato", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnStato)
             Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnIDOrdineD}, true))
             Me.columnCodice.MaxLength = 21
             Me.columnIDOrdineD.AllowDBNull = false
             Me.columnIDOrdineD.Unique = true
+            Me.columnStato.MaxLength = 50
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _

@@ -213,6 +213,20 @@ Partial Public Class DBGestioneProduzioneDataSet
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Property Stato() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableMovimentoOrdine.StatoColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("Il valore della colonna 'Stato' nella tabella 'MovimentoOrdine' è DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableMovimentoOrdine.StatoColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Function IsCodiceNull() As Boolean
             Return Me.IsNull(Me.tableMovimentoOrdine.CodiceColumn)
         End Function

@@ -623,4 +623,471 @@ Partial Public Class DBGestioneProduzioneDataSet
         
     End Class
     
+    '''<summary>
+    '''Represents the strongly named DataTable class.
+    '''</summary>
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "2.0.0.0"),  _
+     Global.System.Serializable()>  _
+    Public Class ArticoliDataTable
+        Inherits Global.System.Data.DataTable
+        Implements Global.System.Collections.IEnumerable
+        
+        Private columnID As Global.System.Data.DataColumn
+        
+        Private columnDescrizione As Global.System.Data.DataColumn
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Sub New()
+            MyBase.New
+            Me.TableName = "Articoli"
+            Me.BeginInit
+            Me.InitClass
+            Me.EndInit
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Friend Sub New(ByVal table As Global.System.Data.DataTable)
+            MyBase.New
+            Me.TableName = table.TableName
+            If (table.CaseSensitive <> table.DataSet.CaseSensitive) Then
+                Me.CaseSensitive = table.CaseSensitive
+            End If
+            If (table.Locale.ToString <> table.DataSet.Locale.ToString) Then
+                Me.Locale = table.Locale
+            End If
+            If (table.Namespace <> table.DataSet.Namespace) Then
+                Me.Namespace = table.Namespace
+            End If
+            Me.Prefix = table.Prefix
+            Me.MinimumCapacity = table.MinimumCapacity
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property IDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnID
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property DescrizioneColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnDescrizione
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.ComponentModel.Browsable(false)>  _
+        Public ReadOnly Property Count() As Integer
+            Get
+                Return Me.Rows.Count
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Default ReadOnly Property Item(ByVal index As Integer) As ArticoliRow
+            Get
+                Return CType(Me.Rows(index),ArticoliRow)
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Function FindByID(ByVal ID As String) As ArticoliRow
+            Return CType(Me.Rows.Find(New Object() {ID}),ArticoliRow)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Overridable Function GetEnumerator() As Global.System.Collections.IEnumerator Implements Global.System.Collections.IEnumerable.GetEnumerator
+            Return Me.Rows.GetEnumerator
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Overrides Function Clone() As Global.System.Data.DataTable
+            Dim cln As ArticoliDataTable = CType(MyBase.Clone,ArticoliDataTable)
+            cln.InitVars
+            Return cln
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
+            Return New ArticoliDataTable()
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Friend Sub InitVars()
+            Me.columnID = MyBase.Columns("ID")
+            Me.columnDescrizione = MyBase.Columns("Descrizione")
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Private Sub InitClass()
+            Me.columnID = New Global.System.Data.DataColumn("ID", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnID)
+            Me.columnDescrizione = New Global.System.Data.DataColumn("Descrizione", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnDescrizione)
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnID}, true))
+            Me.columnID.AllowDBNull = false
+            Me.columnID.Unique = true
+            Me.columnID.MaxLength = 21
+            Me.columnDescrizione.MaxLength = 128
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Function NewArticoliRow() As ArticoliRow
+            Return CType(Me.NewRow,ArticoliRow)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
+            Return New ArticoliRow(builder)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Protected Overrides Function GetRowType() As Global.System.Type
+            Return GetType(ArticoliRow)
+        End Function
+    End Class
+    
+    '''<summary>
+    '''Represents the strongly named DataTable class.
+    '''</summary>
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "2.0.0.0"),  _
+     Global.System.Serializable(),  _
+     Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
+    Partial Public Class ProduzionePlanetDataTable
+        Inherits Global.System.Data.DataTable
+        
+        Private columnIDOrdineProduzione As Global.System.Data.DataColumn
+        
+        Private columnCodiceLotto As Global.System.Data.DataColumn
+        
+        Private columnCodiceArticolo As Global.System.Data.DataColumn
+        
+        Private columnBarCode As Global.System.Data.DataColumn
+        
+        Private columnItaliano As Global.System.Data.DataColumn
+        
+        Private columnLatino As Global.System.Data.DataColumn
+        
+        Private columnPrezzo As Global.System.Data.DataColumn
+        
+        Private columnStato As Global.System.Data.DataColumn
+        
+        Private columnProduzione As Global.System.Data.DataColumn
+        
+        Private columnEtichetta As Global.System.Data.DataColumn
+        
+        Private columnTemperatura As Global.System.Data.DataColumn
+        
+        Private columnAdditivi As Global.System.Data.DataColumn
+        
+        Private columnScadenza As Global.System.Data.DataColumn
+        
+        Private columnGlassatura As Global.System.Data.DataColumn
+        
+        Private columnScadenzaDecongelato As Global.System.Data.DataColumn
+        
+        Private columnINGR1Italiano As Global.System.Data.DataColumn
+        
+        Private columnINGR1Latino As Global.System.Data.DataColumn
+        
+        Private columnINGR1Paese As Global.System.Data.DataColumn
+        
+        Private columnINGR1ZonaFAO As Global.System.Data.DataColumn
+        
+        Private columnINGR1Metodo As Global.System.Data.DataColumn
+        
+        Private columnINGR1DataCongelamento As Global.System.Data.DataColumn
+        
+        Private columnINGR1Congelatore As Global.System.Data.DataColumn
+        
+        Private columnINGR1Sequenza As Global.System.Data.DataColumn
+        
+        Private columnQuantita As Global.System.Data.DataColumn
+        
+        Private columnFasciaPrezzo As Global.System.Data.DataColumn
+        
+        Private columnEsportata As Global.System.Data.DataColumn
+        
+        Private columnDataIns As Global.System.Data.DataColumn
+        
+        Private columnDataMod As Global.System.Data.DataColumn
+        
+        Private columnLineaProduzione As Global.System.Data.DataColumn
+        
+        Private columnConfezione As Global.System.Data.DataColumn
+        
+        Private columnEtichettaCartone As Global.System.Data.DataColumn
+        
+        Private columnOrdinamento As Global.System.Data.DataColumn
+        
+        Private columnIVA As Global.System.Data.DataColumn
+        
+        Private columnTaglia As Global.System.Data.DataColumn
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Sub New()
+            MyBase.New
+            Me.TableName = "ProduzionePlanet"
+            Me.BeginInit
+            Me.InitClass
+            Me.EndInit
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Friend Sub New(ByVal table As Global.System.Data.DataTable)
+            MyBase.New
+            Me.TableName = table.TableName
+            If (table.CaseSensitive <> table.DataSet.CaseSensitive) Then
+                Me.CaseSensitive = table.CaseSensitive
+            End If
+            If (table.Locale.ToString <> table.DataSet.Locale.ToString) Then
+                Me.Locale = table.Locale
+            End If
+            If (table.Namespace <> table.DataSet.Namespace) Then
+                Me.Namespace = table.Namespace
+            End If
+            Me.Prefix = table.Prefix
+            Me.MinimumCapacity = table.MinimumCapacity
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property IDOrdineProduzioneColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnIDOrdineProduzione
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property CodiceLottoColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnCodiceLotto
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property CodiceArticoloColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnCodiceArticolo
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property BarCodeColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnBarCode
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property ItalianoColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnItaliano
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property LatinoColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnLatino
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property PrezzoColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPrezzo
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property StatoColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnStato
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property ProduzioneColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnProduzione
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property EtichettaColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnEtichetta
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property TemperaturaColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnTemperatura
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property AdditiviColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnAdditivi
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property ScadenzaColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnScadenza
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property GlassaturaColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnGlassatura
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property ScadenzaDecongelatoColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnScadenzaDecongelato
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property INGR1ItalianoColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnINGR1Italiano
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property INGR1LatinoColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnINGR1Latino
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property INGR1PaeseColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnINGR1Paese
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property INGR1ZonaFAOColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnINGR1ZonaFAO
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property INGR1MetodoColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnINGR1Metodo
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property INGR1DataCongelamentoColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnINGR1DataCongelamento
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property INGR1CongelatoreColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnINGR1Congelatore
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property INGR1SequenzaColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnINGR1Sequenza
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property QuantitaColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnQuantita
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property FasciaPrezzoColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnFasciaPrezzo
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property EsportataColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnEsportata
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property DataInsColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnDataIns
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property DataModColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnDataMod
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property LineaProduzioneColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnLineaProduzione
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property ConfezioneColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnConfezione
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property EtichettaCartoneColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnEtichettaCartone
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property OrdinamentoColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnOrdinamento
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property IVAColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnIVA
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property TagliaColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnTaglia
+            End Get
+        End Property
+    End Class
+    
 End Class

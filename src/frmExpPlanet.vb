@@ -365,8 +365,9 @@ Public Class frmExpPlanet
         Cnn(0).Close()
 
         ' ExpPlanetFolder is joined without a separator, so the setting must end with one. If
-        ' IMPORT.SEM exists, nothing is written or marked as exported.
-        If File.Exists(My.Settings.ExpPlanetFolder & "IMPORT.SEM") = False Then
+        ' IMPORT.SEM exists, nothing is written or marked as exported. Mono's File.Exists does not
+        ' take "\" as a separator, so the path is given in the system's own.
+        If File.Exists((My.Settings.ExpPlanetFolder & "IMPORT.SEM").Replace("\"c, Path.DirectorySeparatorChar)) = False Then
             ' Code page 1252 stores each character in one byte, so widths counted in characters
             ' match the bytes in the file. Characters outside that code page are not kept as
             ' written.

@@ -83,4 +83,206 @@ Public Class frmMain
         Me.Close()
     End Sub
 
+    ''' <summary>
+    ''' Copies the weighings that the scale left in its traceability file into Tracciabilita, empties
+    ''' the file, adds the new rows' pieces and packages to their lots and shows the new rows.
+    ''' </summary>
+    Private Sub CaricaIDatiToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CaricaIDatiToolStripMenuItem.Click
+        Dim rs As OleDb.OleDbDataReader
+        Dim dtr As SqlClient.SqlDataReader
+        Dim ID As Long
+        ' The highest ID already applied to the lots: only the rows after it are new.
+        Dim UltimoID As Long
+        Dim Righe As Long = 0
+
+        Try
+            ConDBTracciabilita.Open()
+            Cnn(0).Open()
+            ' The copy and the lots' update share one transaction; the file is emptied after the
+            ' commit, so a failure leaves its rows for the next load.
+            TransactionReadCommitted = Cnn(0).BeginTransaction(IsolationLevel.ReadCommitted)
+            cmdAggiungiTabella1.Transaction = TransactionReadCommitted
+            rs = cmdASLeggiTabella1.ExecuteReader
+            While rs.Read
+                ID = assegnaProgressivo("Tracciabilita")
+                If Righe = 0 Then UltimoID = ID - 1
+                Righe += 1
+                cmdAggiungiTabella1.Parameters.Item("@ID").Value = ID
+                cmdAggiungiTabella1.Parameters.Item("@CodiceLotto").Value = rs.Item("CodiceLotto")
+                cmdAggiungiTabella1.Parameters.Item("@CodiceArticolo").Value = rs.Item("CodiceArticolo")
+                cmdAggiungiTabella1.Parameters.Item("@DescArticolo").Value = rs.Item("DescArticolo")
+                cmdAggiungiTabella1.Parameters.Item("@TotalePezzi").Value = rs.Item("TotalePezzi")
+                cmdAggiungiTabella1.Parameters.Item("@TotalePeso").Value = rs.Item("TotalePeso")
+                cmdAggiungiTabella1.Parameters.Item("@TotaleImporto").Value = rs.Item("TotaleImporto")
+                cmdAggiungiTabella1.Parameters.Item("@Data").Value = rs.Item("Data") & " " & rs.Item("Ora")
+                ' The scale writes one row for each package.
+                cmdAggiungiTabella1.Parameters.Item("@TotaleColli").Value = "1"
+                cmdAggiungiTabella1.Parameters.Item("@Carica").Value = True
+                cmdAggiungiTabella1.ExecuteNonQuery()
+            End While
+            rs.Close()
+
+            If Righe > 0 Then
+                cmdCalcola_Pezzi_Colli.Transaction = TransactionReadCommitted
+                cmdCalcola_Pezzi_Colli.Parameters.Item("@ID").Value = UltimoID
+                cmdModifica_Pezzi_Colli_LottoOUT.Transaction = TransactionReadCommitted
+                dtr = cmdCalcola_Pezzi_Colli.ExecuteReader
+                While dtr.Read
+                    cmdModifica_Pezzi_Colli_LottoOUT.Parameters.Item("@Pezzi").Value = dtr.Item("Pezzi")
+                    cmdModifica_Pezzi_Colli_LottoOUT.Parameters.Item("@Colli").Value = dtr.Item("Colli")
+                    cmdModifica_Pezzi_Colli_LottoOUT.Parameters.Item("@CodiceLotto").Value = dtr.Item("CodiceLotto")
+                    cmdModifica_Pezzi_Colli_LottoOUT.ExecuteNonQuery()
+                End While
+                dtr.Close()
+            Else
+                MsgBox("Nessun dato da caricare!", MsgBoxStyle.Information)
+            End If
+            TransactionReadCommitted.Commit()
+            cmdASCancellaTabella1.ExecuteNonQuery()
+        Catch ex As Exception
+            MsgBox("Errore nel caricamento dei dati della bilancia: " & ex.Message, MsgBoxStyle.Exclamation)
+            Try
+                TransactionReadCommitted.Rollback()
+            Catch
+            End Try
+            Righe = 0
+        Finally
+            If Cnn(0).State = ConnectionState.Open Then Cnn(0).Close()
+            ConDBTracciabilita.Close()
+        End Try
+
+        If Righe > 0 Then
+            frmDatiBilancia = Nothing
+            frmDatiBilancia.avvia(UltimoID)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Rewrites the label file the scales print from with the labels and first ingredients of the
+    ''' production lots, puts the rows to produce into ProduzionePlanet and opens frmExpPlanet, which
+    ''' edits and exports them. A lot whose article has order lines 'DA PRODURRE' gives one row for
+    ''' each price band with the quantity ordered; any other lot gives one row with no quantity.
+    ''' </summary>
+    Private Sub EsportaIDatiToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EsportaIDatiToolStripMenuItem.Click
+        Dim dta As New SqlClient.SqlDataAdapter(cmdLeggiLottiOUT)
+        Dim Lotti As New DataTable
+        Dim dtr As SqlClient.SqlDataReader
+        Dim DaProdurre As Boolean
+
+        Try
+            Cnn(0).Open()
+            dta.Fill(Lotti)
+            ConDBEtichette.Open()
+            cmdASCancellaLotto.ExecuteNonQuery()
+            cmdASCancellaIngredienti.ExecuteNonQuery()
+            cmdNuovoProduzionePlanet.Parameters.Item("@Esportata").Value = "DA ESPORTARE"
+            cmdNuovoProduzionePlanet.Parameters.Item("@LineaProduzione").Value = ""
+            cmdNuovoProduzionePlanet.Parameters.Item("@Confezione").Value = ""
+            cmdNuovoProduzionePlanet.Parameters.Item("@EtichettaCartone").Value = ""
+            cmdNuovoProduzionePlanet.Parameters.Item("@Ordinamento").Value = ""
+
+            For Each Lotto As DataRow In Lotti.Rows
+                cmdLeggiEtichetta.Parameters.Item("@CodiceLotto").Value = Lotto.Item("CodiceLotto")
+                dtr = cmdLeggiEtichetta.ExecuteReader
+                If dtr.Read Then
+                    cmdASAggiungiRigaLotto.Parameters(0).Value = dtr.Item("CodiceLotto")
+                    cmdASAggiungiRigaLotto.Parameters(1).Value = dtr.Item("CodiceArticolo")
+                    cmdASAggiungiRigaLotto.Parameters(2).Value = dtr.Item("Descrizione1")
+                    cmdASAggiungiRigaLotto.Parameters(3).Value = dtr.Item("Descrizione2")
+                    cmdASAggiungiRigaLotto.Parameters(4).Value = dtr.Item("Prezzo")
+                    cmdASAggiungiRigaLotto.Parameters(5).Value = dtr.Item("DescTipologiaProduzione")
+                    cmdASAggiungiRigaLotto.Parameters(6).Value = dtr.Item("DescTipologiaProduzione1")
+                    cmdASAggiungiRigaLotto.Parameters(7).Value = dtr.Item("Etichetta")
+                    cmdASAggiungiRigaLotto.Parameters(8).Value = dtr.Item("Temperatura")
+                    cmdASAggiungiRigaLotto.Parameters(9).Value = dtr.Item("Additivi")
+                    cmdASAggiungiRigaLotto.Parameters(10).Value = dtr.Item("Scadenza")
+                    cmdASAggiungiRigaLotto.Parameters(11).Value = dtr.Item("Glassatura")
+                    cmdASAggiungiRigaLotto.Parameters(12).Value = dtr.Item("ScadenzaDecongelato")
+                    cmdASAggiungiRigaLotto.ExecuteNonQuery()
+                End If
+                dtr.Close()
+
+                ' Only the first ingredient (Sequenza 0) goes to the scales, as in the INGR1 columns.
+                cmdLeggiIngrediente.Parameters.Item("@CodiceLotto").Value = Lotto.Item("CodiceLotto")
+                dtr = cmdLeggiIngrediente.ExecuteReader
+                If dtr.Read Then
+                    cmdASAggiungiRigaIngredienti.Parameters(0).Value = dtr.Item("CodiceLotto")
+                    cmdASAggiungiRigaIngredienti.Parameters(1).Value = dtr.Item("Italiano")
+                    cmdASAggiungiRigaIngredienti.Parameters(2).Value = dtr.Item("Latino")
+                    cmdASAggiungiRigaIngredienti.Parameters(3).Value = dtr.Item("Paese")
+                    cmdASAggiungiRigaIngredienti.Parameters(4).Value = dtr.Item("Zona")
+                    cmdASAggiungiRigaIngredienti.Parameters(5).Value = dtr.Item("Metodo")
+                    cmdASAggiungiRigaIngredienti.Parameters(6).Value = dtr.Item("DataCongelamento").ToString
+                    cmdASAggiungiRigaIngredienti.Parameters(7).Value = dtr.Item("Congelatore")
+                    cmdASAggiungiRigaIngredienti.Parameters(8).Value = dtr.Item("Seq")
+                    cmdASAggiungiRigaIngredienti.ExecuteNonQuery()
+                End If
+                cmdNuovoProduzionePlanet.Parameters.Item("@INGR1Italiano").Value = If(dtr.HasRows, dtr.Item("Italiano").ToString, "")
+                cmdNuovoProduzionePlanet.Parameters.Item("@INGR1Latino").Value = If(dtr.HasRows, dtr.Item("Latino").ToString, "")
+                cmdNuovoProduzionePlanet.Parameters.Item("@INGR1Paese").Value = If(dtr.HasRows, dtr.Item("Paese").ToString, "")
+                cmdNuovoProduzionePlanet.Parameters.Item("@INGR1ZonaFAO").Value = If(dtr.HasRows, dtr.Item("Zona").ToString, "")
+                cmdNuovoProduzionePlanet.Parameters.Item("@INGR1Metodo").Value = If(dtr.HasRows, dtr.Item("Metodo").ToString, "")
+                cmdNuovoProduzionePlanet.Parameters.Item("@INGR1DataCongelamento").Value = If(dtr.HasRows, dtr.Item("DataCongelamento").ToString, "")
+                cmdNuovoProduzionePlanet.Parameters.Item("@INGR1Congelatore").Value = If(dtr.HasRows, dtr.Item("Congelatore").ToString, "")
+                cmdNuovoProduzionePlanet.Parameters.Item("@INGR1Sequenza").Value = If(dtr.HasRows, dtr.Item("Seq"), 0)
+                dtr.Close()
+                cmdNuovoProduzionePlanet.Parameters.Item("@Taglia").Value = Lotto.Item("Taglia").ToString
+
+                cmdRigheOrdineDaProdurre.Parameters.Item("@CodiceLotto").Value = Lotto.Item("CodiceLotto")
+                dtr = cmdRigheOrdineDaProdurre.ExecuteReader
+                DaProdurre = dtr.HasRows
+                While dtr.Read
+                    aggiungiProduzionePlanet(dtr, dtr.Item("Prezzo"), dtr.Item("Qta"), dtr.Item("FasciaPrezzo"))
+                End While
+                dtr.Close()
+                If Not DaProdurre Then
+                    cmdRigalottoDaProdurre.Parameters.Item("@CodiceLotto").Value = Lotto.Item("CodiceLotto")
+                    dtr = cmdRigalottoDaProdurre.ExecuteReader
+                    If dtr.Read Then aggiungiProduzionePlanet(dtr, dtr.Item("PrezzoEtichetta"), 0, "0")
+                    dtr.Close()
+                End If
+            Next
+        Catch ex As Exception
+            MsgBox("Errore nell'esportazione dei dati della bilancia: " & ex.Message, MsgBoxStyle.Exclamation)
+        Finally
+            If Cnn(0).State = ConnectionState.Open Then Cnn(0).Close()
+            ConDBEtichette.Close()
+        End Try
+
+        frmExpPlanet = Nothing
+        frmExpPlanet.ShowDialog()
+    End Sub
+
+    ''' <summary>
+    ''' Adds one row to export from a label row of cmdRigheOrdineDaProdurre or cmdRigalottoDaProdurre;
+    ''' the lot's own values (first ingredient, size) are already set on the command.
+    ''' </summary>
+    Private Sub aggiungiProduzionePlanet(ByVal dtr As SqlClient.SqlDataReader, ByVal Prezzo As Object, ByVal Quantita As Object, ByVal FasciaPrezzo As Object)
+        cmdNuovoProduzionePlanet.Parameters.Item("@CodiceLotto").Value = dtr.Item("CodiceLotto")
+        cmdNuovoProduzionePlanet.Parameters.Item("@CodiceArticolo").Value = dtr.Item("CodiceArticolo")
+        cmdNuovoProduzionePlanet.Parameters.Item("@BarCode").Value = dtr.Item("SaleBarCode").ToString
+        cmdNuovoProduzionePlanet.Parameters.Item("@Italiano").Value = dtr.Item("Descrizione1").ToString
+        cmdNuovoProduzionePlanet.Parameters.Item("@Latino").Value = dtr.Item("Descrizione2").ToString
+        cmdNuovoProduzionePlanet.Parameters.Item("@Prezzo").Value = Prezzo
+        cmdNuovoProduzionePlanet.Parameters.Item("@Stato").Value = dtr.Item("DescTipologiaProduzione").ToString
+        cmdNuovoProduzionePlanet.Parameters.Item("@Produzione").Value = dtr.Item("DescTipologiaProduzione1").ToString
+        cmdNuovoProduzionePlanet.Parameters.Item("@Etichetta").Value = dtr.Item("Etichetta").ToString
+        cmdNuovoProduzionePlanet.Parameters.Item("@Temperatura").Value = dtr.Item("Temperatura").ToString
+        cmdNuovoProduzionePlanet.Parameters.Item("@Additivi").Value = dtr.Item("Additivi").ToString
+        cmdNuovoProduzionePlanet.Parameters.Item("@Scadenza").Value = dtr.Item("Scadenza").ToString
+        cmdNuovoProduzionePlanet.Parameters.Item("@Glassatura").Value = dtr.Item("Glassatura").ToString
+        cmdNuovoProduzionePlanet.Parameters.Item("@ScadenzaDecongelato").Value = dtr.Item("ScadenzaDecongelato").ToString
+        cmdNuovoProduzionePlanet.Parameters.Item("@Quantita").Value = Quantita
+        cmdNuovoProduzionePlanet.Parameters.Item("@FasciaPrezzo").Value = FasciaPrezzo
+        cmdNuovoProduzionePlanet.Parameters.Item("@IVA").Value = dtr.Item("CodIVA")
+        cmdNuovoProduzionePlanet.ExecuteNonQuery()
+    End Sub
+
+    Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
+        'GESTIONE ORDINI
+        frmOrdini.MdiParent = Me
+        frmOrdini.Show()
+        frmOrdini.Activate()
+    End Sub
+
 End Class

@@ -72,6 +72,32 @@ Namespace Global.System.Data.OleDb
                 Return cmd.ExecuteNonQuery()
             End Using
         End Function
+
+        Public Function ExecuteReader() As OleDbDataReader
+            Return New OleDbDataReader(crea().ExecuteReader())
+        End Function
+    End Class
+
+    Public Class OleDbDataReader
+        Private ReadOnly lettore As SqliteDataReader
+
+        Friend Sub New(ByVal lettore As SqliteDataReader)
+            Me.lettore = lettore
+        End Sub
+
+        Public Function Read() As Boolean
+            Return lettore.Read()
+        End Function
+
+        Default Public ReadOnly Property Item(ByVal name As String) As Object
+            Get
+                Return lettore(name)
+            End Get
+        End Property
+
+        Public Sub Close()
+            lettore.Close()
+        End Sub
     End Class
 
 End Namespace
