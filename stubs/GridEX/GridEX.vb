@@ -11,7 +11,7 @@
 '                                            a drop-down filled from that table of the DataSet the
 '                                            grid is bound to
 ' A drop-down column shows the DisplayMember and stores the ValueMember as text, with a blank choice
-' first; a value missing from the list shows blank.
+' first; a value missing from the list is shown as it is.
 
 Imports System.ComponentModel
 
@@ -34,6 +34,7 @@ Namespace Global.Janus.Windows.GridEX
         Private proprietario As GridEX
         Private valore, testo, tabella As String
         Private elenco As IList
+        Private ReadOnly voci As New List(Of KeyValuePair(Of String, String))
 
         Public Sub New()
             AutoGenerateColumns = False
@@ -60,7 +61,7 @@ Namespace Global.Janus.Windows.GridEX
                     Dim campi() As String = riga.Trim().Split("|"c)
                     If campi(0) = "Colonna" Then
                         Dim colonna As DataGridViewColumn = New DataGridViewTextBoxColumn
-                        If campi.Length > 3 Then colonna = New DataGridViewComboBoxColumn With {.Tag = campi(3), .ValueMember = "Valore", .DisplayMember = "Testo"}
+                        If campi.Length > 3 Then colonna = New DataGridViewComboBoxColumn With {.Tag = campi(3)}
                         colonna.Name = campi(1)
                         colonna.DataPropertyName = campi(1)
                         colonna.HeaderText = campi(2)
@@ -95,30 +96,68 @@ Namespace Global.Janus.Windows.GridEX
             caricaTendine()
         End Sub
 
-        ' A cell whose value is not in its drop-down's list shows blank instead of a message.
+        ' Mono's combo cells keep the text chosen in the list: the cell shows the drop-down's text
+        ' for the stored value, and stores the value of the text chosen.
+        Protected Overrides Sub OnCellFormatting(ByVal e As DataGridViewCellFormattingEventArgs)
+            MyBase.OnCellFormatting(e)
+            Dim tendina As GridEX = tendinaDi(e.ColumnIndex)
+            If tendina Is Nothing Then Return
+            For Each voce As KeyValuePair(Of String, String) In tendina.voci
+                If voce.Key = e.Value.ToString Then
+                    e.Value = voce.Value
+                    e.FormattingApplied = True
+                    Return
+                End If
+            Next
+        End Sub
+
+        Protected Overrides Sub OnCellValueChanged(ByVal e As DataGridViewCellEventArgs)
+            MyBase.OnCellValueChanged(e)
+            Dim tendina As GridEX = tendinaDi(e.ColumnIndex)
+            If tendina Is Nothing OrElse e.RowIndex < 0 Then Return
+            Dim cella As DataGridViewCell = Rows(e.RowIndex).Cells(e.ColumnIndex)
+            For Each voce As KeyValuePair(Of String, String) In tendina.voci
+                If voce.Key = cella.Value.ToString Then Return
+            Next
+            For Each voce As KeyValuePair(Of String, String) In tendina.voci
+                If voce.Value = cella.Value.ToString Then
+                    cella.Value = voce.Key
+                    Return
+                End If
+            Next
+        End Sub
+
+        ' A value missing from its drop-down's list is shown as it is, without a message.
         Protected Overrides Sub OnDataError(ByVal displayErrorDialogIfNoHandler As Boolean, ByVal e As DataGridViewDataErrorEventArgs)
             e.ThrowException = False
         End Sub
 
+        Private Function tendinaDi(ByVal indice As Integer) As GridEX
+            If indice < 0 OrElse TypeOf Columns(indice) IsNot DataGridViewComboBoxColumn Then Return Nothing
+            Return DropDowns(CStr(Columns(indice).Tag))
+        End Function
+
         Private Sub caricaTendine()
             For Each colonna As DataGridViewColumn In Columns
-                If TypeOf colonna IsNot DataGridViewComboBoxColumn Then Continue For
-                Dim tendina As GridEX = DropDowns(CStr(colonna.Tag))
+                Dim tendina As GridEX = tendinaDi(colonna.Index)
+                If tendina Is Nothing Then Continue For
                 If tendina.tabella <> "" Then
                     Dim origine As Object = DataSource
                     If TypeOf origine Is BindingSource Then origine = CType(origine, BindingSource).DataSource
                     tendina.elenco = ListBindingHelper.GetList(origine, tendina.tabella)
                 End If
-                Dim voci As New DataTable
-                voci.Columns.Add("Valore", GetType(String))
-                voci.Columns.Add("Testo", GetType(String))
-                voci.Rows.Add("", "")
+                tendina.voci.Clear()
+                tendina.voci.Add(New KeyValuePair(Of String, String)("", ""))
                 If tendina.elenco IsNot Nothing Then
                     For Each voce As DataRowView In tendina.elenco
-                        voci.Rows.Add(voce(tendina.valore).ToString, voce(tendina.testo).ToString)
+                        tendina.voci.Add(New KeyValuePair(Of String, String)(voce(tendina.valore).ToString, voce(tendina.testo).ToString))
                     Next
                 End If
-                CType(colonna, DataGridViewComboBoxColumn).DataSource = voci
+                Dim elementi As DataGridViewComboBoxCell.ObjectCollection = CType(colonna, DataGridViewComboBoxColumn).Items
+                elementi.Clear()
+                For Each voce As KeyValuePair(Of String, String) In tendina.voci
+                    elementi.Add(voce.Value)
+                Next
             Next
         End Sub
 
