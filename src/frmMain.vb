@@ -263,7 +263,8 @@ Public Class frmMain
         cmdNuovoProduzionePlanet.Parameters.Item("@BarCode").Value = dtr.Item("SaleBarCode").ToString
         cmdNuovoProduzionePlanet.Parameters.Item("@Italiano").Value = dtr.Item("Descrizione1").ToString
         cmdNuovoProduzionePlanet.Parameters.Item("@Latino").Value = dtr.Item("Descrizione2").ToString
-        cmdNuovoProduzionePlanet.Parameters.Item("@Prezzo").Value = Prezzo
+        ' The export computes with the price and the VAT, so a missing one is taken as 0.
+        cmdNuovoProduzionePlanet.Parameters.Item("@Prezzo").Value = If(IsDBNull(Prezzo), 0, Prezzo)
         cmdNuovoProduzionePlanet.Parameters.Item("@Stato").Value = dtr.Item("DescTipologiaProduzione").ToString
         cmdNuovoProduzionePlanet.Parameters.Item("@Produzione").Value = dtr.Item("DescTipologiaProduzione1").ToString
         cmdNuovoProduzionePlanet.Parameters.Item("@Etichetta").Value = dtr.Item("Etichetta").ToString
@@ -274,7 +275,7 @@ Public Class frmMain
         cmdNuovoProduzionePlanet.Parameters.Item("@ScadenzaDecongelato").Value = dtr.Item("ScadenzaDecongelato").ToString
         cmdNuovoProduzionePlanet.Parameters.Item("@Quantita").Value = Quantita
         cmdNuovoProduzionePlanet.Parameters.Item("@FasciaPrezzo").Value = FasciaPrezzo
-        cmdNuovoProduzionePlanet.Parameters.Item("@IVA").Value = dtr.Item("CodIVA")
+        cmdNuovoProduzionePlanet.Parameters.Item("@IVA").Value = If(IsDBNull(dtr.Item("CodIVA")), 0, dtr.Item("CodIVA"))
         cmdNuovoProduzionePlanet.ExecuteNonQuery()
     End Sub
 

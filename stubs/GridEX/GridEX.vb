@@ -111,20 +111,20 @@ Namespace Global.Janus.Windows.GridEX
             Next
         End Sub
 
+        ' A changed cell is written to its row at once, so the forms save what the grid shows.
         Protected Overrides Sub OnCellValueChanged(ByVal e As DataGridViewCellEventArgs)
             MyBase.OnCellValueChanged(e)
+            If e.RowIndex < 0 Then Return
             Dim tendina As GridEX = tendinaDi(e.ColumnIndex)
-            If tendina Is Nothing OrElse e.RowIndex < 0 Then Return
             Dim cella As DataGridViewCell = Rows(e.RowIndex).Cells(e.ColumnIndex)
-            For Each voce As KeyValuePair(Of String, String) In tendina.voci
-                If voce.Key = cella.Value.ToString Then Return
-            Next
-            For Each voce As KeyValuePair(Of String, String) In tendina.voci
-                If voce.Value = cella.Value.ToString Then
-                    cella.Value = voce.Key
+            If tendina IsNot Nothing AndAlso Not tendina.voci.Exists(Function(v) v.Key = cella.Value.ToString) Then
+                Dim scelta As Integer = tendina.voci.FindIndex(Function(v) v.Value = cella.Value.ToString)
+                If scelta >= 0 Then
+                    cella.Value = tendina.voci(scelta).Key
                     Return
                 End If
-            Next
+            End If
+            If DataSource IsNot Nothing Then BindingContext(DataSource, DataMember).EndCurrentEdit()
         End Sub
 
         ' A value missing from its drop-down's list is shown as it is, without a message.
