@@ -120,7 +120,7 @@ Public Class TestBilancia
         Avvio.FinestraPrincipale().EsportaIDatiToolStripMenuItem.PerformClick()
         If Not IO.File.Exists("PlanetLink/IMPORT.TXT") Then Return Nothing
         For Each riga As String In IO.File.ReadAllLines("PlanetLink/IMPORT.TXT", Text.Encoding.GetEncoding(1252))
-            If riga.Substring(50, 15).Trim() = "B10001" Then Return riga
+            If riga.Length > 65 AndAlso riga.Substring(50, 15).Trim() = "B10001" Then Return riga
         Next
         Return Nothing
     End Function
@@ -130,7 +130,7 @@ Public Class TestBilancia
         Dim righe As Integer
         Dim record As String = esporta(Sub(f)
                                            righe = f.DBGestioneProduzioneDataSet.ProduzionePlanet.Select("CodiceLotto = 'B10001'").Length
-                                           f.btnEsporta.PerformClick()
+                                           f.BeginInvoke(New Action(AddressOf f.btnEsporta.PerformClick))
                                        End Sub)
 
         Assert.That(file("Etichette/Etichette.mdb", "SELECT Descrizione1 FROM Lotto WHERE CodiceLotto = 'B10001'"), Iz.EqualTo("Filetto di merluzzo"))
@@ -149,7 +149,7 @@ Public Class TestBilancia
                                            For Each riga As DataGridViewRow In f.GRDProduzione.Rows
                                                If riga.Cells("CodiceLotto").Value = "B10001" Then riga.Cells("LineaProduzione").Value = "Linea tre"
                                            Next
-                                           f.btnEsporta.PerformClick()
+                                           f.BeginInvoke(New Action(AddressOf f.btnEsporta.PerformClick))
                                        End Sub)
 
         Assert.That(record.Length, Iz.EqualTo(1343))
@@ -174,7 +174,7 @@ Public Class TestBilancia
         Dim record As String = esporta(Sub(f)
                                            IO.File.WriteAllText("PlanetLink/IMPORT.TXT", "precedente")
                                            IO.File.WriteAllText("PlanetLink/IMPORT.SEM", "")
-                                           f.btnEsporta.PerformClick()
+                                           f.BeginInvoke(New Action(AddressOf f.btnEsporta.PerformClick))
                                        End Sub)
 
         Assert.That(Dialoghi.Messaggi, Has.Member("Riprovare, dati bilancia bloccati!"))
