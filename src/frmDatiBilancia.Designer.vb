@@ -70,6 +70,7 @@ Partial Class frmDatiBilancia
         Me.DBGDatiBilancia.MultiSelect = False
         Me.DBGDatiBilancia.Name = "DBGDatiBilancia"
         Me.DBGDatiBilancia.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.DBGDatiBilancia.RowTemplate.Height = 28
         Me.DBGDatiBilancia.Size = New System.Drawing.Size(676, 412)
         Me.DBGDatiBilancia.TabIndex = 6
         '

@@ -108,6 +108,7 @@ Partial Class frmOrdini
         Me.DBGOrdini.Name = "DBGOrdini"
         Me.DBGOrdini.ReadOnly = True
         Me.DBGOrdini.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.DBGOrdini.RowTemplate.Height = 28
         Me.DBGOrdini.Size = New System.Drawing.Size(433, 414)
         Me.DBGOrdini.TabIndex = 10
         '
@@ -134,6 +135,7 @@ Partial Class frmOrdini
         Me.DBGRigheOrdine.Name = "DBGRigheOrdine"
         Me.DBGRigheOrdine.ReadOnly = True
         Me.DBGRigheOrdine.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.DBGRigheOrdine.RowTemplate.Height = 28
         Me.DBGRigheOrdine.Size = New System.Drawing.Size(362, 414)
         Me.DBGRigheOrdine.TabIndex = 10
         '
