@@ -8,8 +8,10 @@ trap 'kill $STANDIN_PID' EXIT
 dotnet build tests/GestioneProduzione.Tests.vbproj -nologo -v q
 RUNNER=$(dotnet nuget locals global-packages --list | sed 's/^global-packages: //')nunit.consolerunner/3.16.3/tools/nunit3-console.exe
 cd tests/bin/Debug/net48
-# The scales' Access files (SQLite files here) and the PlanetLink folder, at the settings' paths.
+# The scales' Access files (SQLite files here, made anew) and the PlanetLink folder, at the
+# settings' paths.
 mkdir -p Bilancia Etichette PlanetLink
-[ -f Bilancia/Tracciabilita.mdb ] || sqlite3 Bilancia/Tracciabilita.mdb < "$ROOT/database/Tracciabilita.sql"
-[ -f Etichette/Etichette.mdb ] || sqlite3 Etichette/Etichette.mdb < "$ROOT/database/Etichette.sql"
+rm -f Bilancia/Tracciabilita.mdb Etichette/Etichette.mdb
+sqlite3 Bilancia/Tracciabilita.mdb < "$ROOT/database/Tracciabilita.sql"
+sqlite3 Etichette/Etichette.mdb < "$ROOT/database/Etichette.sql"
 "${XRUN[@]}" mono "$RUNNER" GestioneProduzione.Tests.dll --inprocess --noresult "$@"
