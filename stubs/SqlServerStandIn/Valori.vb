@@ -100,6 +100,7 @@ Public Module Valori
                 Case "nvarchar", "varchar", "nchar", "char"
                     Return If(dichiarato.Contains("max") OrElse Not dichiarato.Contains("("), "nvarchar(max)", "nvarchar" & dichiarato.Substring(base.Length))
                 Case "text", "ntext" : Return "nvarchar(max)"
+                Case "uniqueidentifier" : Return base
             End Select
         End If
         Select Case tipoPg
@@ -108,6 +109,7 @@ Public Module Valori
             Case "real" : Return "real"
             Case "double precision" : Return "float"
             Case "boolean" : Return "bit"
+            Case "uuid" : Return "uniqueidentifier"
             Case "numeric"
                 Dim scala As Integer = 0
                 For Each r As Object() In righe
@@ -174,6 +176,7 @@ Public Class Risposta
                 Case "real" : W.Write(CByte(&H6D)) : W.Write(CByte(4))
                 Case "float" : W.Write(CByte(&H6D)) : W.Write(CByte(8))
                 Case "datetime" : W.Write(CByte(&H6F)) : W.Write(CByte(8))
+                Case "uniqueidentifier" : W.Write(CByte(&H24)) : W.Write(CByte(16))
                 Case "decimal"
                     Dim ps As String() = c.Tipo.Substring(8).TrimEnd(")"c).Split(","c)
                     W.Write(CByte(&H6A)) : W.Write(CByte(17)) : W.Write(CByte(ps(0))) : W.Write(CByte(ps(1)))
@@ -254,6 +257,9 @@ Public Class Risposta
                         W.Write(CInt((d.Date - New DateTime(1900, 1, 1)).TotalDays))
                         W.Write(CUInt(Math.Round(d.TimeOfDay.Ticks * 3 / 100000D)))
                     End If
+                Case "uniqueidentifier"
+                    W.Write(If(nullo, CByte(0), CByte(16)))
+                    If Not nullo Then W.Write(CType(v, Guid).ToByteArray())
                 Case "decimal"
                     W.Write(If(nullo, CByte(0), CByte(17)))
                     If Not nullo Then
