@@ -1,7 +1,8 @@
 ''' <summary>
 ''' Drives the program's modal windows from a test. While ShowDialog or MsgBox waits, a timer on the
-''' UI thread runs the action queued for the form on top; a message box with no action queued is
-''' answered with the next queued answer (OK when none) and its text is kept in Messaggi.
+''' UI thread runs the action queued for the form on top (also while an action waits on a dialog it
+''' opened); a message box with no action queued is answered with the next queued answer (OK when
+''' none) and its text is kept in Messaggi.
 ''' </summary>
 Public Module Dialoghi
 
@@ -27,12 +28,7 @@ Public Module Dialoghi
         Dim cima As Form = Application.OpenForms(Application.OpenForms.Count - 1)
         If Not cima.Visible OrElse Not cima.Modal Then Return
         If azioni.Count > 0 AndAlso azioni.Peek().Key Is cima.GetType() Then
-            orologio.Enabled = False
-            Try
-                azioni.Dequeue().Value.Invoke(cima)
-            Finally
-                orologio.Enabled = True
-            End Try
+            azioni.Dequeue().Value.Invoke(cima)
         ElseIf cima.GetType().Name = "MessageBoxForm" Then
             Messaggi.Add(CStr(cima.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(cima)))
             cima.DialogResult = If(risposte.Count > 0, risposte.Dequeue(), DialogResult.OK)
