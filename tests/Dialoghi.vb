@@ -28,7 +28,9 @@ Public Module Dialoghi
         Dim cima As Form = Application.OpenForms(Application.OpenForms.Count - 1)
         If Not cima.Visible OrElse Not cima.Modal Then Return
         If azioni.Count > 0 AndAlso azioni.Peek().Key Is cima.GetType() Then
-            azioni.Dequeue().Value.Invoke(cima)
+            ' Run after the tick returns: Mono does not tick a timer again while its handler runs.
+            Dim azione As Action(Of Form) = azioni.Dequeue().Value
+            cima.BeginInvoke(New MethodInvoker(Sub() azione(cima)))
         ElseIf cima.GetType().Name = "MessageBoxForm" Then
             Messaggi.Add(CStr(cima.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(cima)))
             cima.DialogResult = If(risposte.Count > 0, risposte.Dequeue(), DialogResult.OK)
