@@ -83,4 +83,52 @@ Public Class frmMain
         Me.Close()
     End Sub
 
+    '------------------------------------ Stampa ------------------------------------
+
+    Private Sub ArticoliToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ArticoliToolStripMenuItem.Click
+        frmOpzioniStampaGiacenze = Nothing
+        frmOpzioniStampaGiacenze.avvia("IN")
+    End Sub
+
+    Private Sub LottiToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LottiToolStripMenuItem.Click
+        frmOpzioniStampaGiacenze = Nothing
+        frmOpzioniStampaGiacenze.avvia("OUT")
+    End Sub
+
+    Private Sub ResocontoTotaleToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ResocontoTotaleToolStripMenuItem.Click
+        stampaPeriodo("PG")
+    End Sub
+
+    Private Sub DettaglioColliPezziToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DettaglioColliPezziToolStripMenuItem.Click
+        stampaPeriodo("PC")
+    End Sub
+
+    Private Sub PerDataToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PerDataToolStripMenuItem.Click
+        stampaPeriodo("MD")
+    End Sub
+
+    Private Sub PerCodiceLottoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PerCodiceLottoToolStripMenuItem.Click
+        Dim Codice As String = InputBox("Codice lotto:", "Movimenti per codice lotto")
+        If Codice = "" Then Exit Sub
+        frmStampa = Nothing
+        frmStampa.avvia(Codice, "ML", Date.MinValue, Date.MinValue, "Default", Nothing)
+    End Sub
+
+    Private Sub BollaVuotaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BollaVuotaToolStripMenuItem.Click
+        frmStampa = Nothing
+        frmStampa.avvia(Nothing, "BL", Date.MinValue, Date.MinValue, "Default", Nothing)
+    End Sub
+
+    ''' <summary>
+    ''' Asks the first and the last day of the range; an empty or unreadable answer prints nothing.
+    ''' </summary>
+    Private Sub stampaPeriodo(ByVal Tipo As String)
+        Dim DataDa As String = InputBox("Dalla data:", "Stampa", DateSerial(Today.Year, Today.Month, 1).ToShortDateString)
+        If Not IsDate(DataDa) Then Exit Sub
+        Dim DataA As String = InputBox("Alla data:", "Stampa", Today.ToShortDateString)
+        If Not IsDate(DataA) Then Exit Sub
+        frmStampa = Nothing
+        frmStampa.avvia(Nothing, Tipo, CDate(DataDa), CDate(DataA), "Default", Nothing)
+    End Sub
+
 End Class

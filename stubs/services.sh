@@ -2,12 +2,15 @@
 # the SQL Server stand-in (stubs/SqlServerStandIn) on localhost port 14330, holding the databases
 # GestioneProduzione and DBExport of database/. Sourced by test.sh and start.sh. With "fresh" the
 # schema is loaded anew; otherwise it is loaded, with the example data, only where it is missing.
-# STANDIN_DB names the PostgreSQL database that holds both (default standin).
+# STANDIN_DB names the PostgreSQL database that holds both (default standin). Mono previews and
+# prints only through a CUPS printer: cupsd with a queue "Stampante" that prints to /dev/null.
 ROOT=$(cd "$(dirname "${BASH_SOURCE[0]}")/.." && pwd)
 STANDIN_DB=${STANDIN_DB:-standin}
 PG="Host=/var/run/postgresql;Username=root;Database=$STANDIN_DB"
 mkdir -p "$ROOT/.run"
 pg_ctlcluster 15 main start 2>/dev/null || true
+pgrep -x cupsd > /dev/null || /usr/sbin/cupsd
+lpstat -p Stampante > /dev/null 2>&1 || { lpadmin -p Stampante -E -v file:///dev/null && lpadmin -d Stampante; }
 su postgres -c "psql -tAc \"SELECT 1 FROM pg_roles WHERE rolname = 'root'\"" | grep -q 1 || su postgres -c "createuser -s root"
 psql -h /var/run/postgresql -d postgres -tAc "SELECT 1 FROM pg_database WHERE datname = '$STANDIN_DB'" | grep -q 1 || createdb -h /var/run/postgresql "$STANDIN_DB"
 dotnet build "$ROOT/stubs/SqlServerStandIn" -c Release -nologo -v q
