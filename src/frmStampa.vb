@@ -134,7 +134,8 @@ Public Class frmStampa
                 End If
                 cmdIsTaxLess.Parameters("@CodiceTestataBolla").Value = .Item("Codice")
                 Dim Iva As Object = cmdIsTaxLess.ExecuteScalar
-                If Not IsDBNull(Iva) AndAlso Iva IsNot Nothing AndAlso CBool(Iva) Then Intestazione &= vbCrLf & "Esente IVA"
+                ' IVA holds the customer's exemption code, empty for a taxed customer.
+                If Not IsDBNull(Iva) AndAlso Iva IsNot Nothing AndAlso Iva.ToString <> "" Then Intestazione &= vbCrLf & "Esente IVA (" & Iva.ToString & ")"
                 Intestazione &= vbCrLf & "Note: " & .Item("Note")
             End With
         End If

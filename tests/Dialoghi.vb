@@ -23,9 +23,12 @@ Public Module Dialoghi
     End Sub
 
     Private Sub orologio_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles orologio.Tick
-        If Application.OpenForms.Count = 0 Then Return
-        Dim cima As Form = Application.OpenForms(Application.OpenForms.Count - 1)
-        If Not cima.Visible OrElse Not cima.Modal Then Return
+        ' The last visible form: hidden ones stay listed (the print status dialog of a preview).
+        Dim cima As Form = Nothing
+        For Each f As Form In Application.OpenForms
+            If f.Visible Then cima = f
+        Next
+        If cima Is Nothing OrElse Not cima.Modal Then Return
         If azioni.Count > 0 AndAlso azioni.Peek().Key Is cima.GetType() Then
             orologio.Enabled = False
             Try

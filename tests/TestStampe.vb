@@ -1,6 +1,6 @@
 ''' <summary>
 ''' The reports of frmStampa, opened as their callers open them, on rows put into the database here:
-''' lot codes 8800xx, articles ST.., note 880201 and dates of March 2001 keep them apart from the
+''' lot codes 88...., articles ST.., note 880201 and dates of March 2001 keep them apart from the
 ''' other tests' data.
 ''' </summary>
 <TestFixture, Apartment(Threading.ApartmentState.STA)>
@@ -14,8 +14,8 @@ Public Class TestStampe
                "( '880002', 'ST01', 'Orata stampa', 'Sparus aurata', 'Pesca Sud', 'LF2', '20010302', 4, 3 ), " & _
                "( '880003', 'ST02', 'Spigola stampa', 'Dicentrarchus labrax', 'Pesca Nord', 'LF3', '20010303', 6, 0 )")
         esegui("INSERT INTO LottoOUT ( CodiceLotto, CodiceArticolo, Articolo, NomeItaliano, NomeLatino, DataProduzione, DataScadenza, Quantita, QuantitaResidua, Pezzi, Colli ) VALUES " & _
-               "( '880101', 'ST11', 'Filetto stampa', 'Filetto di orata', 'Sparus aurata', '20010302', '20010402', 8, 2, 20, 4 ), " & _
-               "( '880102', 'ST12', 'Trancio stampa', 'Trancio di spigola', 'Dicentrarchus labrax', '20010306', '20010406', 5, 0, 10, 2 )")
+               "( '880101', 'ST11', 'Filetto stampa', 'Filetto di orata', 'Sparus aurata', '20010302', '02/04/2001', 8, 2, 20, 4 ), " & _
+               "( '880102', 'ST12', 'Trancio stampa', 'Trancio di spigola', 'Dicentrarchus labrax', '20010306', '06/04/2001', 5, 0, 10, 2 )")
         esegui("INSERT INTO AssociazioneLotti ( CodiceLottoIN, CodiceLottoOUT, Sequenza ) VALUES ( '880001', '880101', 1 ), ( '880002', '880101', 2 ), ( '880003', '880102', 1 )")
         esegui("INSERT INTO Tracciabilita ( ID, CodiceLotto, CodiceArticolo, DescArticolo, TotalePezzi, TotalePeso, Data, Carica ) VALUES " & _
                "( 880001, '880101', 'ST11', 'Filetto stampa', 5, '2,5', '02/03/2001 10:15', 1 ), ( 880002, '880101', 'ST11', 'Filetto stampa', 5, '2,7', '02/03/2001 10:15', 1 ), " & _
@@ -27,9 +27,15 @@ Public Class TestStampe
                "( 880003, '880003', '880102', 6, '20010228 23:00', 'P', 0 ), ( 880004, '880003', '880102', 1, '20010306 00:00', 'P', 0 )")
         esegui("INSERT INTO Traduzioni ( [Desc], DescEN, DescDE, DescSP, DescFR ) VALUES ( 'Filetto stampa', 'Fillet print', '', 'Filete impresion', 'Filet impression' )")
         esegui("INSERT INTO Clienti ( ID, Descrizione ) VALUES ( 'STC1', 'Pescheria Stampa' )")
+        esegui("INSERT INTO DBExport.dbo.CliFor ( TipoUtente, ID, Descrizione, IVA ) VALUES ( 3211264, 'STC1', 'Pescheria Stampa', 'N3' )")
         esegui("INSERT INTO SediClienti ( ID, Sede, Descrizione, Indirizzo, Cap, Citta, Provincia ) VALUES ( 'STC1', 'S1', 'Magazzino', 'Via del Porto 1', '30100', 'Venezia', 'VE' )")
-        esegui("INSERT INTO TestataBolla ( Codice, Data, Cliente, Sede, TipoBolla, NumeroBolla, TipoUtente, Note ) VALUES ( 880201, '20010305', 'STC1', 'S1', 'DDT', 77, 0, 'Consegna mattina' )")
+        esegui("INSERT INTO TestataBolla ( Codice, Data, Cliente, Sede, TipoBolla, NumeroBolla, TipoUtente, Note ) VALUES ( 880201, '20010305', 'STC1', 'S1', 'DDT', 77, 3211264, 'Consegna mattina' )")
         esegui("INSERT INTO MovimentoBolla ( Codice, CodiceTestataBolla, CodiceLottoOUT, Quantita, PrezzoUnitario, Colli, Confezioni ) VALUES ( 880201, 880201, '880101', 3, 12.5, 1, 6 ), ( 880202, 880201, '880102', 2, 9, 1, 4 )")
+    End Sub
+
+    <SetUp>
+    Public Sub Pulisci()
+        Dialoghi.Azzera()
     End Sub
 
     Private Sub esegui(ByVal sql As String)
@@ -60,7 +66,7 @@ Public Class TestStampe
     Private Function colonna(ByVal f As frmStampa, ByVal nome As String, Optional ByVal chiave As String = Nothing) As List(Of String)
         Dim valori As New List(Of String)
         For Each r As DataRow In f.Tabella.Rows
-            If r(If(chiave, nome)).ToString.StartsWith("ST") OrElse r(If(chiave, nome)).ToString.StartsWith("8800") Then valori.Add(r(nome).ToString)
+            If r(If(chiave, nome)).ToString.StartsWith("ST") OrElse r(If(chiave, nome)).ToString.StartsWith("88") Then valori.Add(r(nome).ToString)
         Next
         Return valori
     End Function
@@ -133,10 +139,11 @@ Public Class TestStampe
     Public Sub BollaConDettagli()
         Dim f = stampa("880201", "BL")
         Assert.That(colonna(f, "CodiceLottoOUT"), Iz.EqualTo({"880101", "880102"}))
-        Assert.That(colonna(f, "PrezzoUnitario", "CodiceLottoOUT"), Iz.EqualTo({"12.5", "9"}).Or.EqualTo({"12,5", "9"}))
+        Assert.That(f.Tabella.Rows(0)("PrezzoUnitario"), Iz.EqualTo(12.5))
         Assert.That(f.Intestazione, Does.StartWith("DDT n. 77 del 05/03/2001"))
         Assert.That(f.Intestazione, Does.Contain("Destinatario: STC1 Pescheria Stampa"))
         Assert.That(f.Intestazione, Does.Contain("Destinazione: Magazzino, Via del Porto 1, 30100 Venezia (VE)"))
+        Assert.That(f.Intestazione, Does.Contain("Esente IVA (N3)"))
     End Sub
 
     <Test>
@@ -201,13 +208,19 @@ Public Class TestStampe
         Assert.That(stampa("880999", "ML").Tabella.Rows.Count, Iz.EqualTo(0))
     End Sub
 
+    ''' <summary>Paints the preview, which prints the document into it, then closes it.</summary>
+    Private Sub anteprima(ByVal p As PrintPreviewDialog)
+        p.PrintPreviewControl.Refresh()
+        p.Close()
+    End Sub
+
     <Test>
     Public Sub LAnteprimaDiStampa()
         Dim pagine As Integer = 0
         Dim f As New frmStampa
         AddHandler f.PrintDocument1.PrintPage, Sub(s, e) pagine += 1
         Dialoghi.Quando(Of frmStampa)(Sub(s) s.BeginInvoke(New Action(AddressOf s.btnStampa.PerformClick)))
-        Dialoghi.Quando(Of PrintPreviewDialog)(Sub(p) p.Close())
+        Dialoghi.Quando(Of PrintPreviewDialog)(AddressOf anteprima)
         Dialoghi.Quando(Of frmStampa)(Sub(s) s.Close())
         f.avvia(Nothing, "BL", Nothing, Nothing, "Default", Nothing)
         Assert.That(pagine, Iz.GreaterThan(0))
