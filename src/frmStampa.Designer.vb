@@ -57,7 +57,7 @@ Partial Class frmStampa
         Me.lblIntestazione.Location = New System.Drawing.Point(0, 0)
         Me.lblIntestazione.Name = "lblIntestazione"
         Me.lblIntestazione.Padding = New System.Windows.Forms.Padding(6)
-        Me.lblIntestazione.Size = New System.Drawing.Size(800, 90)
+        Me.lblIntestazione.Size = New System.Drawing.Size(800, 110)
         Me.lblIntestazione.TabIndex = 1
         '
         'DBGStampa
@@ -67,17 +67,18 @@ Partial Class frmStampa
         Me.DBGStampa.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.DBGStampa.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DBGStampa.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.DBGStampa.Location = New System.Drawing.Point(0, 90)
+        Me.DBGStampa.Location = New System.Drawing.Point(0, 110)
         Me.DBGStampa.Name = "DBGStampa"
         Me.DBGStampa.ReadOnly = True
-        Me.DBGStampa.Size = New System.Drawing.Size(800, 350)
+        Me.DBGStampa.Size = New System.Drawing.Size(800, 330)
         Me.DBGStampa.TabIndex = 0
         '
         'PrintPreviewDialog1
         '
-        Me.PrintPreviewDialog1.ClientSize = New System.Drawing.Size(800, 600)
+        Me.PrintPreviewDialog1.ClientSize = New System.Drawing.Size(1000, 750)
         Me.PrintPreviewDialog1.Document = Me.PrintDocument1
         Me.PrintPreviewDialog1.Name = "PrintPreviewDialog1"
+        Me.PrintPreviewDialog1.Text = "Anteprima di stampa"
         '
         'frmStampa
         '

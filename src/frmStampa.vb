@@ -40,7 +40,8 @@ Public Class frmStampa
         End Try
         lblIntestazione.Text = Intestazione
         DBGStampa.DataSource = Tabella
-        PrintDocument1.DefaultPageSettings.Landscape = Tabella.Columns.Count > 6
+        DBGStampa.AutoResizeColumns()
+        PrintDocument1.DefaultPageSettings.Margins = New System.Drawing.Printing.Margins(40, 40, 40, 40)
     End Sub
 
     Private Function leggi(ByVal cmd As SqlClient.SqlCommand) As DataTable
@@ -110,6 +111,10 @@ Public Class frmStampa
                 caricaBolla()
         End Select
         If Tipo.StartsWith("G") And Codice = "V" Then Intestazione &= " (escluse giacenze nulle)"
+        ' The lot prefixes go, so that the names tell apart in print; "IN " marks the incoming lots.
+        For Each c As DataColumn In Tabella.Columns
+            c.ColumnName = c.ColumnName.Replace("LottoOUT_", "").Replace("LottoIN_", If(Tipo = "PG", "IN ", ""))
+        Next
     End Sub
 
     ''' <summary>
@@ -175,11 +180,11 @@ Public Class frmStampa
     ''' columns across the margins.
     ''' </summary>
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
-        Dim carattere As New Font("Arial", 8)
-        Dim grassetto As New Font("Arial", 8, FontStyle.Bold)
+        Dim carattere As New Font("Arial", 7)
+        Dim grassetto As New Font("Arial", 7, FontStyle.Bold)
         Dim altezza As Single = carattere.GetHeight(e.Graphics) + 2
         Dim larghezza As Single = e.MarginBounds.Width / Tabella.Columns.Count
-        Dim formato As New StringFormat(StringFormatFlags.NoWrap) With {.Trimming = StringTrimming.EllipsisCharacter}
+        Dim formato As New StringFormat With {.Trimming = StringTrimming.EllipsisCharacter}
         Dim y As Single = e.MarginBounds.Top
 
         If riga = 0 Then
@@ -188,15 +193,16 @@ Public Class frmStampa
             y += e.Graphics.MeasureString(Intestazione, titolo).Height + altezza
         End If
         For c As Integer = 0 To Tabella.Columns.Count - 1
-            e.Graphics.DrawString(Tabella.Columns(c).ColumnName, grassetto, Brushes.Black, New RectangleF(e.MarginBounds.Left + c * larghezza, y, larghezza, altezza), formato)
+            e.Graphics.DrawString(Tabella.Columns(c).ColumnName, grassetto, Brushes.Black, New RectangleF(e.MarginBounds.Left + c * larghezza, y, larghezza - 4, altezza), formato)
         Next
         y += altezza
         e.Graphics.DrawLine(Pens.Black, e.MarginBounds.Left, y, e.MarginBounds.Right, y)
+        y += 2
         Do While riga < Tabella.Rows.Count AndAlso y + altezza <= e.MarginBounds.Bottom
             For c As Integer = 0 To Tabella.Columns.Count - 1
                 Dim v As Object = Tabella.Rows(riga)(c)
                 Dim testo As String = If(TypeOf v Is Date, Format(v, "dd/MM/yyyy"), v.ToString)
-                e.Graphics.DrawString(testo, carattere, Brushes.Black, New RectangleF(e.MarginBounds.Left + c * larghezza, y, larghezza, altezza), formato)
+                e.Graphics.DrawString(testo, carattere, Brushes.Black, New RectangleF(e.MarginBounds.Left + c * larghezza, y, larghezza - 4, altezza), formato)
             Next
             y += altezza
             e.Graphics.DrawLine(Pens.LightGray, e.MarginBounds.Left, y, e.MarginBounds.Right, y)

@@ -117,7 +117,7 @@ Public Class TestStampe
     <Test>
     Public Sub SchedaProdotto()
         Dim f = stampa("880101", "SC")
-        Assert.That(colonna(f, "LottoIN_CodiceLotto"), Iz.EquivalentTo({"880001", "880002"}))
+        Assert.That(colonna(f, "CodiceLotto"), Iz.EquivalentTo({"880001", "880002"}))
         Assert.That(f.Intestazione, Does.Contain("ST11 Filetto stampa - Filetto di orata (Sparus aurata)"))
         Assert.That(f.Intestazione, Does.Contain("Prodotto il 02/03/2001, scadenza 02/04/2001"))
     End Sub
@@ -175,7 +175,7 @@ Public Class TestStampe
     <Test>
     Public Sub ProduzioneGenerale()
         Dim f = stampa(Nothing, "PG", #3/1/2001#, #3/5/2001#)
-        Assert.That(colonna(f, "LottoIN_CodiceLotto", "LottoOUT_CodiceLotto"), Iz.EqualTo({"880001", "880002"}))
+        Assert.That(colonna(f, "IN CodiceLotto", "CodiceLotto"), Iz.EqualTo({"880001", "880002"}))
         Assert.That(f.Intestazione, Iz.EqualTo("Produzione dal 01/03/2001 al 05/03/2001"))
     End Sub
 
@@ -197,7 +197,7 @@ Public Class TestStampe
     Public Sub LeDateDelPeriodoComprendonoIGiorniInteri()
         Assert.That(colonna(stampa(Nothing, "MD", #3/1/2001#, #3/1/2001#), "Codice", "CodiceLottoIN"), Iz.EqualTo({"880001"}))
         Assert.That(colonna(stampa(Nothing, "MD", #3/5/2001#, #3/6/2001#), "Codice", "CodiceLottoIN"), Iz.EqualTo({"880002", "880004"}))
-        Assert.That(colonna(stampa(Nothing, "PG", #3/6/2001#, #3/6/2001#), "LottoOUT_CodiceLotto"), Iz.EqualTo({"880102"}))
+        Assert.That(colonna(stampa(Nothing, "PG", #3/6/2001#, #3/6/2001#), "CodiceLotto"), Iz.EqualTo({"880102"}))
         Assert.That(colonna(stampa(Nothing, "PC", #3/2/2001#, #3/2/2001#), "CodiceLotto"), Iz.EqualTo({"880101"}))
     End Sub
 
