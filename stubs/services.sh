@@ -9,7 +9,7 @@ STANDIN_DB=${STANDIN_DB:-standin}
 PG="Host=/var/run/postgresql;Username=root;Database=$STANDIN_DB"
 mkdir -p "$ROOT/.run"
 pg_ctlcluster 15 main start 2>/dev/null || true
-pgrep -x cupsd > /dev/null || /usr/sbin/cupsd
+lpstat -r 2>/dev/null | grep -q "is running" || /usr/sbin/cupsd
 lpstat -p Stampante > /dev/null 2>&1 || { lpadmin -p Stampante -E -v file:///dev/null && lpadmin -d Stampante; }
 su postgres -c "psql -tAc \"SELECT 1 FROM pg_roles WHERE rolname = 'root'\"" | grep -q 1 || su postgres -c "createuser -s root"
 psql -h /var/run/postgresql -d postgres -tAc "SELECT 1 FROM pg_database WHERE datname = '$STANDIN_DB'" | grep -q 1 || createdb -h /var/run/postgresql "$STANDIN_DB"
