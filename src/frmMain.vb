@@ -79,6 +79,13 @@ Public Class frmMain
         Generale.creaCommand()
     End Sub
 
+    Private Sub ToolStripButton11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton11.Click
+        'GESTIONE LOTTI (PRODUZIONE)
+        If frmLottiOUT.MdiParent Is Nothing Then frmLottiOUT.MdiParent = Me
+        frmLottiOUT.Show()
+        frmLottiOUT.Activate()
+    End Sub
+
     Private Sub EsciToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EsciToolStripMenuItem1.Click
         Me.Close()
     End Sub
