@@ -73,8 +73,8 @@ Public Class frmLottiIN
             End If
         End If
 
-        ' These names must match the SELECT aliases. The column collection looks names up without
-        ' regard to case, which is why "Codicelotto" and "ZonaFao" resolve.
+        ' These names must match the SELECT aliases, case included: Mono's column collection looks
+        ' names up with regard to case.
         DBGLottiIN.Columns("CodiceArticolo").Visible = False
         DBGLottiIN.Columns("DataScadenza").Visible = True
 
@@ -94,12 +94,12 @@ Public Class frmLottiIN
         DBGLottiIN.Columns("DataCongelamento").Visible = False
         DBGLottiIN.Columns("Congelatore").Visible = False
 
-        DBGLottiIN.Columns("Codicelotto").Width = 100
+        DBGLottiIN.Columns("CodiceLotto").Width = 100
         DBGLottiIN.Columns("DataArrivo").Width = 90
         DBGLottiIN.Columns("Articolo").Width = 270
         DBGLottiIN.Columns("Taglia").Width = 70
         DBGLottiIN.Columns("PaeseDiOrigine").Width = 80
-        DBGLottiIN.Columns("ZonaFao").Width = 280
+        DBGLottiIN.Columns("ZonaFAO").Width = 280
         DBGLottiIN.Columns("Quantita").Width = 85
         DBGLottiIN.Columns("QuantitaResidua").Width = 85
         DBGLottiIN.Columns("Note").Width = 280
