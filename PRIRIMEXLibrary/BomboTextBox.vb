@@ -1,6 +1,7 @@
 ''' <summary>
-''' A TextBox that, when PRIRIMEX_Valuta is set, shows its number with PRIRIMEX_Decimali decimals
-''' (and the thousands separator when PRIRIMEX_SeparatoreMigliaia) once the user leaves it.
+''' A TextBox that, when PRIRIMEX_Valuta is set, shows its number rounded to at most PRIRIMEX_Decimali
+''' decimals (and the thousands separator when PRIRIMEX_SeparatoreMigliaia) once the user leaves it;
+''' a whole number stays whole, as integer fields (Colli) need.
 ''' </summary>
 Public Class BomboTextBox
     Inherits TextBox
@@ -13,7 +14,7 @@ Public Class BomboTextBox
     Protected Overrides Sub OnValidated(ByVal e As EventArgs)
         Dim numero As Decimal
         If PRIRIMEX_Valuta AndAlso Decimal.TryParse(Text, numero) Then
-            Text = numero.ToString(If(PRIRIMEX_SeparatoreMigliaia, "N", "F") & PRIRIMEX_Decimali)
+            Text = numero.ToString(If(PRIRIMEX_SeparatoreMigliaia, "#,##0.", "0.") & New String("#"c, PRIRIMEX_Decimali))
         End If
         MyBase.OnValidated(e)
     End Sub

@@ -29,6 +29,7 @@ Partial Class frmModificaDesVar
         '
         'DBGValori
         '
+        Me.DBGValori.AllowUserToAddRows = False
         Me.DBGValori.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
         Me.DBGValori.Dock = System.Windows.Forms.DockStyle.Fill
         Me.DBGValori.Location = New System.Drawing.Point(0, 0)

@@ -15,6 +15,9 @@ Public Class frmModificaDesVar
         Dim costruttore As New SqlCommandBuilder(adattatore)
         adattatore.Fill(tabella)
         If tabella.Columns.Contains("Chiave") Then tabella.Columns("Chiave").DefaultValue = Box.PRIRIMEX_Chiave
+        ' Mono's grid mishandles its own new row (an empty extra row, then exceptions), so the grid
+        ' adds none: the new value goes in this empty row, dropped on saving if left empty.
+        tabella.Rows.Add(tabella.NewRow())
         DBGValori.DataSource = tabella
         If tabella.Columns.Contains(Box.PRIRIMEX_MascheraModifica) Then DBGValori.Columns(Box.PRIRIMEX_MascheraModifica).ReadOnly = True
         Me.ShowDialog()
@@ -23,6 +26,10 @@ Public Class frmModificaDesVar
     Private Sub btnConferma_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConferma.Click
         Try
             DBGValori.EndEdit()
+            BindingContext(tabella).EndCurrentEdit()
+            For Each vuota As DataRow In tabella.Select("ISNULL(Descrizione, '') = ''", "", DataViewRowState.Added)
+                vuota.Delete()
+            Next
             adattatore.Update(tabella)
             Me.Close()
         Catch ex As Exception

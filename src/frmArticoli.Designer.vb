@@ -68,6 +68,8 @@ Partial Class frmArticoli
         '
         'DBGArticoli
         '
+        ' Mono throws binding an AllCells-sized grid that shows the new row.
+        Me.DBGArticoli.AllowUserToAddRows = False
         Me.DBGArticoli.AllowUserToDeleteRows = False
         Me.DBGArticoli.AllowUserToOrderColumns = True
         Me.DBGArticoli.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
@@ -108,6 +110,8 @@ Partial Class frmArticoli
         '
         Me.TSDescrizione.Name = "TSDescrizione"
         Me.TSDescrizione.Size = New System.Drawing.Size(100, 26)
+        ' Mono sizes a ToolStripTextBox to its text: the minimum keeps the empty box visible.
+        Me.TSDescrizione.TextBox.MinimumSize = New System.Drawing.Size(100, 0)
         '
         'frmArticoli
         '

@@ -92,9 +92,13 @@ Partial Class frmFornitori
         '
         Me.TSDescrizione.Name = "TSDescrizione"
         Me.TSDescrizione.Size = New System.Drawing.Size(100, 26)
+        ' Mono sizes a ToolStripTextBox to its text: the minimum keeps the empty box visible.
+        Me.TSDescrizione.TextBox.MinimumSize = New System.Drawing.Size(100, 0)
         '
         'DBGFornitori
         '
+        ' Mono throws binding an AllCells-sized grid that shows the new row.
+        Me.DBGFornitori.AllowUserToAddRows = False
         Me.DBGFornitori.AllowUserToDeleteRows = False
         Me.DBGFornitori.AllowUserToOrderColumns = True
         Me.DBGFornitori.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
@@ -114,6 +118,8 @@ Partial Class frmFornitori
         Me.DBGFornitori.MultiSelect = False
         Me.DBGFornitori.Name = "DBGFornitori"
         Me.DBGFornitori.ReadOnly = True
+        ' Mono keeps rows at their default height whatever the cell font, which hides 12 pt text.
+        Me.DBGFornitori.RowTemplate.Height = 25
         Me.DBGFornitori.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.DBGFornitori.Size = New System.Drawing.Size(722, 328)
         Me.DBGFornitori.TabIndex = 9

@@ -165,6 +165,8 @@ Partial Class frmLottiIN
         Me.DBGLottiIN.MultiSelect = False
         Me.DBGLottiIN.Name = "DBGLottiIN"
         Me.DBGLottiIN.ReadOnly = True
+        ' Mono keeps rows at their default height whatever the cell font, which hides 12 pt text.
+        Me.DBGLottiIN.RowTemplate.Height = 25
         Me.DBGLottiIN.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.DBGLottiIN.Size = New System.Drawing.Size(844, 435)
         Me.DBGLottiIN.TabIndex = 6
@@ -190,6 +192,8 @@ Partial Class frmLottiIN
         '
         Me.TSDescrizioneArticolo.Name = "TSDescrizioneArticolo"
         Me.TSDescrizioneArticolo.Size = New System.Drawing.Size(100, 25)
+        ' Mono sizes a ToolStripTextBox to its text: the minimum keeps the empty box visible.
+        Me.TSDescrizioneArticolo.TextBox.MinimumSize = New System.Drawing.Size(100, 0)
         '
         'Button1
         '

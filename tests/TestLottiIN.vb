@@ -1,4 +1,3 @@
-Imports System.Data.SqlClient
 Imports System.IO
 Imports System.Reflection
 
@@ -28,20 +27,6 @@ Public Class TestLottiIN
         Lista = GestioneProduzione.My.MyProject.Forms.frmLottiIN
     End Sub
 
-    Private Shared Function Valore(ByVal sql As String) As Object
-        Using cnn As New SqlConnection(PRIRIMEXLibrary.Connessione.Cnn(0).ConnectionString)
-            cnn.Open()
-            Return New SqlCommand(sql, cnn).ExecuteScalar()
-        End Using
-    End Function
-
-    Private Shared Sub Esegui(ByVal sql As String)
-        Using cnn As New SqlConnection(PRIRIMEXLibrary.Connessione.Cnn(0).ConnectionString)
-            cnn.Open()
-            Call New SqlCommand(sql, cnn).ExecuteNonQuery()
-        End Using
-    End Sub
-
     ''' <summary>A new lot of the article through the editor; returns its code.</summary>
     Private Function NuovoLotto(ByVal quantita As String, Optional ByVal altro As Action(Of frmAddLottoIN) = Nothing) As String
         Dim codice As String = ""
@@ -50,7 +35,7 @@ Public Class TestLottiIN
                                               f.BBArticolo.PRIRIMEX_SetValoreBomboBox("T-ORATA")
                                               f.BTQuantita.Text = quantita
                                               If altro IsNot Nothing Then altro(f)
-                                              f.btnConferma.PerformClick()
+                                              Premi(f, f.btnConferma)
                                           End Sub)
         Lista.btnNuovo.PerformClick()
         Return codice
@@ -76,6 +61,14 @@ Public Class TestLottiIN
         Return Nothing
     End Function
 
+    ''' <summary>
+    ''' Presses a dialog's button once the action queued for it has returned, so that what the press
+    ''' opens (a message, another dialog) is driven too.
+    ''' </summary>
+    Private Shared Sub Premi(ByVal f As Form, ByVal bottone As Control)
+        f.BeginInvoke(Sub() CType(bottone, Button).PerformClick())
+    End Sub
+
     Private Shared Sub Clicca(ByVal f As Form, ByVal gestore As String)
         Dim metodo As MethodInfo = f.GetType().GetMethod(gestore, BindingFlags.NonPublic Or BindingFlags.Instance)
         f.BeginInvoke(Sub() metodo.Invoke(f, {Nothing, Nothing}))
@@ -99,7 +92,7 @@ Public Class TestLottiIN
         Dialoghi.Quando(Of frmAddLottoIN)(Sub(f)
                                               copia = f.BTCodiceLotto.Text
                                               Assert.That(f.BTNote.Text, Iz.EqualTo("da copiare"))
-                                              f.btnConferma.PerformClick()
+                                              Premi(f, f.btnConferma)
                                           End Sub)
         Lista.btnNuovoDa.PerformClick()
         Assert.That(copia, Iz.Not.EqualTo(origine))
@@ -114,12 +107,12 @@ Public Class TestLottiIN
         File.Delete(ETICHETTA)
         Dialoghi.Quando(Of frmAddLottoIN)(Sub(f)
                                               f.BTQuantita.Text = "80"
-                                              f.btnConferma.PerformClick()
+                                              Premi(f, f.btnConferma)
                                           End Sub)
         Dialoghi.Rispondi(DialogResult.Yes)
         Dialoghi.Quando(Of frmQuantitaColli)(Sub(f)
                                                  f.BTColli.Text = "2"
-                                                 f.btnConferma.PerformClick()
+                                                 Premi(f, f.btnConferma)
                                              End Sub)
         Lista.btnModifica.PerformClick()
         Assert.That(CDec(Valore("SELECT Quantita FROM Movimento WHERE CodiceLottoIN = '" & codice & "' AND Stato = 'I'")), Iz.EqualTo(80D))
@@ -135,7 +128,7 @@ Public Class TestLottiIN
         Dialoghi.Quando(Of frmAddLottoIN)(Sub(f)
                                               f.BTQuantita.Text = "50"
                                               f.BTNote.Text = "solo note"
-                                              f.btnConferma.PerformClick()
+                                              Premi(f, f.btnConferma)
                                           End Sub)
         Dialoghi.Rispondi(DialogResult.OK)
         Dialoghi.Rispondi(DialogResult.No)
@@ -162,11 +155,11 @@ Public Class TestLottiIN
         Dim nuovo As String = ""
         Dialoghi.Quando(Of frmQuantita)(Sub(f)
                                             f.BTQuantita.Text = "30"
-                                            f.btnConferma.PerformClick()
+                                            Premi(f, f.btnConferma)
                                         End Sub)
         Dialoghi.Quando(Of frmAddLottoIN)(Sub(f)
                                               nuovo = f.BTCodiceLotto.Text
-                                              f.btnConferma.PerformClick()
+                                              Premi(f, f.btnConferma)
                                           End Sub)
         Lista.btnNuovaLavorazione.PerformClick()
         Assert.That(Residuo(nuovo), Iz.EqualTo(30D))
@@ -178,11 +171,11 @@ Public Class TestLottiIN
         If primaVolta Then Dialoghi.Rispondi(DialogResult.Yes)
         Dialoghi.Quando(Of frmQuantita)(Sub(f)
                                             f.BTQuantita.Text = quantita
-                                            f.btnConferma.PerformClick()
+                                            Premi(f, f.btnConferma)
                                         End Sub)
         If primaVolta Then Dialoghi.Quando(Of frmPrezzo)(Sub(f)
                                                              f.BTPrezzo.Text = "5"
-                                                             f.btnConferma.PerformClick()
+                                                             Premi(f, f.btnConferma)
                                                          End Sub)
         Lista.Button1.PerformClick()
     End Sub
@@ -220,7 +213,7 @@ Public Class TestLottiIN
         File.Delete(ETICHETTA)
         Dialoghi.Quando(Of frmQuantitaColli)(Sub(f)
                                                  f.BTColli.Text = "3"
-                                                 f.btnConferma.PerformClick()
+                                                 Premi(f, f.btnConferma)
                                              End Sub)
         Lista.btnEtichetta.PerformClick()
         Dim testo As String = Spool()
@@ -270,10 +263,8 @@ Public Class TestLottiIN
         Dialoghi.Quando(Of frmAddLottoIN)(Sub(f) Clicca(f, "LinkLabel1_LinkClicked"))
         Dialoghi.Quando(Of PRIRIMEXLibrary.frmModificaDesVar)(Sub(d)
                                                                   Dim t As DataTable = CType(d.Controls.Find("DBGValori", True)(0), DataGridView).DataSource
-                                                                  Dim r As DataRow = t.NewRow()
-                                                                  r("Descrizione") = "Sfilettato test"
-                                                                  t.Rows.Add(r)
-                                                                  CType(d.Controls.Find("btnConferma", True)(0), Button).PerformClick()
+                                                                  t.Rows(t.Rows.Count - 1)("Descrizione") = "Sfilettato test"
+                                                                  Premi(d, d.Controls.Find("btnConferma", True)(0))
                                                               End Sub)
         Dialoghi.Quando(Of frmAddLottoIN)(Sub(f)
                                               For Each voce As Object In f.BBFinitura.Items
@@ -293,12 +284,12 @@ Public Class TestLottiIN
     <Test>
     Public Sub SceltaArticoloDallElenco()
         Dim codice As String = ""
-        Dialoghi.Quando(Of frmAddLottoIN)(Sub(f) f.BeginInvoke(Sub() f.btnCerca.PerformClick()))
+        Dialoghi.Quando(Of frmAddLottoIN)(Sub(f) Premi(f, f.btnCerca))
         Dialoghi.Quando(Of frmArticoli)(Sub(a)
                                             For Each riga As DataGridViewRow In a.DBGArticoli.Rows
                                                 If riga.Cells("Codice").Value = "T-SPIGOLA" Then a.DBGArticoli.CurrentCell = riga.Cells("Codice")
                                             Next
-                                            a.btnConferma.PerformClick()
+                                            Premi(a, a.btnConferma)
                                         End Sub)
         Dialoghi.Quando(Of frmAddLottoIN)(Sub(f)
                                               codice = f.BTCodiceArticolo.Text & "|" & f.BBArticolo.Text
@@ -311,12 +302,12 @@ Public Class TestLottiIN
     <Test>
     Public Sub SceltaFornitoreDallElenco()
         Dim codice As String = ""
-        Dialoghi.Quando(Of frmAddLottoIN)(Sub(f) f.BeginInvoke(Sub() f.Button1.PerformClick()))
+        Dialoghi.Quando(Of frmAddLottoIN)(Sub(f) Premi(f, f.Button1))
         Dialoghi.Quando(Of frmFornitori)(Sub(a)
                                              For Each riga As DataGridViewRow In a.DBGFornitori.Rows
                                                  If riga.Cells("Codice").Value = "T-F1" Then a.DBGFornitori.CurrentCell = riga.Cells("Codice")
                                              Next
-                                             a.btnConferma.PerformClick()
+                                             Premi(a, a.btnConferma)
                                          End Sub)
         Dialoghi.Quando(Of frmAddLottoIN)(Sub(f)
                                               codice = f.BTCodiceFornitore.Text & "|" & f.BBFornitore.Text
@@ -335,7 +326,7 @@ Public Class TestLottiIN
         Seleziona(codice)
         Dialoghi.Quando(Of frmAddLottoIN)(Sub(f)
                                               f.BTQuantita.Text = "120"
-                                              f.btnConferma.PerformClick()
+                                              Premi(f, f.btnConferma)
                                           End Sub)
         Dialoghi.Rispondi(DialogResult.No)
         Lista.btnModifica.PerformClick()
