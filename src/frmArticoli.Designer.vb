@@ -68,7 +68,6 @@ Partial Class frmArticoli
         '
         'DBGArticoli
         '
-        ' Mono throws binding an AllCells-sized grid that shows the new row.
         Me.DBGArticoli.AllowUserToAddRows = False
         Me.DBGArticoli.AllowUserToDeleteRows = False
         Me.DBGArticoli.AllowUserToOrderColumns = True

@@ -35,7 +35,7 @@ Public Class TestLottiIN
                                               f.BBArticolo.PRIRIMEX_SetValoreBomboBox("T-ORATA")
                                               f.BTQuantita.Text = quantita
                                               If altro IsNot Nothing Then altro(f)
-                                              Premi(f, f.btnConferma)
+                                              f.btnConferma.PerformClick()
                                           End Sub)
         Lista.btnNuovo.PerformClick()
         Return codice
@@ -61,17 +61,8 @@ Public Class TestLottiIN
         Return Nothing
     End Function
 
-    ''' <summary>
-    ''' Presses a dialog's button once the action queued for it has returned, so that what the press
-    ''' opens (a message, another dialog) is driven too.
-    ''' </summary>
-    Private Shared Sub Premi(ByVal f As Form, ByVal bottone As Control)
-        f.BeginInvoke(Sub() CType(bottone, Button).PerformClick())
-    End Sub
-
     Private Shared Sub Clicca(ByVal f As Form, ByVal gestore As String)
-        Dim metodo As MethodInfo = f.GetType().GetMethod(gestore, BindingFlags.NonPublic Or BindingFlags.Instance)
-        f.BeginInvoke(Sub() metodo.Invoke(f, {Nothing, Nothing}))
+        f.GetType().GetMethod(gestore, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {Nothing, Nothing})
     End Sub
 
     <Test>
@@ -92,7 +83,7 @@ Public Class TestLottiIN
         Dialoghi.Quando(Of frmAddLottoIN)(Sub(f)
                                               copia = f.BTCodiceLotto.Text
                                               Assert.That(f.BTNote.Text, Iz.EqualTo("da copiare"))
-                                              Premi(f, f.btnConferma)
+                                              f.btnConferma.PerformClick()
                                           End Sub)
         Lista.btnNuovoDa.PerformClick()
         Assert.That(copia, Iz.Not.EqualTo(origine))
@@ -107,12 +98,12 @@ Public Class TestLottiIN
         File.Delete(ETICHETTA)
         Dialoghi.Quando(Of frmAddLottoIN)(Sub(f)
                                               f.BTQuantita.Text = "80"
-                                              Premi(f, f.btnConferma)
+                                              f.btnConferma.PerformClick()
                                           End Sub)
         Dialoghi.Rispondi(DialogResult.Yes)
         Dialoghi.Quando(Of frmQuantitaColli)(Sub(f)
                                                  f.BTColli.Text = "2"
-                                                 Premi(f, f.btnConferma)
+                                                 f.btnConferma.PerformClick()
                                              End Sub)
         Lista.btnModifica.PerformClick()
         Assert.That(CDec(Valore("SELECT Quantita FROM Movimento WHERE CodiceLottoIN = '" & codice & "' AND Stato = 'I'")), Iz.EqualTo(80D))
@@ -128,7 +119,7 @@ Public Class TestLottiIN
         Dialoghi.Quando(Of frmAddLottoIN)(Sub(f)
                                               f.BTQuantita.Text = "50"
                                               f.BTNote.Text = "solo note"
-                                              Premi(f, f.btnConferma)
+                                              f.btnConferma.PerformClick()
                                           End Sub)
         Dialoghi.Rispondi(DialogResult.OK)
         Dialoghi.Rispondi(DialogResult.No)
@@ -155,11 +146,11 @@ Public Class TestLottiIN
         Dim nuovo As String = ""
         Dialoghi.Quando(Of frmQuantita)(Sub(f)
                                             f.BTQuantita.Text = "30"
-                                            Premi(f, f.btnConferma)
+                                            f.btnConferma.PerformClick()
                                         End Sub)
         Dialoghi.Quando(Of frmAddLottoIN)(Sub(f)
                                               nuovo = f.BTCodiceLotto.Text
-                                              Premi(f, f.btnConferma)
+                                              f.btnConferma.PerformClick()
                                           End Sub)
         Lista.btnNuovaLavorazione.PerformClick()
         Assert.That(Residuo(nuovo), Iz.EqualTo(30D))
@@ -171,11 +162,11 @@ Public Class TestLottiIN
         If primaVolta Then Dialoghi.Rispondi(DialogResult.Yes)
         Dialoghi.Quando(Of frmQuantita)(Sub(f)
                                             f.BTQuantita.Text = quantita
-                                            Premi(f, f.btnConferma)
+                                            f.btnConferma.PerformClick()
                                         End Sub)
         If primaVolta Then Dialoghi.Quando(Of frmPrezzo)(Sub(f)
                                                              f.BTPrezzo.Text = "5"
-                                                             Premi(f, f.btnConferma)
+                                                             f.btnConferma.PerformClick()
                                                          End Sub)
         Lista.Button1.PerformClick()
     End Sub
@@ -213,7 +204,7 @@ Public Class TestLottiIN
         File.Delete(ETICHETTA)
         Dialoghi.Quando(Of frmQuantitaColli)(Sub(f)
                                                  f.BTColli.Text = "3"
-                                                 Premi(f, f.btnConferma)
+                                                 f.btnConferma.PerformClick()
                                              End Sub)
         Lista.btnEtichetta.PerformClick()
         Dim testo As String = Spool()
@@ -264,7 +255,7 @@ Public Class TestLottiIN
         Dialoghi.Quando(Of PRIRIMEXLibrary.frmModificaDesVar)(Sub(d)
                                                                   Dim t As DataTable = CType(d.Controls.Find("DBGValori", True)(0), DataGridView).DataSource
                                                                   t.Rows(t.Rows.Count - 1)("Descrizione") = "Sfilettato test"
-                                                                  Premi(d, d.Controls.Find("btnConferma", True)(0))
+                                                                  CType(d.Controls.Find("btnConferma", True)(0), Button).PerformClick()
                                                               End Sub)
         Dialoghi.Quando(Of frmAddLottoIN)(Sub(f)
                                               For Each voce As Object In f.BBFinitura.Items
@@ -284,12 +275,12 @@ Public Class TestLottiIN
     <Test>
     Public Sub SceltaArticoloDallElenco()
         Dim codice As String = ""
-        Dialoghi.Quando(Of frmAddLottoIN)(Sub(f) Premi(f, f.btnCerca))
+        Dialoghi.Quando(Of frmAddLottoIN)(Sub(f) f.btnCerca.PerformClick())
         Dialoghi.Quando(Of frmArticoli)(Sub(a)
                                             For Each riga As DataGridViewRow In a.DBGArticoli.Rows
                                                 If riga.Cells("Codice").Value = "T-SPIGOLA" Then a.DBGArticoli.CurrentCell = riga.Cells("Codice")
                                             Next
-                                            Premi(a, a.btnConferma)
+                                            a.btnConferma.PerformClick()
                                         End Sub)
         Dialoghi.Quando(Of frmAddLottoIN)(Sub(f)
                                               codice = f.BTCodiceArticolo.Text & "|" & f.BBArticolo.Text
@@ -302,12 +293,12 @@ Public Class TestLottiIN
     <Test>
     Public Sub SceltaFornitoreDallElenco()
         Dim codice As String = ""
-        Dialoghi.Quando(Of frmAddLottoIN)(Sub(f) Premi(f, f.Button1))
+        Dialoghi.Quando(Of frmAddLottoIN)(Sub(f) f.Button1.PerformClick())
         Dialoghi.Quando(Of frmFornitori)(Sub(a)
                                              For Each riga As DataGridViewRow In a.DBGFornitori.Rows
                                                  If riga.Cells("Codice").Value = "T-F1" Then a.DBGFornitori.CurrentCell = riga.Cells("Codice")
                                              Next
-                                             Premi(a, a.btnConferma)
+                                             a.btnConferma.PerformClick()
                                          End Sub)
         Dialoghi.Quando(Of frmAddLottoIN)(Sub(f)
                                               codice = f.BTCodiceFornitore.Text & "|" & f.BBFornitore.Text
@@ -326,7 +317,7 @@ Public Class TestLottiIN
         Seleziona(codice)
         Dialoghi.Quando(Of frmAddLottoIN)(Sub(f)
                                               f.BTQuantita.Text = "120"
-                                              Premi(f, f.btnConferma)
+                                              f.btnConferma.PerformClick()
                                           End Sub)
         Dialoghi.Rispondi(DialogResult.No)
         Lista.btnModifica.PerformClick()
