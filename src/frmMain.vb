@@ -89,17 +89,6 @@ Public Class frmMain
         frmLottiIN.Activate()
     End Sub
 
-    ''' <summary>
-    ''' The two lot filters toggle; the lot lists read them when they reload.
-    ''' </summary>
-    Private Sub QuantitaResidueNulleToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles QuantitaResidueNulleToolStripMenuItem.Click
-        QuantitaResidueNulleToolStripMenuItem.Checked = Not QuantitaResidueNulleToolStripMenuItem.Checked
-    End Sub
-
-    Private Sub StatoChiusoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StatoChiusoToolStripMenuItem.Click
-        StatoChiusoToolStripMenuItem.Checked = Not StatoChiusoToolStripMenuItem.Checked
-    End Sub
-
     '------------------------------- Strumenti -------------------------------
 
     Private Sub SToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SToolStripMenuItem.Click

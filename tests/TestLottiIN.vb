@@ -35,7 +35,7 @@ Public Class TestLottiIN
                                               f.BBArticolo.PRIRIMEX_SetValoreBomboBox("T-ORATA")
                                               f.BTQuantita.Text = quantita
                                               If altro IsNot Nothing Then altro(f)
-                                              f.btnConferma.PerformClick()
+                                              Premi(f, f.btnConferma)
                                           End Sub)
         Lista.btnNuovo.PerformClick()
         Return codice
@@ -61,8 +61,23 @@ Public Class TestLottiIN
         Return Nothing
     End Function
 
-    Private Shared Sub Clicca(ByVal f As Form, ByVal gestore As String)
-        f.GetType().GetMethod(gestore, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {Nothing, Nothing})
+    ''' <summary>
+    ''' Presses a dialog's button once the action queued for it has returned: under Mono the timer of
+    ''' Dialoghi does not tick again inside its own tick, so what the press opens would wait forever.
+    ''' </summary>
+    Private Shared Sub Premi(ByVal f As Form, ByVal bottone As Control)
+        f.BeginInvoke(Sub() CType(bottone, Button).PerformClick())
+    End Sub
+
+    ''' <summary>
+    ''' Runs a job on the dialog once the action has returned, so the dialogs the job opens are driven
+    ''' too, then closes the dialog.
+    ''' </summary>
+    Private Shared Sub Dopo(Of T As Form)(ByVal lavoro As Action(Of T))
+        Dialoghi.Quando(Of T)(Sub(f) f.BeginInvoke(Sub()
+                                                        lavoro(f)
+                                                        f.Close()
+                                                    End Sub))
     End Sub
 
     <Test>
@@ -83,7 +98,7 @@ Public Class TestLottiIN
         Dialoghi.Quando(Of frmAddLottoIN)(Sub(f)
                                               copia = f.BTCodiceLotto.Text
                                               Assert.That(f.BTNote.Text, Iz.EqualTo("da copiare"))
-                                              f.btnConferma.PerformClick()
+                                              Premi(f, f.btnConferma)
                                           End Sub)
         Lista.btnNuovoDa.PerformClick()
         Assert.That(copia, Iz.Not.EqualTo(origine))
@@ -98,12 +113,12 @@ Public Class TestLottiIN
         File.Delete(ETICHETTA)
         Dialoghi.Quando(Of frmAddLottoIN)(Sub(f)
                                               f.BTQuantita.Text = "80"
-                                              f.btnConferma.PerformClick()
+                                              Premi(f, f.btnConferma)
                                           End Sub)
         Dialoghi.Rispondi(DialogResult.Yes)
         Dialoghi.Quando(Of frmQuantitaColli)(Sub(f)
                                                  f.BTColli.Text = "2"
-                                                 f.btnConferma.PerformClick()
+                                                 Premi(f, f.btnConferma)
                                              End Sub)
         Lista.btnModifica.PerformClick()
         Assert.That(CDec(Valore("SELECT Quantita FROM Movimento WHERE CodiceLottoIN = '" & codice & "' AND Stato = 'I'")), Iz.EqualTo(80D))
@@ -119,7 +134,7 @@ Public Class TestLottiIN
         Dialoghi.Quando(Of frmAddLottoIN)(Sub(f)
                                               f.BTQuantita.Text = "50"
                                               f.BTNote.Text = "solo note"
-                                              f.btnConferma.PerformClick()
+                                              Premi(f, f.btnConferma)
                                           End Sub)
         Dialoghi.Rispondi(DialogResult.OK)
         Dialoghi.Rispondi(DialogResult.No)
@@ -146,11 +161,11 @@ Public Class TestLottiIN
         Dim nuovo As String = ""
         Dialoghi.Quando(Of frmQuantita)(Sub(f)
                                             f.BTQuantita.Text = "30"
-                                            f.btnConferma.PerformClick()
+                                            Premi(f, f.btnConferma)
                                         End Sub)
         Dialoghi.Quando(Of frmAddLottoIN)(Sub(f)
                                               nuovo = f.BTCodiceLotto.Text
-                                              f.btnConferma.PerformClick()
+                                              Premi(f, f.btnConferma)
                                           End Sub)
         Lista.btnNuovaLavorazione.PerformClick()
         Assert.That(Residuo(nuovo), Iz.EqualTo(30D))
@@ -162,11 +177,11 @@ Public Class TestLottiIN
         If primaVolta Then Dialoghi.Rispondi(DialogResult.Yes)
         Dialoghi.Quando(Of frmQuantita)(Sub(f)
                                             f.BTQuantita.Text = quantita
-                                            f.btnConferma.PerformClick()
+                                            Premi(f, f.btnConferma)
                                         End Sub)
         If primaVolta Then Dialoghi.Quando(Of frmPrezzo)(Sub(f)
                                                              f.BTPrezzo.Text = "5"
-                                                             f.btnConferma.PerformClick()
+                                                             Premi(f, f.btnConferma)
                                                          End Sub)
         Lista.Button1.PerformClick()
     End Sub
@@ -204,7 +219,7 @@ Public Class TestLottiIN
         File.Delete(ETICHETTA)
         Dialoghi.Quando(Of frmQuantitaColli)(Sub(f)
                                                  f.BTColli.Text = "3"
-                                                 f.btnConferma.PerformClick()
+                                                 Premi(f, f.btnConferma)
                                              End Sub)
         Lista.btnEtichetta.PerformClick()
         Dim testo As String = Spool()
@@ -251,18 +266,18 @@ Public Class TestLottiIN
         Dim principale As frmMain = Avvio.FinestraPrincipale()
         principale.mnuEditaCampi.PerformClick()
         Dim voci As New List(Of String)
-        Dialoghi.Quando(Of frmAddLottoIN)(Sub(f) Clicca(f, "LinkLabel1_LinkClicked"))
+        Dopo(Of frmAddLottoIN)(Sub(f)
+                                   Dim collegamento As MethodInfo = f.GetType().GetMethod("LinkLabel1_LinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance)
+                                   collegamento.Invoke(f, {Nothing, Nothing})
+                                   For Each voce As Object In f.BBFinitura.Items
+                                       voci.Add(voce.ToString)
+                                   Next
+                               End Sub)
         Dialoghi.Quando(Of PRIRIMEXLibrary.frmModificaDesVar)(Sub(d)
                                                                   Dim t As DataTable = CType(d.Controls.Find("DBGValori", True)(0), DataGridView).DataSource
                                                                   t.Rows(t.Rows.Count - 1)("Descrizione") = "Sfilettato test"
-                                                                  CType(d.Controls.Find("btnConferma", True)(0), Button).PerformClick()
+                                                                  Premi(d, d.Controls.Find("btnConferma", True)(0))
                                                               End Sub)
-        Dialoghi.Quando(Of frmAddLottoIN)(Sub(f)
-                                              For Each voce As Object In f.BBFinitura.Items
-                                                  voci.Add(voce.ToString)
-                                              Next
-                                              f.btnAnnulla.PerformClick()
-                                          End Sub)
         Try
             Lista.btnNuovo.PerformClick()
         Finally
@@ -275,17 +290,16 @@ Public Class TestLottiIN
     <Test>
     Public Sub SceltaArticoloDallElenco()
         Dim codice As String = ""
-        Dialoghi.Quando(Of frmAddLottoIN)(Sub(f) f.btnCerca.PerformClick())
+        Dopo(Of frmAddLottoIN)(Sub(f)
+                                   f.btnCerca.PerformClick()
+                                   codice = f.BTCodiceArticolo.Text & "|" & f.BBArticolo.Text
+                               End Sub)
         Dialoghi.Quando(Of frmArticoli)(Sub(a)
                                             For Each riga As DataGridViewRow In a.DBGArticoli.Rows
                                                 If riga.Cells("Codice").Value = "T-SPIGOLA" Then a.DBGArticoli.CurrentCell = riga.Cells("Codice")
                                             Next
-                                            a.btnConferma.PerformClick()
+                                            Premi(a, a.btnConferma)
                                         End Sub)
-        Dialoghi.Quando(Of frmAddLottoIN)(Sub(f)
-                                              codice = f.BTCodiceArticolo.Text & "|" & f.BBArticolo.Text
-                                              f.btnAnnulla.PerformClick()
-                                          End Sub)
         Lista.btnNuovo.PerformClick()
         Assert.That(codice, Iz.EqualTo("T-SPIGOLA|Spigola test"))
     End Sub
@@ -293,19 +307,39 @@ Public Class TestLottiIN
     <Test>
     Public Sub SceltaFornitoreDallElenco()
         Dim codice As String = ""
-        Dialoghi.Quando(Of frmAddLottoIN)(Sub(f) f.Button1.PerformClick())
+        Dopo(Of frmAddLottoIN)(Sub(f)
+                                   f.Button1.PerformClick()
+                                   codice = f.BTCodiceFornitore.Text & "|" & f.BBFornitore.Text
+                               End Sub)
         Dialoghi.Quando(Of frmFornitori)(Sub(a)
                                              For Each riga As DataGridViewRow In a.DBGFornitori.Rows
                                                  If riga.Cells("Codice").Value = "T-F1" Then a.DBGFornitori.CurrentCell = riga.Cells("Codice")
                                              Next
-                                             a.btnConferma.PerformClick()
+                                             Premi(a, a.btnConferma)
                                          End Sub)
-        Dialoghi.Quando(Of frmAddLottoIN)(Sub(f)
-                                              codice = f.BTCodiceFornitore.Text & "|" & f.BBFornitore.Text
-                                              f.btnAnnulla.PerformClick()
-                                          End Sub)
         Lista.btnNuovo.PerformClick()
         Assert.That(codice, Iz.EqualTo("T-F1|Pescheria test"))
+    End Sub
+
+    <Test>
+    Public Sub StampaDeiLottiScelti()
+        Dim primo As String = NuovoLotto("7")
+        Dim secondo As String = NuovoLotto("8")
+        Dim stampati As New List(Of String)
+        Dialoghi.Quando(Of frmScegliLottoINXStampa)(Sub(s)
+                                                        For Each riga As DataGridViewRow In s.DBGLottiIN.Rows
+                                                            riga.Selected = riga.Cells("CodiceLotto").Value = primo Or riga.Cells("CodiceLotto").Value = secondo
+                                                        Next
+                                                        Premi(s, s.btnConferma)
+                                                    End Sub)
+        Dialoghi.Quando(Of frmStampa)(Sub(s)
+                                          For Each riga As DataRow In s.Tabella.Rows
+                                              stampati.Add(riga("CodiceLotto"))
+                                          Next
+                                          s.Close()
+                                      End Sub)
+        Lista.btnStampaLottiIN.PerformClick()
+        Assert.That(stampati, Iz.EqualTo({primo, secondo}))
     End Sub
 
     ' ---- the rules ----
@@ -317,7 +351,7 @@ Public Class TestLottiIN
         Seleziona(codice)
         Dialoghi.Quando(Of frmAddLottoIN)(Sub(f)
                                               f.BTQuantita.Text = "120"
-                                              f.btnConferma.PerformClick()
+                                              Premi(f, f.btnConferma)
                                           End Sub)
         Dialoghi.Rispondi(DialogResult.No)
         Lista.btnModifica.PerformClick()
