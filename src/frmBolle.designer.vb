@@ -159,6 +159,7 @@ Partial Class frmBolle
         Me.DBGBolle.MultiSelect = False
         Me.DBGBolle.Name = "DBGBolle"
         Me.DBGBolle.ReadOnly = True
+        Me.DBGBolle.RowTemplate.Height = 28
         Me.DBGBolle.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.DBGBolle.Size = New System.Drawing.Size(433, 414)
         Me.DBGBolle.TabIndex = 10
@@ -185,6 +186,7 @@ Partial Class frmBolle
         Me.DBGArticoliBolla.MultiSelect = False
         Me.DBGArticoliBolla.Name = "DBGArticoliBolla"
         Me.DBGArticoliBolla.ReadOnly = True
+        Me.DBGArticoliBolla.RowTemplate.Height = 28
         Me.DBGArticoliBolla.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.DBGArticoliBolla.Size = New System.Drawing.Size(362, 414)
         Me.DBGArticoliBolla.TabIndex = 10

@@ -93,14 +93,17 @@ Public Class frmBolle
                 ListaCodiciLottoOUT.Clear()
 
                 ' Each note line adds its Confezioni and Colli back to the Pezzi and Colli of its
-                ' output lot. Its lot code is kept so the lot can be recalculated after the
-                ' commit.
+                ' output lot, then goes itself. Its lot code is kept so the lot can be
+                ' recalculated after the commit.
                 While (dtr.Read)
                     cmdModifica_Pezzi_Colli_LottoOUT.Transaction = TransactionReadCommitted_1
                     cmdModifica_Pezzi_Colli_LottoOUT.Parameters.Item("@Pezzi").Value = dtr.Item("Confezioni")
                     cmdModifica_Pezzi_Colli_LottoOUT.Parameters.Item("@Colli").Value = dtr.Item("Colli")
                     cmdModifica_Pezzi_Colli_LottoOUT.Parameters.Item("@CodiceLotto").Value = dtr.Item("CodiceLottoOUT")
                     cmdModifica_Pezzi_Colli_LottoOUT.ExecuteNonQuery()
+                    cmdCancellaMovimentoBolla.Transaction = TransactionReadCommitted_1
+                    cmdCancellaMovimentoBolla.Parameters.Item("@Codice").Value = dtr.Item("Codice")
+                    cmdCancellaMovimentoBolla.ExecuteNonQuery()
                     ListaCodiciLottoOUT.Add(dtr.Item("CodiceLottoOUT"))
                 End While
                 dtr.Close()

@@ -69,6 +69,7 @@ Partial Class frmClienti
         '
         'DBGClienti
         '
+        Me.DBGClienti.AllowUserToAddRows = False
         Me.DBGClienti.AllowUserToDeleteRows = False
         Me.DBGClienti.AllowUserToOrderColumns = True
         Me.DBGClienti.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
@@ -88,6 +89,7 @@ Partial Class frmClienti
         Me.DBGClienti.MultiSelect = False
         Me.DBGClienti.Name = "DBGClienti"
         Me.DBGClienti.ReadOnly = True
+        Me.DBGClienti.RowTemplate.Height = 28
         Me.DBGClienti.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.DBGClienti.Size = New System.Drawing.Size(797, 356)
         Me.DBGClienti.TabIndex = 10

@@ -95,6 +95,7 @@ Partial Class frmFornitori
         '
         'DBGFornitori
         '
+        Me.DBGFornitori.AllowUserToAddRows = False
         Me.DBGFornitori.AllowUserToDeleteRows = False
         Me.DBGFornitori.AllowUserToOrderColumns = True
         Me.DBGFornitori.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
@@ -114,6 +115,7 @@ Partial Class frmFornitori
         Me.DBGFornitori.MultiSelect = False
         Me.DBGFornitori.Name = "DBGFornitori"
         Me.DBGFornitori.ReadOnly = True
+        Me.DBGFornitori.RowTemplate.Height = 28
         Me.DBGFornitori.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.DBGFornitori.Size = New System.Drawing.Size(722, 328)
         Me.DBGFornitori.TabIndex = 9
