@@ -471,4 +471,159 @@ Public Class frmMain
         frmStampa.avvia(Nothing, Tipo, CDate(DataDa), CDate(DataA), "Default", Nothing)
     End Sub
 
+    '------------------------------------ Bolle ------------------------------------
+
+    Private Sub ToolStripButton12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton12.Click
+        frmBolle.MdiParent = Me
+        frmBolle.Show()
+    End Sub
+
+    Private Sub frmMain_LoadBolle(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        AnnoCorrenteToolStripMenuItem.Checked = My.Settings.FiltroBolle
+    End Sub
+
+    ''' <summary>
+    ''' Shows only the notes of the current year, or all of them again; an open list follows.
+    ''' </summary>
+    Private Sub AnnoCorrenteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AnnoCorrenteToolStripMenuItem.Click
+        My.Settings.FiltroBolle = Not My.Settings.FiltroBolle
+        AnnoCorrenteToolStripMenuItem.Checked = My.Settings.FiltroBolle
+        For Each figlia As Form In Me.MdiChildren
+            If TypeOf figlia Is frmBolle Then CType(figlia, frmBolle).aggiornaDBG()
+        Next
+    End Sub
+
+    Private Function leggiPerConferma(ByVal cmd As SqlClient.SqlCommand) As DataTable
+        Dim dt As New DataTable
+        Dim dta As New SqlClient.SqlDataAdapter(cmd)
+        dta.Fill(dt)
+        Return dt
+    End Function
+
+    ''' <summary>
+    ''' Writes the carrier's confirmation of each chosen note that has lines: a PrenConfT row for the
+    ''' note and its destination, a PrenConfD row for each article, tied to the order in production
+    ''' shipped today for that site and article; then those order lines take the packages shipped
+    ''' and become 'PRODOTTO'. All in one transaction.
+    ''' </summary>
+    Public Sub GeneraConferma(ByVal ListaBolle As List(Of Integer))
+        Dim Comandi() As SqlClient.SqlCommand = {cmdConferme, cmdConfermeRighe, cmdConfermeTotali, cmdModificaQtaConfRigheOrdine}
+        Dim Testi As New List(Of String)
+        Dim Conferme As DataTable
+        Dim Conferma As DataRow
+        Dim Testata As DataTable
+        Dim Sede As DataTable
+        Dim Totali As DataTable
+        Dim IDPrenConfT As Long
+        Dim Generate As Integer = 0
+
+        ' The tokens of the shared commands become the filter on one note, @CodiceBolla; their
+        ' original text is put back at the end.
+        For Each cmd As SqlClient.SqlCommand In Comandi
+            Testi.Add(cmd.CommandText)
+            cmd.CommandText = cmd.CommandText.Replace("%WHERE%", "WHERE ( TestataBolla.Codice = @CodiceBolla )").Replace("%Codice%", "HAVING ( TestataBolla.Codice = @CodiceBolla )")
+            cmd.Parameters.Add(New SqlClient.SqlParameter("@CodiceBolla", SqlDbType.Int))
+            cmd.Parameters.Item("@Data").Value = Today
+        Next
+
+        Try
+            Cnn(0).Open()
+            TransactionReadCommitted_1 = Cnn(0).BeginTransaction(IsolationLevel.ReadCommitted)
+            For Each cmd As SqlClient.SqlCommand In {cmdConferme, cmdConfermeRighe, cmdConfermeTotali, cmdModificaQtaConfRigheOrdine, cmdLeggiTestataBolla, cmdLeggiSedeCliente, cmdNuovoPrenConfT, cmdNuovoPrenConfD}
+                cmd.Transaction = TransactionReadCommitted_1
+            Next
+
+            For Each CodiceBolla As Integer In ListaBolle
+                For Each cmd As SqlClient.SqlCommand In Comandi
+                    cmd.Parameters.Item("@CodiceBolla").Value = CodiceBolla
+                Next
+                ' A site with two orders in production gives a row for each: the first is taken.
+                Conferme = leggiPerConferma(cmdConferme)
+                If Conferme.Rows.Count = 0 Then Continue For
+                Conferma = Conferme.Rows(0)
+
+                cmdLeggiTestataBolla.Parameters.Item("@Codice").Value = CodiceBolla
+                Testata = leggiPerConferma(cmdLeggiTestataBolla)
+                cmdLeggiSedeCliente.Parameters.Item("@Codice").Value = Conferma("Cliente")
+                cmdLeggiSedeCliente.Parameters.Item("@Sede").Value = Conferma("Sede")
+                Sede = leggiPerConferma(cmdLeggiSedeCliente)
+                For Each cmd As SqlClient.SqlCommand In {cmdConfermeRighe, cmdConfermeTotali}
+                    cmd.Parameters.Item("@TipoUtente").Value = Conferma("TipoUtente")
+                    cmd.Parameters.Item("@Cliente").Value = Conferma("Cliente")
+                    cmd.Parameters.Item("@Sede").Value = Conferma("Sede")
+                Next
+                Totali = leggiPerConferma(cmdConfermeTotali)
+
+                IDPrenConfT = assegnaProgressivo("PrenConfT")
+                If IDPrenConfT = 0 Then Throw New Exception("Codice della conferma non assegnato!")
+                ' What the notes do not hold stays empty.
+                For Each p As SqlClient.SqlParameter In cmdNuovoPrenConfT.Parameters
+                    p.Value = ""
+                Next
+                With cmdNuovoPrenConfT.Parameters
+                    .Item("@ID").Value = IDPrenConfT
+                    .Item("@TipoRecord").Value = "T"
+                    .Item("@TipoDocumento").Value = "C"
+                    .Item("@NumeroBolla").Value = Conferma("NumeroBolla").ToString
+                    .Item("@CodiceDestinatario").Value = Conferma("Cliente")
+                    .Item("@RiferimentoOrdineCommittente").Value = Conferma("RifOrd").ToString
+                    If Not IsDBNull(Conferma("DataPrev")) Then .Item("@DataConsegnaRichiesta").Value = Format(Conferma("DataPrev"), "yyyyMMdd")
+                    If Testata.Rows.Count > 0 Then
+                        .Item("@DataBolla").Value = Format(Testata.Rows(0)("Data"), "yyyyMMdd")
+                        .Item("@RagioneSociale").Value = Testata.Rows(0)("Descrizione").ToString
+                        .Item("@NoteTransito").Value = Testata.Rows(0)("Note").ToString
+                    End If
+                    If Sede.Rows.Count > 0 Then
+                        .Item("@Localita").Value = Sede.Rows(0)("Citta").ToString
+                        .Item("@Indirizzo").Value = Sede.Rows(0)("Indirizzo").ToString
+                        .Item("@Provincia").Value = Sede.Rows(0)("Provincia").ToString
+                        .Item("@Cap").Value = Sede.Rows(0)("Cap").ToString
+                        .Item("@Telefono").Value = Sede.Rows(0)("Telefono1").ToString
+                    End If
+                    If Totali.Rows.Count > 0 Then
+                        .Item("@NumeroColli").Value = Totali.Rows(0)("Colli").ToString
+                        .Item("@PesoNettoTotale").Value = Totali.Rows(0)("Qta").ToString
+                        .Item("@PesoLordoTotale").Value = Totali.Rows(0)("Qta").ToString
+                    End If
+                End With
+                cmdNuovoPrenConfT.ExecuteNonQuery()
+
+                For Each Riga As DataRow In leggiPerConferma(cmdConfermeRighe).Rows
+                    With cmdNuovoPrenConfD.Parameters
+                        .Item("@ID").Value = assegnaProgressivo("PrenConfD")
+                        If .Item("@ID").Value = 0 Then Throw New Exception("Codice della riga di conferma non assegnato!")
+                        .Item("@IDPrenConfT").Value = IDPrenConfT
+                        .Item("@TipoRecord").Value = "D"
+                        .Item("@SocietaCommittente").Value = ""
+                        .Item("@RiferimentoOrdineCommittente").Value = Riga("RifOrd").ToString
+                        .Item("@CodiceProdottoCommittente").Value = Riga("CodiceArticolo").ToString
+                        .Item("@DescrizioneProdottoCommittente").Value = Riga("Articolo").ToString
+                        .Item("@NColli").Value = Riga("Colli").ToString
+                        .Item("@PesoNettoInKG").Value = ""
+                        .Item("@Stato").Value = ""
+                    End With
+                    cmdNuovoPrenConfD.ExecuteNonQuery()
+                Next
+
+                cmdModificaQtaConfRigheOrdine.ExecuteNonQuery()
+                Generate += 1
+            Next
+
+            TransactionReadCommitted_1.Commit()
+            MsgBox("Conferme generate: " & Generate, MsgBoxStyle.Information)
+        Catch ex As Exception
+            MsgBox("Errore: " & ex.Message)
+            Try
+                TransactionReadCommitted_1.Rollback()
+            Catch
+            End Try
+        Finally
+            Cnn(0).Close()
+            For i As Integer = 0 To Comandi.Length - 1
+                Comandi(i).CommandText = Testi(i)
+                Comandi(i).Parameters.RemoveAt("@CodiceBolla")
+            Next
+        End Try
+    End Sub
+
 End Class
