@@ -97,7 +97,6 @@ Partial Class frmFornitori
         '
         'DBGFornitori
         '
-        ' Mono throws binding an AllCells-sized grid that shows the new row.
         Me.DBGFornitori.AllowUserToAddRows = False
         Me.DBGFornitori.AllowUserToDeleteRows = False
         Me.DBGFornitori.AllowUserToOrderColumns = True
@@ -118,8 +117,7 @@ Partial Class frmFornitori
         Me.DBGFornitori.MultiSelect = False
         Me.DBGFornitori.Name = "DBGFornitori"
         Me.DBGFornitori.ReadOnly = True
-        ' Mono keeps rows at their default height whatever the cell font, which hides 12 pt text.
-        Me.DBGFornitori.RowTemplate.Height = 25
+        Me.DBGFornitori.RowTemplate.Height = 28
         Me.DBGFornitori.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.DBGFornitori.Size = New System.Drawing.Size(722, 328)
         Me.DBGFornitori.TabIndex = 9

@@ -166,7 +166,7 @@ Partial Class frmLottiIN
         Me.DBGLottiIN.Name = "DBGLottiIN"
         Me.DBGLottiIN.ReadOnly = True
         ' Mono keeps rows at their default height whatever the cell font, which hides 12 pt text.
-        Me.DBGLottiIN.RowTemplate.Height = 25
+        Me.DBGLottiIN.RowTemplate.Height = 28
         Me.DBGLottiIN.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.DBGLottiIN.Size = New System.Drawing.Size(844, 435)
         Me.DBGLottiIN.TabIndex = 6
