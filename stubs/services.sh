@@ -14,6 +14,7 @@ lpstat -p Stampante > /dev/null 2>&1 || { lpadmin -p Stampante -E -v file:///dev
 su postgres -c "psql -tAc \"SELECT 1 FROM pg_roles WHERE rolname = 'root'\"" | grep -q 1 || su postgres -c "createuser -s root"
 psql -h /var/run/postgresql -d postgres -tAc "SELECT 1 FROM pg_database WHERE datname = '$STANDIN_DB'" | grep -q 1 || createdb -h /var/run/postgresql "$STANDIN_DB"
 dotnet build "$ROOT/stubs/SqlServerStandIn" -c Release -nologo -v q
+dotnet build "$ROOT/stubs/Print" -c Release -nologo -v q
 load=()
 if [ "$1" = fresh ]; then
     load=(--reset DBExport --reset GestioneProduzione --load DBExport "$ROOT/database/DBExport.sql" --load GestioneProduzione "$ROOT/database/GestioneProduzione.sql")
@@ -24,5 +25,5 @@ dotnet "$ROOT/stubs/SqlServerStandIn/bin/Release/net10.0/SqlServerStandIn.dll" -
 STANDIN_PID=$!
 for i in $(seq 120); do grep -q "listening" "$ROOT/.run/standin.log" && break; kill -0 $STANDIN_PID 2>/dev/null || break; sleep 0.5; done
 grep -q "listening" "$ROOT/.run/standin.log" || { cat "$ROOT/.run/standin.log"; exit 1; }
-export PATH="$ROOT/stubs:$PATH" MONO_IOMAP=all LANG=it_IT.UTF-8
+export PATH="$ROOT/stubs/Print/bin/Release/net10.0:$PATH" MONO_IOMAP=all LANG=it_IT.UTF-8
 XRUN=(); [ -n "$DISPLAY" ] || XRUN=(xvfb-run -a -s "-screen 0 1280x1024x24")

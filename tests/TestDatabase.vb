@@ -41,8 +41,8 @@ Public Class TestDatabase
 
     <Test>
     Public Sub UnUpdateFromCambiaSoloLeRigheDellArticolo()
-        Dati.Esegui("INSERT INTO LottoOUT (CodiceLotto, CodiceArticolo) VALUES ('DB-A', 'ART-A')")
-        Dati.Esegui("INSERT INTO LottoOUT (CodiceLotto, CodiceArticolo) VALUES ('DB-B', 'ART-B')")
+        Dati.Esegui("INSERT INTO LottoOUT (CodiceLotto, CodiceArticolo, Quantita) VALUES ('DB-A', 'ART-A', 0)")
+        Dati.Esegui("INSERT INTO LottoOUT (CodiceLotto, CodiceArticolo, Quantita) VALUES ('DB-B', 'ART-B', 0)")
         Dati.Esegui("INSERT INTO Ingredienti (CodiceLotto, Italiano) VALUES ('DB-A', 'vecchio')")
         Dati.Esegui("INSERT INTO Ingredienti (CodiceLotto, Italiano) VALUES ('DB-B', 'vecchio')")
         Cnn(0).Open()
