@@ -27,8 +27,13 @@ Public Class frmModificaDesVar
         Try
             DBGValori.EndEdit()
             BindingContext(tabella).EndCurrentEdit()
-            For Each vuota As DataRow In tabella.Select("ISNULL(Descrizione, '') = ''", "", DataViewRowState.Added)
-                vuota.Delete()
+            ' The empty row is the added one that still holds only its columns' defaults.
+            For Each nuova As DataRow In tabella.Select("", "", DataViewRowState.Added)
+                Dim vuota As Boolean = True
+                For Each c As DataColumn In tabella.Columns
+                    If Not Object.Equals(nuova(c), c.DefaultValue) Then vuota = False
+                Next
+                If vuota Then nuova.Delete()
             Next
             adattatore.Update(tabella)
             Me.Close()

@@ -127,6 +127,7 @@ Partial Class frmLottiOUT
         Me.DBGLottiOUT.Name = "DBGLottiOUT"
         Me.DBGLottiOUT.ReadOnly = True
         Me.DBGLottiOUT.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        ' Mono keeps rows at their default height whatever the cell font, which hides 12 pt text.
         Me.DBGLottiOUT.RowTemplate.Height = 28
         Me.DBGLottiOUT.Size = New System.Drawing.Size(597, 325)
         Me.DBGLottiOUT.TabIndex = 7
@@ -152,6 +153,8 @@ Partial Class frmLottiOUT
         '
         Me.TSDescrizioneArticolo.Name = "TSDescrizioneArticolo"
         Me.TSDescrizioneArticolo.Size = New System.Drawing.Size(100, 25)
+        ' Mono sizes a ToolStripTextBox to its text: the minimum keeps the empty box visible.
+        Me.TSDescrizioneArticolo.TextBox.MinimumSize = New System.Drawing.Size(100, 0)
         '
         'ToolStripSeparator1
         '

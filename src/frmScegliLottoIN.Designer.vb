@@ -102,6 +102,8 @@ Partial Class frmScegliLottoIN
         '
         Me.TSDescrizioneArticolo.Name = "TSDescrizioneArticolo"
         Me.TSDescrizioneArticolo.Size = New System.Drawing.Size(100, 26)
+        ' Mono sizes a ToolStripTextBox to its text: the minimum keeps the empty box visible.
+        Me.TSDescrizioneArticolo.TextBox.MinimumSize = New System.Drawing.Size(100, 0)
         '
         'frmScegliLottoIN
         '

@@ -129,7 +129,7 @@ Public Class TestLottiOUT
                                             End Sub)
         Dialoghi.Quando(Of frmModificaDesVar)(Sub(f)
                                                    Dim t As DataTable = CType(f.Controls.Find("DBGValori", True)(0), DataGridView).DataSource
-                                                   t.Rows.Add(Nothing, "Tranci", Nothing, 2, "-20 C")
+                                                   t.Rows(t.Rows.Count - 1)("riga1") = "Tranci"
                                                    CType(f.Controls.Find("btnConferma", True)(0), Button).PerformClick()
                                                End Sub)
         Lotti(OUT).btnModifica.PerformClick()
