@@ -96,6 +96,16 @@ Public Class frmMain
         frmLottiIN.Activate()
     End Sub
 
+    Private Sub ToolStripButton10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton10.Click
+        frmMovimenti = Nothing
+        frmMovimenti.avvia("IN")
+    End Sub
+
+    Private Sub ToolStripButton13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton13.Click
+        frmMovimenti = Nothing
+        frmMovimenti.avvia("OUT")
+    End Sub
+
     '------------------------------- Strumenti -------------------------------
 
     Private Sub SToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SToolStripMenuItem.Click
