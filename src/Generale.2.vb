@@ -840,12 +840,12 @@ Partial Module Generale
         Generale.cmdCancellaAssociazioniLottoIN = New SqlClient.SqlCommand("DELETE FROM AssociazioneLottiIN WHERE ( CodiceLottoINAssociato = @CodiceLottoINAssociato )", Cnn(0))
         Generale.cmdCancellaAssociazioniLottoIN.Parameters.Add(New SqlClient.SqlParameter("@CodiceLottoINAssociato", SqlDbType.VarChar, 50))
 
-        Generale.cmdHaSottoLavorazioni_OUT = New SqlClient.SqlCommand("SELECT COUNT(CodiceLottoOUT) AS NumLavorazioni FROM AssociazioneLotti WHERE ( CodiceLottoOUT = @CodiceLottoOUT )", Cnn(0))
+        Generale.cmdHaSottoLavorazioni_OUT = New SqlClient.SqlCommand("SELECT COUNT(CodiceLottoOUT) AS NumLavorazioni FROM AssociazioneLottiOUT WHERE ( CodiceLottoOUT = @CodiceLottoOUT )", Cnn(0))
         Generale.cmdHaSottoLavorazioni_OUT.Parameters.Add(New SqlClient.SqlParameter("@CodiceLottoOUT", SqlDbType.VarChar))
         Generale.cmdAggiungiAssociazioneLottiOUT = New SqlClient.SqlCommand("INSERT INTO AssociazioneLottiOUT ( CodiceLottoOUT, CodiceLottoOUTAssociato ) VALUES ( @CodiceLottoOUT, @CodiceLottoOUTAssociato )", Cnn(0))
         Generale.cmdAggiungiAssociazioneLottiOUT.Parameters.Add(New SqlClient.SqlParameter("@CodiceLottoOUT", SqlDbType.VarChar, 50))
         Generale.cmdAggiungiAssociazioneLottiOUT.Parameters.Add(New SqlClient.SqlParameter("@CodiceLottoOUTAssociato", SqlDbType.VarChar, 50))
-        Generale.cmdCancellaAssociazioniLottoOUT = New SqlClient.SqlCommand("DELETE FROM AssociazioneLotti WHERE ( CodiceLottoOUT = @CodiceLottoOUTAssociato )", Cnn(0))
+        Generale.cmdCancellaAssociazioniLottoOUT = New SqlClient.SqlCommand("DELETE FROM AssociazioneLottiOUT WHERE ( CodiceLottoOUTAssociato = @CodiceLottoOUTAssociato )", Cnn(0))
         Generale.cmdCancellaAssociazioniLottoOUT.Parameters.Add(New SqlClient.SqlParameter("@CodiceLottoOUTAssociato", SqlDbType.VarChar, 50))
 
         ' Sequenza sets the order in which IN lots are listed for the OUT lot.

@@ -69,6 +69,11 @@ Public Class TestLottiOUT
         Assert.That(Leggi("SELECT COUNT(*) FROM Movimento WHERE CodiceLottoOUT = @p0", B), Iz.EqualTo(0))
         Assert.That(Leggi("SELECT COUNT(*) FROM Lotto WHERE CodiceLotto = @p0", B), Iz.EqualTo(0))
         Assert.That(Ingredienti(B), Iz.Empty)
+        ' Without its processing step, the lot made from an incoming lot can go as well.
+        Assert.That(Leggi("SELECT COUNT(*) FROM AssociazioneLottiOUT WHERE CodiceLottoOUTAssociato = @p0", B), Iz.EqualTo(0))
+        Dialoghi.Rispondi(DialogResult.Yes)
+        Lotti(A).btnCancella.PerformClick()
+        Assert.That(Leggi("SELECT COUNT(*) FROM LottoOUT WHERE CodiceLotto = @p0", A), Iz.EqualTo(0))
     End Sub
 
     <Test>

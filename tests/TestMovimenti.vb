@@ -41,7 +41,7 @@ Public Class TestMovimenti
     Private Sub Seleziona(ByVal quantita As Decimal)
         Lista.aggiornaDBG()
         For Each riga As DataGridViewRow In Lista.DBGMovimenti.Rows
-            If riga.Cells("Quantita").Value = quantita Then Lista.DBGMovimenti.CurrentCell = riga.Cells("Codice") : Return
+            If riga.Cells("CodiceLottoIN").Value = LOTTO_IN AndAlso riga.Cells("Quantita").Value = quantita Then Lista.DBGMovimenti.CurrentCell = riga.Cells("Codice") : Return
         Next
         Assert.Fail("movimento di " & quantita & " non in lista")
     End Sub
@@ -120,6 +120,7 @@ Public Class TestMovimenti
         Seleziona(-3)
         Compila(Nothing, "1", False)
         Lista.btnModifica.PerformClick()
+        Seleziona(-3)
         Lista.btnCancella.PerformClick()
         Assert.That(Dialoghi.Messaggi, Iz.EqualTo(New String() {"Non posso apportare modifiche al lotto in quanto è già stato esportato!", "Non posso apportare modifiche al lotto in quanto è già stato esportato!"}))
         Assert.That(Dati.Valore("SELECT Quantita FROM Movimento WHERE CodiceLottoIN = '" & LOTTO_IN & "' AND Stato = 'M'"), Iz.EqualTo(-3))
