@@ -418,7 +418,6 @@ Public Class frmLottiIN
             If nomeArticolo.Length > 27 Then
                 nomeArticolo = nomeArticolo.Substring(0, 27)
             End If
-            datiEtichetta = datiEtichetta.Replace("$congelamento", "")
             If statoFisico = "Congelato" Then
                 If DataCongel <> Nothing Then
                     If DataCongel.Date <> DataProd.Date Then
@@ -426,6 +425,7 @@ Public Class frmLottiIN
                     End If
                 End If
             End If
+            datiEtichetta = datiEtichetta.Replace("$congelamento", "")
             datiEtichetta = datiEtichetta.Replace("$stato", statoFisico)
             Dim NomeProdTrim As String = nomeArticolo
             If NomeProdTrim.Length > 27 Then

@@ -91,7 +91,7 @@ Public Class frmMain
     End Sub
 
     Private Sub ToolStripButton9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton9.Click
-        frmLottiIN.MdiParent = Me
+        If frmLottiIN.MdiParent Is Nothing Then frmLottiIN.MdiParent = Me
         frmLottiIN.Show()
         frmLottiIN.Activate()
     End Sub
@@ -441,7 +441,7 @@ Public Class frmMain
 
     Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
         'GESTIONE ORDINI
-        frmOrdini.MdiParent = Me
+        If frmOrdini.MdiParent Is Nothing Then frmOrdini.MdiParent = Me
         frmOrdini.Show()
         frmOrdini.Activate()
     End Sub
@@ -497,7 +497,7 @@ Public Class frmMain
     '------------------------------------ Bolle ------------------------------------
 
     Private Sub ToolStripButton12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton12.Click
-        frmBolle.MdiParent = Me
+        If frmBolle.MdiParent Is Nothing Then frmBolle.MdiParent = Me
         frmBolle.Show()
     End Sub
 

@@ -21,6 +21,7 @@ Partial Class frmStampa
     Private Sub InitializeComponent()
         Me.Panel1 = New System.Windows.Forms.Panel()
         Me.btnStampa = New System.Windows.Forms.Button()
+        Me.btnAnnulla = New System.Windows.Forms.Button()
         Me.lblIntestazione = New System.Windows.Forms.Label()
         Me.DBGStampa = New System.Windows.Forms.DataGridView()
         Me.PrintDocument1 = New System.Drawing.Printing.PrintDocument()
@@ -33,6 +34,7 @@ Partial Class frmStampa
         '
         Me.Panel1.BackColor = System.Drawing.Color.DarkGray
         Me.Panel1.Controls.Add(Me.btnStampa)
+        Me.Panel1.Controls.Add(Me.btnAnnulla)
         Me.Panel1.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.Panel1.Location = New System.Drawing.Point(0, 440)
         Me.Panel1.Name = "Panel1"
@@ -43,12 +45,23 @@ Partial Class frmStampa
         '
         Me.btnStampa.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.btnStampa.Font = New System.Drawing.Font("Tahoma", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.btnStampa.Location = New System.Drawing.Point(714, 8)
+        Me.btnStampa.Location = New System.Drawing.Point(633, 8)
         Me.btnStampa.Name = "btnStampa"
         Me.btnStampa.Size = New System.Drawing.Size(75, 25)
         Me.btnStampa.TabIndex = 0
         Me.btnStampa.Text = "Stampa"
         Me.btnStampa.UseVisualStyleBackColor = True
+        '
+        'btnAnnulla
+        '
+        Me.btnAnnulla.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.btnAnnulla.Font = New System.Drawing.Font("Tahoma", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnAnnulla.Location = New System.Drawing.Point(714, 8)
+        Me.btnAnnulla.Name = "btnAnnulla"
+        Me.btnAnnulla.Size = New System.Drawing.Size(75, 25)
+        Me.btnAnnulla.TabIndex = 1
+        Me.btnAnnulla.Text = "Chiudi"
+        Me.btnAnnulla.UseVisualStyleBackColor = True
         '
         'lblIntestazione
         '
@@ -98,6 +111,7 @@ Partial Class frmStampa
     End Sub
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents btnStampa As System.Windows.Forms.Button
+    Friend WithEvents btnAnnulla As System.Windows.Forms.Button
     Friend WithEvents lblIntestazione As System.Windows.Forms.Label
     Friend WithEvents DBGStampa As System.Windows.Forms.DataGridView
     Friend WithEvents PrintDocument1 As System.Drawing.Printing.PrintDocument

@@ -211,4 +211,8 @@ Public Class frmStampa
         e.HasMorePages = riga < Tabella.Rows.Count
     End Sub
 
+    Private Sub btnAnnulla_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAnnulla.Click
+        Me.Close()
+    End Sub
+
 End Class

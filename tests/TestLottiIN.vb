@@ -214,6 +214,9 @@ Public Class TestLottiIN
         Dim codice As String = NuovoLotto("12", Sub(f)
                                                    f.DTArrivo.Value = New Date(2026, 3, 2)
                                                    f.BTgg.Text = "10"
+                                                   f.BBStatoFisico.Text = "Congelato"
+                                                   f.chkAbilitaDataScadenza.Checked = True
+                                                   f.DTCongelamento.Value = New Date(2026, 2, 20)
                                                End Sub)
         Seleziona(codice)
         File.Delete(ETICHETTA)
@@ -224,7 +227,7 @@ Public Class TestLottiIN
         Lista.btnEtichetta.PerformClick()
         Dim testo As String = Spool()
         Assert.That(testo, Does.StartWith(File.ReadAllText("Etichette/Etichetta_1.prn")))
-        Assert.That(testo, Does.Contain("ORATA TEST").And.Contain("Lotto: " & codice).And.Contain("Scadenza : 12-03-2026").And.Contain("P3"))
+        Assert.That(testo, Does.Contain("ORATA TEST").And.Contain("Lotto: " & codice).And.Contain("Scadenza : 12-03-2026").And.Contain("Congelato il : 20-02-2026").And.Contain("P3"))
     End Sub
 
     <Test>
