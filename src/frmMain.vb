@@ -77,6 +77,8 @@ Public Class frmMain
         Cnn(0) = New SqlClient.SqlConnection(My.Settings.StringConnection)
         Cnn(1) = New SqlClient.SqlConnection(My.Settings.StringConnection)
         Generale.creaCommand()
+        mostraStampante()
+        AnnoCorrenteToolStripMenuItem.Checked = My.Settings.FiltroBolle
     End Sub
 
     Private Sub ToolStripButton11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton11.Click
@@ -218,7 +220,7 @@ Public Class frmMain
 
     '------------------------------- Impostazioni -------------------------------
 
-    Private Sub mostraStampante(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub mostraStampante()
         ' stampaEtichetta prints to the office device for any value other than LPTMagazzino.
         MagazzinoToolStripMenuItem.Checked = My.Settings.LPTCorrente = "LPTMagazzino"
         UfficioToolStripMenuItem.Checked = Not MagazzinoToolStripMenuItem.Checked
@@ -229,7 +231,7 @@ Public Class frmMain
         ' Mono's application base never raises Shutdown, so SaveMySettingsOnExit alone would keep
         ' nothing for the next start.
         My.Settings.Save()
-        mostraStampante(sender, e)
+        mostraStampante()
     End Sub
 
     Private Sub SettaPercentualeAllarmeQuantitaResidueToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SettaPercentualeAllarmeQuantitaResidueToolStripMenuItem.Click
@@ -499,10 +501,6 @@ Public Class frmMain
     Private Sub ToolStripButton12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton12.Click
         If frmBolle.MdiParent Is Nothing Then frmBolle.MdiParent = Me
         frmBolle.Show()
-    End Sub
-
-    Private Sub frmMain_LoadBolle(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        AnnoCorrenteToolStripMenuItem.Checked = My.Settings.FiltroBolle
     End Sub
 
     ''' <summary>
