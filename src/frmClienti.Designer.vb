@@ -119,6 +119,8 @@ Partial Class frmClienti
         '
         Me.TSDescrizione.Name = "TSDescrizione"
         Me.TSDescrizione.Size = New System.Drawing.Size(100, 26)
+        ' Mono sizes a ToolStripTextBox to its text: the minimum keeps the empty box visible.
+        Me.TSDescrizione.TextBox.MinimumSize = New System.Drawing.Size(100, 0)
         '
         'frmClienti
         '

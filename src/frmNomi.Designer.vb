@@ -103,6 +103,8 @@ Partial Class frmNomi
         '
         Me.TSNome.Name = "TSNome"
         Me.TSNome.Size = New System.Drawing.Size(100, 26)
+        ' Mono sizes a ToolStripTextBox to its text: the minimum keeps the empty box visible.
+        Me.TSNome.TextBox.MinimumSize = New System.Drawing.Size(100, 0)
         '
         'frmNomi
         '
