@@ -21,25 +21,6 @@ Public Class TestBilancia
         esegui("INSERT INTO LineaProduzione ( ID, Codice, Descrizione ) VALUES ( 'a0000000-0000-0000-0000-000000000003', 3, 'Linea tre' )")
     End Sub
 
-    Private Sub esegui(ByVal sql As String)
-        PRIRIMEXLibrary.Connessione.Cnn(0).Open()
-        Try
-            Dim cmd As New SqlClient.SqlCommand(sql, PRIRIMEXLibrary.Connessione.Cnn(0))
-            cmd.ExecuteNonQuery()
-        Finally
-            PRIRIMEXLibrary.Connessione.Cnn(0).Close()
-        End Try
-    End Sub
-
-    Private Function valore(ByVal sql As String) As Object
-        PRIRIMEXLibrary.Connessione.Cnn(0).Open()
-        Try
-            Return New SqlClient.SqlCommand(sql, PRIRIMEXLibrary.Connessione.Cnn(0)).ExecuteScalar()
-        Finally
-            PRIRIMEXLibrary.Connessione.Cnn(0).Close()
-        End Try
-    End Function
-
     ''' <summary>Runs sql on one of the scales' files and gives the first value.</summary>
     Private Function file(ByVal percorso As String, ByVal sql As String) As Object
         Using cnn As New SqliteConnection("Data Source=" & percorso)
@@ -130,7 +111,7 @@ Public Class TestBilancia
         Dim righe As Integer
         Dim record As String = esporta(Sub(f)
                                            righe = f.DBGestioneProduzioneDataSet.ProduzionePlanet.Select("CodiceLotto = 'B10001'").Length
-                                           f.BeginInvoke(New Action(AddressOf f.btnEsporta.PerformClick))
+                                           f.btnEsporta.PerformClick()
                                        End Sub)
 
         Assert.That(file("Etichette/Etichette.mdb", "SELECT Descrizione1 FROM Lotto WHERE CodiceLotto = 'B10001'"), Iz.EqualTo("Filetto di merluzzo"))
@@ -149,7 +130,7 @@ Public Class TestBilancia
                                            For Each riga As DataGridViewRow In f.GRDProduzione.Rows
                                                If riga.Cells("CodiceLotto").Value = "B10001" Then riga.Cells("LineaProduzione").Value = "Linea tre"
                                            Next
-                                           f.BeginInvoke(New Action(AddressOf f.btnEsporta.PerformClick))
+                                           f.btnEsporta.PerformClick()
                                        End Sub)
 
         Assert.That(record.Length, Iz.EqualTo(1343))
@@ -174,7 +155,7 @@ Public Class TestBilancia
         Dim record As String = esporta(Sub(f)
                                            IO.File.WriteAllText("PlanetLink/IMPORT.TXT", "precedente")
                                            IO.File.WriteAllText("PlanetLink/IMPORT.SEM", "")
-                                           f.BeginInvoke(New Action(AddressOf f.btnEsporta.PerformClick))
+                                           f.btnEsporta.PerformClick()
                                        End Sub)
 
         Assert.That(Dialoghi.Messaggi, Has.Member("Riprovare, dati bilancia bloccati!"))

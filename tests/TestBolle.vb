@@ -46,7 +46,7 @@ Public Class TestBolle
     ''' </summary>
     Private Function nuovaBolla(ByVal data As Date, ByVal ParamArray righe()() As String) As Integer
         Dim codice As Integer
-        Dialoghi.Quando(Of frmAddBolla)(Sub(f) f.BeginInvoke(Sub()
+        Dialoghi.Quando(Of frmAddBolla)(Sub(f)
                                                                  codice = f.lblCodice.Text
                                                                  f.DTData.Value = data
                                                                  f.BTCliente.Text = "B7C1"
@@ -55,7 +55,7 @@ Public Class TestBolle
                                                                      riga(f, r(0), r(1), r(2), r(3))
                                                                  Next
                                                                  f.btnSalva.PerformClick()
-                                                             End Sub))
+                                                             End Sub)
         MyProject.Forms.frmAddBolla = Nothing
         MyProject.Forms.frmAddBolla.avvia("", True)
         Return codice
@@ -88,7 +88,7 @@ Public Class TestBolle
         Dim lotto2 As String = nuovoLotto("B7-ART2", 40, 20, 4)
         Dim codice As Integer
         Dim bolle As frmBolle = apriBolle()
-        Dialoghi.Quando(Of frmAddBolla)(Sub(f) f.BeginInvoke(Sub()
+        Dialoghi.Quando(Of frmAddBolla)(Sub(f)
                                                                  codice = f.lblCodice.Text
                                                                  f.btnCercaCliente.PerformClick()
                                                                  f.CBSedi.SelectedValue = "02"
@@ -96,7 +96,7 @@ Public Class TestBolle
                                                                  riga(f, lotto1, "10", "2", "20")
                                                                  riga(f, lotto2, "5", "1", "4")
                                                                  f.btnSalva.PerformClick()
-                                                             End Sub))
+                                                             End Sub)
         Dialoghi.Quando(Of frmClienti)(Sub(f)
                                            scegli(f.DBGClienti, "Codice", "B7C1", "Codice")
                                            f.btnConferma.PerformClick()
@@ -116,11 +116,11 @@ Public Class TestBolle
         Dim lotto1 As String = nuovoLotto("B7-ART1", 100, 50, 10)
         Dim codice As Integer = nuovaBolla(Today, {lotto1, "10", "2", "20"})
         Dim bolle As frmBolle = apriBolle(codice)
-        Dialoghi.Quando(Of frmAddBolla)(Sub(f) f.BeginInvoke(Sub()
+        Dialoghi.Quando(Of frmAddBolla)(Sub(f)
                                                                  f.BTNote.Text = "Consegna al mattino"
                                                                  riga(f, lotto1, "25", "3", "30")
                                                                  f.btnSalva.PerformClick()
-                                                             End Sub))
+                                                             End Sub)
         bolle.btnModifica.PerformClick()
 
         Assert.That(Dati.Valore("SELECT Note FROM TestataBolla WHERE Codice = " & codice), Iz.EqualTo("Consegna al mattino"))
@@ -133,7 +133,7 @@ Public Class TestBolle
     Public Sub LaConfermaDaIlNumeroAllaBolla()
         Dim codice As Integer = nuovaBolla(Today, {nuovoLotto("B7-ART1", 100, 50, 10), "10", "2", "20"})
         Dim bolle As frmBolle = apriBolle(codice)
-        Dialoghi.Quando(Of frmAddBolla)(Sub(f) f.BeginInvoke(Sub() f.btnConfermaBolla.PerformClick()))
+        Dialoghi.Quando(Of frmAddBolla)(Sub(f) f.btnConfermaBolla.PerformClick())
         Dialoghi.Rispondi(DialogResult.Yes)
         bolle.btnModifica.PerformClick()
 
@@ -164,7 +164,7 @@ Public Class TestBolle
         Try
             Dialoghi.Quando(Of frmAddBolla)(Sub(f)
                                                 aperta = (f.lblNumeroBolla.Text = "1")
-                                                f.BeginInvoke(Sub() f.Close())
+                                                f.Close()
                                             End Sub)
             bolle.btnModifica.PerformClick()
         Finally
@@ -197,11 +197,11 @@ Public Class TestBolle
         Dim lotto2 As String = nuovoLotto("B7-ART2", 40, 20, 4)
         Dim codice As Integer = nuovaBolla(Today, {lotto1, "10", "2", "20"}, {lotto2, "5", "1", "4"})
         Dim bolle As frmBolle = apriBolle(codice)
-        Dialoghi.Quando(Of frmAddBolla)(Sub(f) f.BeginInvoke(Sub()
+        Dialoghi.Quando(Of frmAddBolla)(Sub(f)
                                                                  scegli(f.DBGRighe, "CodiceLottoOUT", lotto1, "Articolo")
                                                                  f.btnEliminaRiga.PerformClick()
                                                                  f.btnSalva.PerformClick()
-                                                             End Sub))
+                                                             End Sub)
         Dialoghi.Rispondi(DialogResult.Yes)
         bolle.btnModifica.PerformClick()
 
@@ -282,7 +282,7 @@ Public Class TestBolle
                                             f.BTCliente.Text = "B7C1"
                                             f.CBLotto.SelectedValue = codice
                                             letto = f.BTPrezzo.Text
-                                            f.BeginInvoke(Sub() f.Close())
+                                            f.Close()
                                         End Sub)
         MyProject.Forms.frmAddBolla = Nothing
         MyProject.Forms.frmAddBolla.avvia("", True)
@@ -297,12 +297,12 @@ Public Class TestBolle
     Public Sub LaRigaNonValidaERifiutata(ByVal cliente As String, ByVal conLotto As Boolean, ByVal quantita As String, ByVal messaggio As String)
         Dim codice As String = nuovoLotto("B7-ART1", 100, 50, 10)
         Dim bolla As Integer
-        Dialoghi.Quando(Of frmAddBolla)(Sub(f) f.BeginInvoke(Sub()
+        Dialoghi.Quando(Of frmAddBolla)(Sub(f)
                                                                  bolla = f.lblCodice.Text
                                                                  f.BTCliente.Text = cliente
                                                                  riga(f, If(conLotto, codice, Nothing), quantita, "1", "1")
                                                                  f.Close()
-                                                             End Sub))
+                                                             End Sub)
         MyProject.Forms.frmAddBolla = Nothing
         MyProject.Forms.frmAddBolla.avvia("", True)
 
@@ -315,10 +315,10 @@ Public Class TestBolle
     Public Sub UnaBollaSenzaRigheNonSiConferma()
         Dim codice As Integer = nuovaBolla(Today)
         Dim bolle As frmBolle = apriBolle(codice)
-        Dialoghi.Quando(Of frmAddBolla)(Sub(f) f.BeginInvoke(Sub()
+        Dialoghi.Quando(Of frmAddBolla)(Sub(f)
                                                                  f.btnConfermaBolla.PerformClick()
                                                                  f.Close()
-                                                             End Sub))
+                                                             End Sub)
         bolle.btnModifica.PerformClick()
 
         Assert.That(Dialoghi.Messaggi, Iz.EqualTo({"La bolla non ha righe!"}))

@@ -35,7 +35,7 @@ Public Class TestLottiIN
                                               f.BBArticolo.PRIRIMEX_SetValoreBomboBox("T-ORATA")
                                               f.BTQuantita.Text = quantita
                                               If altro IsNot Nothing Then altro(f)
-                                              Premi(f, f.btnConferma)
+                                              f.btnConferma.PerformClick()
                                           End Sub)
         Lista.btnNuovo.PerformClick()
         Return codice
@@ -62,22 +62,13 @@ Public Class TestLottiIN
     End Function
 
     ''' <summary>
-    ''' Presses a dialog's button once the action queued for it has returned: under Mono the timer of
-    ''' Dialoghi does not tick again inside its own tick, so what the press opens would wait forever.
-    ''' </summary>
-    Private Shared Sub Premi(ByVal f As Form, ByVal bottone As Control)
-        f.BeginInvoke(Sub() CType(bottone, Button).PerformClick())
-    End Sub
-
-    ''' <summary>
-    ''' Runs a job on the dialog once the action has returned, so the dialogs the job opens are driven
-    ''' too, then closes the dialog.
+    ''' Runs a job on the dialog, then closes the dialog.
     ''' </summary>
     Private Shared Sub Dopo(Of T As Form)(ByVal lavoro As Action(Of T))
-        Dialoghi.Quando(Of T)(Sub(f) f.BeginInvoke(Sub()
-                                                        lavoro(f)
-                                                        f.Close()
-                                                    End Sub))
+        Dialoghi.Quando(Of T)(Sub(f)
+                                  lavoro(f)
+                                  f.Close()
+                              End Sub)
     End Sub
 
     <Test>
@@ -98,7 +89,7 @@ Public Class TestLottiIN
         Dialoghi.Quando(Of frmAddLottoIN)(Sub(f)
                                               copia = f.BTCodiceLotto.Text
                                               Assert.That(f.BTNote.Text, Iz.EqualTo("da copiare"))
-                                              Premi(f, f.btnConferma)
+                                              f.btnConferma.PerformClick()
                                           End Sub)
         Lista.btnNuovoDa.PerformClick()
         Assert.That(copia, Iz.Not.EqualTo(origine))
@@ -113,12 +104,12 @@ Public Class TestLottiIN
         File.Delete(ETICHETTA)
         Dialoghi.Quando(Of frmAddLottoIN)(Sub(f)
                                               f.BTQuantita.Text = "80"
-                                              Premi(f, f.btnConferma)
+                                              f.btnConferma.PerformClick()
                                           End Sub)
         Dialoghi.Rispondi(DialogResult.Yes)
         Dialoghi.Quando(Of frmQuantitaColli)(Sub(f)
                                                  f.BTColli.Text = "2"
-                                                 Premi(f, f.btnConferma)
+                                                 f.btnConferma.PerformClick()
                                              End Sub)
         Lista.btnModifica.PerformClick()
         Assert.That(CDec(Valore("SELECT Quantita FROM Movimento WHERE CodiceLottoIN = '" & codice & "' AND Stato = 'I'")), Iz.EqualTo(80D))
@@ -134,7 +125,7 @@ Public Class TestLottiIN
         Dialoghi.Quando(Of frmAddLottoIN)(Sub(f)
                                               f.BTQuantita.Text = "50"
                                               f.BTNote.Text = "solo note"
-                                              Premi(f, f.btnConferma)
+                                              f.btnConferma.PerformClick()
                                           End Sub)
         Dialoghi.Rispondi(DialogResult.OK)
         Dialoghi.Rispondi(DialogResult.No)
@@ -161,11 +152,11 @@ Public Class TestLottiIN
         Dim nuovo As String = ""
         Dialoghi.Quando(Of frmQuantita)(Sub(f)
                                             f.BTQuantita.Text = "30"
-                                            Premi(f, f.btnConferma)
+                                            f.btnConferma.PerformClick()
                                         End Sub)
         Dialoghi.Quando(Of frmAddLottoIN)(Sub(f)
                                               nuovo = f.BTCodiceLotto.Text
-                                              Premi(f, f.btnConferma)
+                                              f.btnConferma.PerformClick()
                                           End Sub)
         Lista.btnNuovaLavorazione.PerformClick()
         Assert.That(Residuo(nuovo), Iz.EqualTo(30D))
@@ -177,11 +168,11 @@ Public Class TestLottiIN
         If primaVolta Then Dialoghi.Rispondi(DialogResult.Yes)
         Dialoghi.Quando(Of frmQuantita)(Sub(f)
                                             f.BTQuantita.Text = quantita
-                                            Premi(f, f.btnConferma)
+                                            f.btnConferma.PerformClick()
                                         End Sub)
         If primaVolta Then Dialoghi.Quando(Of frmPrezzo)(Sub(f)
                                                              f.BTPrezzo.Text = "5"
-                                                             Premi(f, f.btnConferma)
+                                                             f.btnConferma.PerformClick()
                                                          End Sub)
         Lista.Button1.PerformClick()
     End Sub
@@ -222,7 +213,7 @@ Public Class TestLottiIN
         File.Delete(ETICHETTA)
         Dialoghi.Quando(Of frmQuantitaColli)(Sub(f)
                                                  f.BTColli.Text = "3"
-                                                 Premi(f, f.btnConferma)
+                                                 f.btnConferma.PerformClick()
                                              End Sub)
         Lista.btnEtichetta.PerformClick()
         Dim testo As String = Spool()
@@ -279,7 +270,7 @@ Public Class TestLottiIN
         Dialoghi.Quando(Of PRIRIMEXLibrary.frmModificaDesVar)(Sub(d)
                                                                   Dim t As DataTable = CType(d.Controls.Find("DBGValori", True)(0), DataGridView).DataSource
                                                                   t.Rows(t.Rows.Count - 1)("Descrizione") = "Sfilettato test"
-                                                                  Premi(d, d.Controls.Find("btnConferma", True)(0))
+                                                                  CType(d.Controls.Find("btnConferma", True)(0), Button).PerformClick()
                                                               End Sub)
         Try
             Lista.btnNuovo.PerformClick()
@@ -301,7 +292,7 @@ Public Class TestLottiIN
                                             For Each riga As DataGridViewRow In a.DBGArticoli.Rows
                                                 If riga.Cells("Codice").Value = "T-SPIGOLA" Then a.DBGArticoli.CurrentCell = riga.Cells("Codice")
                                             Next
-                                            Premi(a, a.btnConferma)
+                                            a.btnConferma.PerformClick()
                                         End Sub)
         Lista.btnNuovo.PerformClick()
         Assert.That(codice, Iz.EqualTo("T-SPIGOLA|Spigola test"))
@@ -318,7 +309,7 @@ Public Class TestLottiIN
                                              For Each riga As DataGridViewRow In a.DBGFornitori.Rows
                                                  If riga.Cells("Codice").Value = "T-F1" Then a.DBGFornitori.CurrentCell = riga.Cells("Codice")
                                              Next
-                                             Premi(a, a.btnConferma)
+                                             a.btnConferma.PerformClick()
                                          End Sub)
         Lista.btnNuovo.PerformClick()
         Assert.That(codice, Iz.EqualTo("T-F1|Pescheria test"))
@@ -333,7 +324,7 @@ Public Class TestLottiIN
                                                         For Each riga As DataGridViewRow In s.DBGLottiIN.Rows
                                                             riga.Selected = riga.Cells("CodiceLotto").Value = primo Or riga.Cells("CodiceLotto").Value = secondo
                                                         Next
-                                                        Premi(s, s.btnConferma)
+                                                        s.btnConferma.PerformClick()
                                                     End Sub)
         Dialoghi.Quando(Of frmStampa)(Sub(s)
                                           For Each riga As DataRow In s.Tabella.Rows
@@ -354,7 +345,7 @@ Public Class TestLottiIN
         Seleziona(codice)
         Dialoghi.Quando(Of frmAddLottoIN)(Sub(f)
                                               f.BTQuantita.Text = "120"
-                                              Premi(f, f.btnConferma)
+                                              f.btnConferma.PerformClick()
                                           End Sub)
         Dialoghi.Rispondi(DialogResult.No)
         Lista.btnModifica.PerformClick()

@@ -16,7 +16,7 @@ Public Class TestLottiOUT
     Public Sub Prepara()
         principale = Avvio.FinestraPrincipale()
         Esegui("INSERT INTO TipologiaProduzione ( riga1, riga2, etichetta, temperatura ) VALUES ( 'Filetti', ' decongelati', 1, '-18 C' )")
-        Tipologia = Leggi("SELECT MAX(ID) FROM TipologiaProduzione")
+        Tipologia = Valore("SELECT MAX(ID) FROM TipologiaProduzione")
         Esegui("INSERT INTO Articoli ( ID, Descrizione, Natura, BasePrice ) VALUES ( @p0, 'Filetto di orata', 22413313, 12.5 )", Articolo)
         Esegui("INSERT INTO Associa_Nomi_Articoli ( CodiceArticolo, NomeItaliano, NomeLatino ) VALUES ( @p0, 'Orata', 'Sparus aurata' )", Articolo)
     End Sub
@@ -36,13 +36,13 @@ Public Class TestLottiOUT
         Dim OUT As String = NuovoLottoOUT(IN1, 40)
 
         Assert.That(OUT, Does.Match("^[0-9]{8}" & Format(Now, "yy") & "$"))
-        Assert.That(Leggi("SELECT COUNT(*) FROM LottoOUT WHERE CodiceLotto = @p0", OUT), Iz.EqualTo(1))
-        Assert.That(Leggi("SELECT DescTipologiaProduzione FROM Lotto WHERE CodiceLotto = @p0", OUT), Iz.EqualTo("Filetti"))
-        Assert.That(Leggi("SELECT Sequenza FROM AssociazioneLotti WHERE CodiceLottoIN = @p0 AND CodiceLottoOUT = @p1", IN1, OUT), Iz.EqualTo(0))
-        Assert.That(CDec(Leggi("SELECT Quantita FROM Movimento WHERE CodiceLottoIN = @p0 AND CodiceLottoOUT = @p1 AND Stato = 'I'", IN1, OUT)), Iz.EqualTo(-40D))
-        Assert.That(CDec(Leggi("SELECT QuantitaResidua FROM LottoIN WHERE CodiceLotto = @p0", IN1)), Iz.EqualTo(60D))
+        Assert.That(Valore("SELECT COUNT(*) FROM LottoOUT WHERE CodiceLotto = @p0", OUT), Iz.EqualTo(1))
+        Assert.That(Valore("SELECT DescTipologiaProduzione FROM Lotto WHERE CodiceLotto = @p0", OUT), Iz.EqualTo("Filetti"))
+        Assert.That(Valore("SELECT Sequenza FROM AssociazioneLotti WHERE CodiceLottoIN = @p0 AND CodiceLottoOUT = @p1", IN1, OUT), Iz.EqualTo(0))
+        Assert.That(CDec(Valore("SELECT Quantita FROM Movimento WHERE CodiceLottoIN = @p0 AND CodiceLottoOUT = @p1 AND Stato = 'I'", IN1, OUT)), Iz.EqualTo(-40D))
+        Assert.That(CDec(Valore("SELECT QuantitaResidua FROM LottoIN WHERE CodiceLotto = @p0", IN1)), Iz.EqualTo(60D))
         ' Nothing is weighed yet: the scales' movements give the lot its quantity.
-        Assert.That(CDec(Leggi("SELECT QuantitaResidua FROM LottoOUT WHERE CodiceLotto = @p0", OUT)), Iz.EqualTo(0D))
+        Assert.That(CDec(Valore("SELECT QuantitaResidua FROM LottoOUT WHERE CodiceLotto = @p0", OUT)), Iz.EqualTo(0D))
         Assert.That(Ingredienti(OUT), Iz.EqualTo({"Orata " & IN1}))
     End Sub
 
@@ -54,8 +54,8 @@ Public Class TestLottiOUT
                           f.BTPrezzo.Text = "7"
                       End Sub)
 
-        Assert.That(Leggi("SELECT Note FROM LottoOUT WHERE CodiceLotto = @p0", OUT), Iz.EqualTo("da rivedere"))
-        Assert.That(CDec(Leggi("SELECT Prezzo FROM Lotto WHERE CodiceLotto = @p0", OUT)), Iz.EqualTo(7D))
+        Assert.That(Valore("SELECT Note FROM LottoOUT WHERE CodiceLotto = @p0", OUT), Iz.EqualTo("da rivedere"))
+        Assert.That(CDec(Valore("SELECT Prezzo FROM Lotto WHERE CodiceLotto = @p0", OUT)), Iz.EqualTo(7D))
     End Sub
 
     <Test>
@@ -65,15 +65,15 @@ Public Class TestLottiOUT
         Dialoghi.Rispondi(DialogResult.Yes)
         Lotti(B).btnCancella.PerformClick()
 
-        Assert.That(Leggi("SELECT COUNT(*) FROM LottoOUT WHERE CodiceLotto = @p0", B), Iz.EqualTo(0))
-        Assert.That(Leggi("SELECT COUNT(*) FROM Movimento WHERE CodiceLottoOUT = @p0", B), Iz.EqualTo(0))
-        Assert.That(Leggi("SELECT COUNT(*) FROM Lotto WHERE CodiceLotto = @p0", B), Iz.EqualTo(0))
+        Assert.That(Valore("SELECT COUNT(*) FROM LottoOUT WHERE CodiceLotto = @p0", B), Iz.EqualTo(0))
+        Assert.That(Valore("SELECT COUNT(*) FROM Movimento WHERE CodiceLottoOUT = @p0", B), Iz.EqualTo(0))
+        Assert.That(Valore("SELECT COUNT(*) FROM Lotto WHERE CodiceLotto = @p0", B), Iz.EqualTo(0))
         Assert.That(Ingredienti(B), Iz.Empty)
         ' Without its processing step, the lot made from an incoming lot can go as well.
-        Assert.That(Leggi("SELECT COUNT(*) FROM AssociazioneLottiOUT WHERE CodiceLottoOUTAssociato = @p0", B), Iz.EqualTo(0))
+        Assert.That(Valore("SELECT COUNT(*) FROM AssociazioneLottiOUT WHERE CodiceLottoOUTAssociato = @p0", B), Iz.EqualTo(0))
         Dialoghi.Rispondi(DialogResult.Yes)
         Lotti(A).btnCancella.PerformClick()
-        Assert.That(Leggi("SELECT COUNT(*) FROM LottoOUT WHERE CodiceLotto = @p0", A), Iz.EqualTo(0))
+        Assert.That(Valore("SELECT COUNT(*) FROM LottoOUT WHERE CodiceLotto = @p0", A), Iz.EqualTo(0))
     End Sub
 
     <Test>
@@ -81,11 +81,11 @@ Public Class TestLottiOUT
         Dim A As String = LottoPesato(40)
         Dim B As String = NuovaLavorazione(A, 15, False)
 
-        Assert.That(Leggi("SELECT COUNT(*) FROM AssociazioneLottiOUT WHERE CodiceLottoOUT = @p0 AND CodiceLottoOUTAssociato = @p1", A, B), Iz.EqualTo(1))
-        Assert.That(CDec(Leggi("SELECT Quantita FROM LottoOUT WHERE CodiceLotto = @p0", A)), Iz.EqualTo(40D))
-        Assert.That(CDec(Leggi("SELECT QuantitaResidua FROM LottoOUT WHERE CodiceLotto = @p0", A)), Iz.EqualTo(25D))
-        Assert.That(CDec(Leggi("SELECT Quantita FROM LottoOUT WHERE CodiceLotto = @p0", B)), Iz.EqualTo(15D))
-        Assert.That(CDec(Leggi("SELECT QuantitaResidua FROM LottoOUT WHERE CodiceLotto = @p0", B)), Iz.EqualTo(15D))
+        Assert.That(Valore("SELECT COUNT(*) FROM AssociazioneLottiOUT WHERE CodiceLottoOUT = @p0 AND CodiceLottoOUTAssociato = @p1", A, B), Iz.EqualTo(1))
+        Assert.That(CDec(Valore("SELECT Quantita FROM LottoOUT WHERE CodiceLotto = @p0", A)), Iz.EqualTo(40D))
+        Assert.That(CDec(Valore("SELECT QuantitaResidua FROM LottoOUT WHERE CodiceLotto = @p0", A)), Iz.EqualTo(25D))
+        Assert.That(CDec(Valore("SELECT Quantita FROM LottoOUT WHERE CodiceLotto = @p0", B)), Iz.EqualTo(15D))
+        Assert.That(CDec(Valore("SELECT QuantitaResidua FROM LottoOUT WHERE CodiceLotto = @p0", B)), Iz.EqualTo(15D))
     End Sub
 
     <Test>
@@ -95,8 +95,8 @@ Public Class TestLottiOUT
         Dim OUT As String = NuovoLottoOUT(IN1, 40)
         AggiungiLottoIN(OUT, IN2, 5)
 
-        Assert.That(Leggi("SELECT Sequenza FROM AssociazioneLotti WHERE CodiceLottoIN = @p0 AND CodiceLottoOUT = @p1", IN2, OUT), Iz.EqualTo(1))
-        Assert.That(CDec(Leggi("SELECT QuantitaResidua FROM LottoIN WHERE CodiceLotto = @p0", IN2)), Iz.EqualTo(45D))
+        Assert.That(Valore("SELECT Sequenza FROM AssociazioneLotti WHERE CodiceLottoIN = @p0 AND CodiceLottoOUT = @p1", IN2, OUT), Iz.EqualTo(1))
+        Assert.That(CDec(Valore("SELECT QuantitaResidua FROM LottoIN WHERE CodiceLotto = @p0", IN2)), Iz.EqualTo(45D))
         Assert.That(Ingredienti(OUT), Iz.EqualTo({"Orata " & IN1, "Spigola " & IN2}))
     End Sub
 
@@ -254,9 +254,9 @@ Public Class TestLottiOUT
         Dim A As String = LottoPesato(40)
         Dim B As String = NuovaLavorazione(A, 15, True)
 
-        Assert.That(CDec(Leggi("SELECT QuantitaResidua FROM LottoOUT WHERE CodiceLotto = @p0", A)), Iz.EqualTo(25D))
-        Assert.That(CDec(Leggi("SELECT Quantita FROM LottoOUT WHERE CodiceLotto = @p0", B)), Iz.EqualTo(0D))
-        Assert.That(Leggi("SELECT COUNT(*) FROM Movimento WHERE CodiceLottoOUT = @p0", B), Iz.EqualTo(0))
+        Assert.That(CDec(Valore("SELECT QuantitaResidua FROM LottoOUT WHERE CodiceLotto = @p0", A)), Iz.EqualTo(25D))
+        Assert.That(CDec(Valore("SELECT Quantita FROM LottoOUT WHERE CodiceLotto = @p0", B)), Iz.EqualTo(0D))
+        Assert.That(Valore("SELECT COUNT(*) FROM Movimento WHERE CodiceLottoOUT = @p0", B), Iz.EqualTo(0))
     End Sub
 
     <Test>
@@ -269,8 +269,8 @@ Public Class TestLottiOUT
                       End Sub)
 
         Assert.That(Dialoghi.Messaggi, Has.Some.StartsWith("Il lotto non può subire modifiche"))
-        Assert.That(Leggi("SELECT Note FROM LottoOUT WHERE CodiceLotto = @p0", OUT), Iz.EqualTo("esportato"))
-        Assert.That(CDec(Leggi("SELECT Prezzo FROM LottoOUT WHERE CodiceLotto = @p0", OUT)), Iz.EqualTo(5D))
+        Assert.That(Valore("SELECT Note FROM LottoOUT WHERE CodiceLotto = @p0", OUT), Iz.EqualTo("esportato"))
+        Assert.That(CDec(Valore("SELECT Prezzo FROM LottoOUT WHERE CodiceLotto = @p0", OUT)), Iz.EqualTo(5D))
     End Sub
 
     <Test>
@@ -280,7 +280,7 @@ Public Class TestLottiOUT
         Lotti(OUT).btnCancella.PerformClick()
 
         Assert.That(Dialoghi.Messaggi, Has.Some.StartsWith("Il lotto non può subire modifiche"))
-        Assert.That(Leggi("SELECT COUNT(*) FROM LottoOUT WHERE CodiceLotto = @p0", OUT), Iz.EqualTo(1))
+        Assert.That(Valore("SELECT COUNT(*) FROM LottoOUT WHERE CodiceLotto = @p0", OUT), Iz.EqualTo(1))
     End Sub
 
     <Test>
@@ -290,7 +290,7 @@ Public Class TestLottiOUT
         Lotti(A).btnCancella.PerformClick()
 
         Assert.That(Dialoghi.Messaggi, Has.Some.EqualTo("Il lotto presenta sottolavorazioni e non può essere cancellato!"))
-        Assert.That(Leggi("SELECT COUNT(*) FROM LottoOUT WHERE CodiceLotto = @p0", A), Iz.EqualTo(1))
+        Assert.That(Valore("SELECT COUNT(*) FROM LottoOUT WHERE CodiceLotto = @p0", A), Iz.EqualTo(1))
     End Sub
 
     <Test>
@@ -301,7 +301,7 @@ Public Class TestLottiOUT
         Lotti(B).btnCancella.PerformClick()
 
         Assert.That(Dialoghi.Messaggi, Has.Some.EqualTo("Inpossibile eliminare il Lotto: esistono movimenti in bolla associati!"))
-        Assert.That(Leggi("SELECT COUNT(*) FROM LottoOUT WHERE CodiceLotto = @p0", B), Iz.EqualTo(1))
+        Assert.That(Valore("SELECT COUNT(*) FROM LottoOUT WHERE CodiceLotto = @p0", B), Iz.EqualTo(1))
     End Sub
 
     <Test>
@@ -336,8 +336,8 @@ Public Class TestLottiOUT
         Dialoghi.Quando(Of frmADDLottoOUT)(Sub(f) f.btnAnnulla.PerformClick())
         Lotti(OUT).btnModifica.PerformClick()
 
-        Assert.That(CDec(Leggi("SELECT QuantitaResidua FROM LottoIN WHERE CodiceLotto = @p0", IN1)), Iz.EqualTo(100D))
-        Assert.That(Leggi("SELECT Sequenza FROM AssociazioneLotti WHERE CodiceLottoIN = @p0 AND CodiceLottoOUT = @p1", IN2, OUT), Iz.EqualTo(0))
+        Assert.That(CDec(Valore("SELECT QuantitaResidua FROM LottoIN WHERE CodiceLotto = @p0", IN1)), Iz.EqualTo(100D))
+        Assert.That(Valore("SELECT Sequenza FROM AssociazioneLotti WHERE CodiceLottoIN = @p0 AND CodiceLottoOUT = @p1", IN2, OUT), Iz.EqualTo(0))
         Assert.That(Ingredienti(OUT), Iz.EqualTo({"Spigola " & IN2}))
     End Sub
 
@@ -526,20 +526,5 @@ Public Class TestLottiOUT
         End Using
         Return elenco
     End Function
-
-    Private Function Leggi(ByVal sql As String, ByVal ParamArray valori() As Object) As Object
-        Using cnn As New SqlConnection(Connessione.Cnn(0).ConnectionString)
-            Dim cmd As New SqlCommand(sql, cnn)
-            For i As Integer = 0 To valori.Length - 1
-                cmd.Parameters.AddWithValue("@p" & i, valori(i))
-            Next
-            cnn.Open()
-            Return cmd.ExecuteScalar
-        End Using
-    End Function
-
-    Private Sub Esegui(ByVal sql As String, ByVal ParamArray valori() As Object)
-        Leggi(sql, valori)
-    End Sub
 
 End Class

@@ -38,16 +38,6 @@ Public Class TestStampe
         Dialoghi.Azzera()
     End Sub
 
-    Private Sub esegui(ByVal sql As String)
-        PRIRIMEXLibrary.Connessione.Cnn(0).Open()
-        Try
-            Dim cmd As New SqlClient.SqlCommand(sql, PRIRIMEXLibrary.Connessione.Cnn(0))
-            cmd.ExecuteNonQuery()
-        Finally
-            PRIRIMEXLibrary.Connessione.Cnn(0).Close()
-        End Try
-    End Sub
-
     Private mostrata As frmStampa
 
     Private Sub chiudi(ByVal f As frmStampa)
@@ -97,7 +87,7 @@ Public Class TestStampe
         Dialoghi.Quando(Of frmOpzioniStampaGiacenze)(Sub(o)
                                                           o.rdbLotti.Checked = True
                                                           o.chkQtaZero.Checked = True
-                                                          o.BeginInvoke(New Action(AddressOf o.btnStampa.PerformClick))
+                                                          o.btnStampa.PerformClick()
                                                       End Sub)
         Dialoghi.Quando(Of frmStampa)(AddressOf chiudi)
         Avvio.FinestraPrincipale().ArticoliToolStripMenuItem.PerformClick()
@@ -219,7 +209,7 @@ Public Class TestStampe
         Dim pagine As Integer = 0
         Dim f As New frmStampa
         AddHandler f.PrintDocument1.PrintPage, Sub(s, e) pagine += 1
-        Dialoghi.Quando(Of frmStampa)(Sub(s) s.BeginInvoke(New Action(AddressOf s.btnStampa.PerformClick)))
+        Dialoghi.Quando(Of frmStampa)(Sub(s) s.btnStampa.PerformClick())
         Dialoghi.Quando(Of PrintPreviewDialog)(AddressOf anteprima)
         Dialoghi.Quando(Of frmStampa)(Sub(s) s.Close())
         f.avvia(Nothing, "BL", Nothing, Nothing, "Default", Nothing)

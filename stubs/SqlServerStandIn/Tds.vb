@@ -26,7 +26,6 @@ Public Class Connessione
     Private ReadOnly ricevuti As New Dictionary(Of Integer, UInteger)
     Private ReadOnly inviati As New Dictionary(Of Integer, UInteger)
     Private Shared ReadOnly colonneTabelle As New Dictionary(Of String, Object())
-    Private Shared ReadOnly Collazione As Byte() = {&H9, &H4, &HD0, &H0, &H34}
 
     Public Sub New(ByVal client As TcpClient)
         Me.client = client
@@ -186,7 +185,7 @@ Public Class Connessione
         pg = New NpgsqlConnection(Program.StringaPg)
         pg.Open()
         CambiaDatabase(If(db = "", "master", db), r)
-        r.EnvChange(7, Collazione, New Byte() {})
+        r.EnvChange(7, Risposta.Collazione, New Byte() {})
         If dimensione >= 512 AndAlso dimensione <= 32767 Then dimensionePacchetto = dimensione
         r.EnvChange(4, dimensionePacchetto.ToString(), "4096")
         Dim nome As Byte() = Encoding.Unicode.GetBytes("SQL Server")

@@ -128,7 +128,7 @@ Public Class Risposta
 
     Private ReadOnly flusso As New MemoryStream()
     Public ReadOnly W As New BinaryWriter(flusso)
-    Private Shared ReadOnly Collazione As Byte() = {&H9, &H4, &HD0, &H0, &H34}
+    Public Shared ReadOnly Collazione As Byte() = {&H9, &H4, &HD0, &H0, &H34}
 
     Public Function Dati() As Byte()
         Return flusso.ToArray()
