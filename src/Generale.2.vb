@@ -370,6 +370,9 @@ Partial Module Generale
         ' cmdLeggiTestataBolla uses INNER JOIN Clienti. A header whose Cliente is not in Clienti,
         ' for example one filed under another TipoUtente, returns no row.
         Generale.cmdLeggiTestataBolla.Parameters.Add(New SqlClient.SqlParameter("@Codice", SqlDbType.Int))
+        ' The same header for a customer's or a supplier's note, named from CliFor_View by TipoUtente.
+        Generale.cmdLeggiTestataBollaCliFor = New SqlClient.SqlCommand("SELECT TestataBolla.Codice, TestataBolla.Data, TestataBolla.Cliente, TestataBolla.Sede, CliFor_View.Descrizione, TestataBolla.TipoBolla, TestataBolla.NumeroBolla, TestataBolla.TipoUtente, TestataBolla.Note FROM TestataBolla LEFT OUTER JOIN CliFor_View ON TestataBolla.Cliente = CliFor_View.ID AND TestataBolla.TipoUtente = CliFor_View.TipoUtente WHERE (TestataBolla.Codice = @Codice)", Cnn(0))
+        Generale.cmdLeggiTestataBollaCliFor.Parameters.Add(New SqlClient.SqlParameter("@Codice", SqlDbType.Int))
         ' CliFor_View is joined on both ID and TipoUtente, so a code present under more than one
         ' TipoUtente matches only its own row. Headers with no matching site still appear, with a
         ' NULL Citta.

@@ -151,6 +151,7 @@ Partial Module Generale
     Public cmdTrovaIndiceSequenza As SqlCommand
 
     Public cmdLeggiTestataBolla As SqlCommand
+    Public cmdLeggiTestataBollaCliFor As SqlCommand
     Public cmdLeggiTestateBolla As SqlCommand
     Public cmdLeggiTestateBollaFiltrate As SqlCommand
     Public cmdAggiungiTestataBolla As SqlCommand

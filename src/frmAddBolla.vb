@@ -49,8 +49,8 @@ Public Class frmAddBolla
         Dim Sede As String = ""
 
         Cnn(0).Open()
-        cmdLeggiTestataBolla.Parameters.Item("@Codice").Value = CodBolla
-        dtr = cmdLeggiTestataBolla.ExecuteReader
+        cmdLeggiTestataBollaCliFor.Parameters.Item("@Codice").Value = CodBolla
+        dtr = cmdLeggiTestataBollaCliFor.ExecuteReader
         If dtr.Read Then
             DTData.Value = dtr.Item("Data")
             ' The type goes first, while the customer is still empty.

@@ -501,6 +501,7 @@ Public Class frmMain
     Private Sub ToolStripButton12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton12.Click
         If frmBolle.MdiParent Is Nothing Then frmBolle.MdiParent = Me
         frmBolle.Show()
+        frmBolle.Activate()
     End Sub
 
     ''' <summary>
@@ -508,9 +509,13 @@ Public Class frmMain
     ''' </summary>
     Private Sub AnnoCorrenteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AnnoCorrenteToolStripMenuItem.Click
         My.Settings.FiltroBolle = Not My.Settings.FiltroBolle
+        My.Settings.Save()
         AnnoCorrenteToolStripMenuItem.Checked = My.Settings.FiltroBolle
         For Each figlia As Form In Me.MdiChildren
-            If TypeOf figlia Is frmBolle Then CType(figlia, frmBolle).aggiornaDBG()
+            If TypeOf figlia Is frmBolle Then
+                CType(figlia, frmBolle).aggiornaDBG()
+                CType(figlia, frmBolle).caricaMovimentiBolla()
+            End If
         Next
     End Sub
 
@@ -528,7 +533,7 @@ Public Class frmMain
     ''' and become 'PRODOTTO'. All in one transaction.
     ''' </summary>
     Public Sub GeneraConferma(ByVal ListaBolle As List(Of Integer))
-        Dim Comandi() As SqlClient.SqlCommand = {cmdConferme, cmdConfermeRighe, cmdConfermeTotali, cmdModificaQtaConfRigheOrdine}
+        Dim Comandi() As SqlClient.SqlCommand = {cmdConferme, cmdConfermeRighe, cmdConfermeTotali, cmdModificaQtaConfRigheOrdine, settaSpedizioneBolle}
         Dim Testi As New List(Of String)
         Dim Conferme As DataTable
         Dim Conferma As DataRow
@@ -544,13 +549,16 @@ Public Class frmMain
             Testi.Add(cmd.CommandText)
             cmd.CommandText = cmd.CommandText.Replace("%WHERE%", "WHERE ( TestataBolla.Codice = @CodiceBolla )").Replace("%Codice%", "HAVING ( TestataBolla.Codice = @CodiceBolla )")
             cmd.Parameters.Add(New SqlClient.SqlParameter("@CodiceBolla", SqlDbType.Int))
-            cmd.Parameters.Item("@Data").Value = Today
+            If cmd IsNot settaSpedizioneBolle Then cmd.Parameters.Item("@Data").Value = Today
         Next
+        ' A confirmed note gets Spedizione, the confirmation date, so it is not offered again.
+        settaSpedizioneBolle.CommandText &= "WHERE ( TestataBolla.Codice = @CodiceBolla )"
+        settaSpedizioneBolle.Parameters.Item("@Spedizione").Value = Format(Today, "yyyyMMdd")
 
         Try
             Cnn(0).Open()
             TransactionReadCommitted_1 = Cnn(0).BeginTransaction(IsolationLevel.ReadCommitted)
-            For Each cmd As SqlClient.SqlCommand In {cmdConferme, cmdConfermeRighe, cmdConfermeTotali, cmdModificaQtaConfRigheOrdine, cmdLeggiTestataBolla, cmdLeggiSedeCliente, cmdNuovoPrenConfT, cmdNuovoPrenConfD}
+            For Each cmd As SqlClient.SqlCommand In {cmdConferme, cmdConfermeRighe, cmdConfermeTotali, cmdModificaQtaConfRigheOrdine, settaSpedizioneBolle, cmdLeggiTestataBollaCliFor, cmdLeggiSedeCliente, cmdNuovoPrenConfT, cmdNuovoPrenConfD}
                 cmd.Transaction = TransactionReadCommitted_1
             Next
 
@@ -563,8 +571,8 @@ Public Class frmMain
                 If Conferme.Rows.Count = 0 Then Continue For
                 Conferma = Conferme.Rows(0)
 
-                cmdLeggiTestataBolla.Parameters.Item("@Codice").Value = CodiceBolla
-                Testata = leggiPerConferma(cmdLeggiTestataBolla)
+                cmdLeggiTestataBollaCliFor.Parameters.Item("@Codice").Value = CodiceBolla
+                Testata = leggiPerConferma(cmdLeggiTestataBollaCliFor)
                 cmdLeggiSedeCliente.Parameters.Item("@Codice").Value = Conferma("Cliente")
                 cmdLeggiSedeCliente.Parameters.Item("@Sede").Value = Conferma("Sede")
                 Sede = leggiPerConferma(cmdLeggiSedeCliente)
@@ -604,7 +612,6 @@ Public Class frmMain
                     If Totali.Rows.Count > 0 Then
                         .Item("@NumeroColli").Value = Totali.Rows(0)("Colli").ToString
                         .Item("@PesoNettoTotale").Value = Totali.Rows(0)("Qta").ToString
-                        .Item("@PesoLordoTotale").Value = Totali.Rows(0)("Qta").ToString
                     End If
                 End With
                 cmdNuovoPrenConfT.ExecuteNonQuery()
@@ -627,6 +634,7 @@ Public Class frmMain
                 Next
 
                 cmdModificaQtaConfRigheOrdine.ExecuteNonQuery()
+                settaSpedizioneBolle.ExecuteNonQuery()
                 Generate += 1
             Next
 

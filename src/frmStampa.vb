@@ -61,6 +61,20 @@ Public Class frmStampa
         Return leggi(cmd)
     End Function
 
+    ''' <summary>
+    ''' DataScadenza holds a number of days: the column becomes the date Inizio plus those days, as
+    ''' the lists show it.
+    ''' </summary>
+    Private Sub mostraScadenza(ByVal t As DataTable, ByVal Inizio As String, ByVal Giorni As String)
+        Dim Scadenza As DataColumn = t.Columns.Add(Giorni & "_Data", GetType(Date))
+        Scadenza.SetOrdinal(t.Columns(Giorni).Ordinal)
+        For Each r As DataRow In t.Rows
+            If Not IsDBNull(r(Inizio)) And Not IsDBNull(r(Giorni)) Then r(Scadenza) = CDate(r(Inizio)).AddDays(Val(r(Giorni)))
+        Next
+        t.Columns.Remove(Giorni)
+        Scadenza.ColumnName = Giorni
+    End Sub
+
     Private Sub carica()
         Dim periodo As String = " dal " & Format(DataDa, "dd/MM/yyyy") & " al " & Format(DataA, "dd/MM/yyyy")
 
@@ -80,6 +94,8 @@ Public Class frmStampa
             Case "SC"
                 cmdRptSchedaProdotto.Parameters("@CodiceLottoOUT").Value = Codice
                 Tabella = leggi(cmdRptSchedaProdotto)
+                mostraScadenza(Tabella, "LottoOUT_DataProduzione", "LottoOUT_DataScadenza")
+                mostraScadenza(Tabella, "LottoIN_DataArrivo", "LottoIN_DataScadenza")
                 Intestazione = "Scheda prodotto - lotto " & Codice
                 If Tabella.Rows.Count > 0 Then
                     With Tabella.Rows(0)
@@ -92,6 +108,7 @@ Public Class frmStampa
             Case "LSTIN"
                 Intestazione = "Lotti in ingresso"
                 Tabella = Dati.DefaultView.ToTable(False, "CodiceLotto", "Articolo", "NomeLatino", "ZonaFAO", "MetodoCattura", "Fornitore", "LottoFornitore", "DataArrivo", "DataScadenza", "Quantita", "QuantitaResidua")
+                mostraScadenza(Tabella, "DataArrivo", "DataScadenza")
             Case "PG"
                 Intestazione = "Produzione" & periodo
                 Tabella = leggiPeriodo(cmdRptSchedaProdotto1)
@@ -123,8 +140,8 @@ Public Class frmStampa
     ''' </summary>
     Private Sub caricaBolla()
         Intestazione = "Bolla n. ________ del ____________" & vbCrLf & "Destinatario:" & vbCrLf & "Destinazione:"
-        cmdLeggiTestataBolla.Parameters("@Codice").Value = Val(Codice)
-        Dim Testata As DataTable = leggi(cmdLeggiTestataBolla)
+        cmdLeggiTestataBollaCliFor.Parameters("@Codice").Value = Val(Codice)
+        Dim Testata As DataTable = leggi(cmdLeggiTestataBollaCliFor)
         If Testata.Rows.Count > 0 Then
             With Testata.Rows(0)
                 Intestazione = .Item("TipoBolla") & " n. " & .Item("NumeroBolla") & " del " & String.Format("{0:dd/MM/yyyy}", .Item("Data")) & vbCrLf & _

@@ -12,7 +12,7 @@ Public Class TestBolle
     Public Sub Anagrafiche()
         Dati.Esegui("INSERT INTO Articoli (ID, Descrizione, Natura, BasePrice) VALUES ('B7-ART1', 'Articolo B7 uno', 22413313, 20), ('B7-ART2', 'Articolo B7 due', 22413313, 10)")
         Dati.Esegui("INSERT INTO Clienti (ID, Descrizione, Citta, ScontoTip1, ScontoTip2) VALUES ('B7C1', 'Cliente B7', 'Trieste', 10, 0)")
-        Dati.Esegui("INSERT INTO DBExport.dbo.CliFor (TipoUtente, ID, Descrizione) VALUES (3211264, 'B7C1', 'Cliente B7')")
+        Dati.Esegui("INSERT INTO DBExport.dbo.CliFor (TipoUtente, ID, Descrizione) VALUES (3211264, 'B7C1', 'Cliente B7'), (3211265, 'B7F1', 'Fornitore B7')")
         Dati.Esegui("INSERT INTO SediClienti (ID, Sede, Descrizione, Indirizzo, Cap, Citta, Provincia) VALUES ('B7C1', '01', 'Negozio', 'Riva 1', '34100', 'Trieste', 'TS'), ('B7C1', '02', 'Magazzino', 'Molo 2', '34100', 'Muggia', 'TS')")
         Dati.Esegui("INSERT INTO ArtCli (IDArticolo, IDCliente, PrzTipico, Sconto1, Sconto2) VALUES ('B7-ART1', 'B7C1', 10, 10, 5)")
     End Sub
@@ -130,16 +130,21 @@ Public Class TestBolle
     End Sub
 
     <Test>
-    Public Sub LaConfermaDaIlNumeroAllaBolla()
+    Public Sub LaConfermaDaIlNumeroAllaBollaDelFornitore()
         Dim codice As Integer = nuovaBolla(Today, {nuovoLotto("B7-ART1", 100, 50, 10), "10", "2", "20"})
+        Dati.Esegui("UPDATE TestataBolla SET Cliente = 'B7F1', Sede = '', TipoUtente = 3211265 WHERE Codice = " & codice)
         Dim bolle As frmBolle = apriBolle(codice)
-        Dialoghi.Quando(Of frmAddBolla)(Sub(f) f.btnConfermaBolla.PerformClick())
+        Dialoghi.Quando(Of frmAddBolla)(Sub(f)
+                                            f.btnConfermaBolla.PerformClick()
+                                            f.Close()
+                                        End Sub)
         Dialoghi.Rispondi(DialogResult.Yes)
         bolle.btnModifica.PerformClick()
 
         Dim numero As Object = Dati.Valore("SELECT NumeroBolla FROM TestataBolla WHERE Codice = " & codice)
         Assert.That(numero, Iz.Not.InstanceOf(Of DBNull))
         Assert.That(Dialoghi.Messaggi.Last, Iz.EqualTo("Bolla confermata con il numero " & numero))
+        Assert.That(Dati.Valore("SELECT Cliente + '/' + CAST(TipoUtente AS varchar(10)) FROM TestataBolla WHERE Codice = " & codice), Iz.EqualTo("B7F1/3211265"))
     End Sub
 
     <Test>
@@ -257,6 +262,15 @@ Public Class TestBolle
         Assert.That(Dati.Valore("SELECT RiferimentoOrdineCommittente + '/' + NColli FROM PrenConfD WHERE CodiceProdottoCommittente = 'B7-ART1'"), Iz.EqualTo(ordine & "/2"))
         Assert.That(Dati.Valore("SELECT RiferimentoOrdineCommittente + '/' + NColli FROM PrenConfD WHERE CodiceProdottoCommittente = 'B7-ART2'"), Iz.EqualTo("/1"))
         Assert.That(Dati.Valore("SELECT Stato + '/' + CAST(QtaCons AS varchar(10)) FROM MovimentoOrdine WHERE IDOrdineT = " & ordine), Iz.EqualTo("PRODOTTO/2"))
+
+        ' The confirmed notes are not offered again.
+        Dim offerte As New List(Of Integer)
+        Dialoghi.Quando(Of frmSceltaBolle)(Sub(f)
+                                               offerte.AddRange(f.DBGBolle.Rows.Cast(Of DataGridViewRow).Select(Function(r) CInt(r.Cells("Codice").Value)))
+                                               f.Close()
+                                           End Sub)
+        bolle.btnConferme.PerformClick()
+        Assert.That(offerte, Has.No.Member(bolla1).And.No.Member(bolla2))
     End Sub
 
     <Test>
@@ -268,7 +282,9 @@ Public Class TestBolle
         Dim anno As ToolStripMenuItem = Avvio.FinestraPrincipale().AnnoCorrenteToolStripMenuItem
 
         anno.PerformClick()
-        Assert.That({anno.Checked, elencate(vecchia), elencate(nuova)}, Iz.EqualTo({True, False, True}))
+        ' Reload reads back what was saved for the next start.
+        MySettings.Default.Reload()
+        Assert.That({MySettings.Default.FiltroBolle, anno.Checked, elencate(vecchia), elencate(nuova)}, Iz.EqualTo({True, True, False, True}))
         anno.PerformClick()
         Assert.That({anno.Checked, elencate(vecchia), elencate(nuova)}, Iz.EqualTo({False, True, True}))
     End Sub

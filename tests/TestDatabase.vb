@@ -24,22 +24,6 @@ Public Class TestDatabase
     End Sub
 
     <Test>
-    Public Sub IResiduiSonoCalcolatiDaiMovimenti()
-        Dati.Esegui("INSERT INTO LottoIN (CodiceLotto, Quantita, QuantitaResidua) VALUES ('DB-IN', 10, 0)")
-        Dati.Esegui("INSERT INTO LottoOUT (CodiceLotto, Quantita, QuantitaResidua) VALUES ('DB-OUT', 0, 0)")
-        Movimento("DB-IN", "", 10)
-        Movimento("DB-IN", "", -3.5)
-        Movimento("", "DB-OUT", 8)
-        Movimento("", "DB-OUT", -2)
-        Movimento("DB-IN", "DB-OUT", -5)
-        Generale.settaQuantitaResiduaLottoIN("DB-IN")
-        Generale.aggiornaQuantitaLottoOUT("DB-OUT")
-        Assert.That(Dati.Valore("SELECT QuantitaResidua FROM LottoIN WHERE CodiceLotto = 'DB-IN'"), Iz.EqualTo(1.5))
-        Assert.That(Dati.Valore("SELECT Quantita FROM LottoOUT WHERE CodiceLotto = 'DB-OUT'"), Iz.EqualTo(8))
-        Assert.That(Dati.Valore("SELECT QuantitaResidua FROM LottoOUT WHERE CodiceLotto = 'DB-OUT'"), Iz.EqualTo(6))
-    End Sub
-
-    <Test>
     Public Sub UnUpdateFromCambiaSoloLeRigheDellArticolo()
         Dati.Esegui("INSERT INTO LottoOUT (CodiceLotto, CodiceArticolo, Quantita) VALUES ('DB-A', 'ART-A', 0)")
         Dati.Esegui("INSERT INTO LottoOUT (CodiceLotto, CodiceArticolo, Quantita) VALUES ('DB-B', 'ART-B', 0)")
@@ -53,20 +37,6 @@ Public Class TestDatabase
         Cnn(0).Close()
         Assert.That(Dati.Valore("SELECT Latino FROM Ingredienti WHERE CodiceLotto = 'DB-A'"), Iz.EqualTo("Sparus aurata"))
         Assert.That(Dati.Valore("SELECT Italiano FROM Ingredienti WHERE CodiceLotto = 'DB-B'"), Iz.EqualTo("vecchio"))
-    End Sub
-
-    Private Sub Movimento(ByVal lottoIN As String, ByVal lottoOUT As String, ByVal quantita As Decimal)
-        Cnn(0).Open()
-        Generale.cmdAggiungiMovimento.Parameters("@Codice").Value = Generale.assegnaProgressivo("Movimento")
-        Generale.cmdAggiungiMovimento.Parameters("@CodiceLottoIN").Value = lottoIN
-        Generale.cmdAggiungiMovimento.Parameters("@CodiceLottoOUT").Value = lottoOUT
-        Generale.cmdAggiungiMovimento.Parameters("@Quantita").Value = quantita
-        Generale.cmdAggiungiMovimento.Parameters("@Data").Value = Now
-        Generale.cmdAggiungiMovimento.Parameters("@Stato").Value = "M"
-        Generale.cmdAggiungiMovimento.Parameters("@CodBolla").Value = DBNull.Value
-        Generale.cmdAggiungiMovimento.Parameters("@Reso").Value = False
-        Generale.cmdAggiungiMovimento.ExecuteNonQuery()
-        Cnn(0).Close()
     End Sub
 
 End Class

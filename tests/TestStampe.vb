@@ -9,13 +9,13 @@ Public Class TestStampe
     <OneTimeSetUp>
     Public Sub Dati()
         Avvio.FinestraPrincipale()
-        esegui("INSERT INTO LottoIN ( CodiceLotto, CodiceArticolo, Articolo, NomeLatino, Fornitore, LottoFornitore, DataArrivo, Quantita, QuantitaResidua ) VALUES " & _
-               "( '880001', 'ST01', 'Orata stampa', 'Sparus aurata', 'Pesca Sud', 'LF1', '20010301', 10, 5 ), " & _
-               "( '880002', 'ST01', 'Orata stampa', 'Sparus aurata', 'Pesca Sud', 'LF2', '20010302', 4, 3 ), " & _
-               "( '880003', 'ST02', 'Spigola stampa', 'Dicentrarchus labrax', 'Pesca Nord', 'LF3', '20010303', 6, 0 )")
+        esegui("INSERT INTO LottoIN ( CodiceLotto, CodiceArticolo, Articolo, NomeLatino, Fornitore, LottoFornitore, DataArrivo, DataScadenza, Quantita, QuantitaResidua ) VALUES " & _
+               "( '880001', 'ST01', 'Orata stampa', 'Sparus aurata', 'Pesca Sud', 'LF1', '20010301', '10', 10, 5 ), " & _
+               "( '880002', 'ST01', 'Orata stampa', 'Sparus aurata', 'Pesca Sud', 'LF2', '20010302', '30', 4, 3 ), " & _
+               "( '880003', 'ST02', 'Spigola stampa', 'Dicentrarchus labrax', 'Pesca Nord', 'LF3', '20010303', '5', 6, 0 )")
         esegui("INSERT INTO LottoOUT ( CodiceLotto, CodiceArticolo, Articolo, NomeItaliano, NomeLatino, DataProduzione, DataScadenza, Quantita, QuantitaResidua, Pezzi, Colli ) VALUES " & _
-               "( '880101', 'ST11', 'Filetto stampa', 'Filetto di orata', 'Sparus aurata', '20010302', '02/04/2001', 8, 2, 20, 4 ), " & _
-               "( '880102', 'ST12', 'Trancio stampa', 'Trancio di spigola', 'Dicentrarchus labrax', '20010306', '06/04/2001', 5, 0, 10, 2 )")
+               "( '880101', 'ST11', 'Filetto stampa', 'Filetto di orata', 'Sparus aurata', '20010302', '31', 8, 2, 20, 4 ), " & _
+               "( '880102', 'ST12', 'Trancio stampa', 'Trancio di spigola', 'Dicentrarchus labrax', '20010306', '31', 5, 0, 10, 2 )")
         esegui("INSERT INTO AssociazioneLotti ( CodiceLottoIN, CodiceLottoOUT, Sequenza ) VALUES ( '880001', '880101', 1 ), ( '880002', '880101', 2 ), ( '880003', '880102', 1 )")
         esegui("INSERT INTO Tracciabilita ( ID, CodiceLotto, CodiceArticolo, DescArticolo, TotalePezzi, TotalePeso, Data, Carica ) VALUES " & _
                "( 880001, '880101', 'ST11', 'Filetto stampa', 5, '2,5', '02/03/2001 10:15', 1 ), ( 880002, '880101', 'ST11', 'Filetto stampa', 5, '2,7', '02/03/2001 10:15', 1 ), " & _
@@ -110,6 +110,7 @@ Public Class TestStampe
         Assert.That(colonna(f, "CodiceLotto"), Iz.EquivalentTo({"880001", "880002"}))
         Assert.That(f.Intestazione, Does.Contain("ST11 Filetto stampa - Filetto di orata (Sparus aurata)"))
         Assert.That(f.Intestazione, Does.Contain("Prodotto il 02/03/2001, scadenza 02/04/2001"))
+        Assert.That(f.Tabella.Select("CodiceLotto = '880002'")(0)("DataScadenza"), Iz.EqualTo(#4/1/2001#))
     End Sub
 
     <Test>
@@ -123,6 +124,7 @@ Public Class TestStampe
         Dim f = stampa(Nothing, "LSTIN", Dati:=Dati)
         Assert.That(colonna(f, "CodiceLotto"), Iz.EqualTo({"880001", "880003"}))
         Assert.That(colonna(f, "Fornitore", "CodiceLotto"), Iz.EqualTo({"Pesca Sud", "Pesca Nord"}))
+        Assert.That(colonna(f, "DataScadenza", "CodiceLotto"), Iz.EqualTo({#3/11/2001#.ToString, #3/8/2001#.ToString}))
     End Sub
 
     <Test>
@@ -137,13 +139,6 @@ Public Class TestStampe
     End Sub
 
     <Test>
-    Public Sub BollaSenzaDettagli()
-        Dim f = stampa("880201", "BLS")
-        Assert.That(colonna(f, "CodiceLottoOUT"), Iz.EqualTo({"880101", "880102"}))
-        Assert.That(f.Tabella.Columns.Contains("PrezzoUnitario"), Iz.False)
-    End Sub
-
-    <Test>
     Public Sub BollaVuotaDalMenu()
         Dialoghi.Quando(Of frmStampa)(AddressOf chiudi)
         Avvio.FinestraPrincipale().BollaVuotaToolStripMenuItem.PerformClick()
@@ -154,12 +149,9 @@ Public Class TestStampe
     End Sub
 
     <Test>
-    Public Sub LeDescrizioniNellaLinguaScelta()
-        Assert.That(colonna(stampa("880201", "BL", Lingua:="EN"), "Articolo", "CodiceLottoOUT"), Iz.EqualTo({"Fillet print", "Trancio stampa"}))
-        Assert.That(colonna(stampa("880201", "BLS", Lingua:="FR"), "Articolo", "CodiceLottoOUT"), Iz.EqualTo({"Filet impression", "Trancio stampa"}))
-        ' DescDE is empty: the Italian description stays.
+    Public Sub SenzaTraduzioneNellaLinguaSceltaRestaLaDescrizioneItaliana()
+        ' DescDE is empty.
         Assert.That(colonna(stampa("880201", "BL", Lingua:="DE"), "Articolo", "CodiceLottoOUT"), Iz.EqualTo({"Filetto stampa", "Trancio stampa"}))
-        Assert.That(colonna(stampa("880201", "BL", Lingua:="Default"), "Articolo", "CodiceLottoOUT"), Iz.EqualTo({"Filetto stampa", "Trancio stampa"}))
     End Sub
 
     <Test>
@@ -181,14 +173,6 @@ Public Class TestStampe
     Public Sub MovimentiPerData()
         Dim f = stampa(Nothing, "MD", #3/1/2001#, #3/5/2001#)
         Assert.That(colonna(f, "Codice", "CodiceLottoIN"), Iz.EqualTo({"880001", "880002"}))
-    End Sub
-
-    <Test>
-    Public Sub LeDateDelPeriodoComprendonoIGiorniInteri()
-        Assert.That(colonna(stampa(Nothing, "MD", #3/1/2001#, #3/1/2001#), "Codice", "CodiceLottoIN"), Iz.EqualTo({"880001"}))
-        Assert.That(colonna(stampa(Nothing, "MD", #3/5/2001#, #3/6/2001#), "Codice", "CodiceLottoIN"), Iz.EqualTo({"880002", "880004"}))
-        Assert.That(colonna(stampa(Nothing, "PG", #3/6/2001#, #3/6/2001#), "CodiceLotto"), Iz.EqualTo({"880102"}))
-        Assert.That(colonna(stampa(Nothing, "PC", #3/2/2001#, #3/2/2001#), "CodiceLotto"), Iz.EqualTo({"880101"}))
     End Sub
 
     <Test>

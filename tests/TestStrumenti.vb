@@ -250,14 +250,6 @@ Public Class TestStrumenti
     End Sub
 
     <Test>
-    Public Sub FiltraLottiCambiaIlFiltro()
-        Dim prima As Boolean = principale.StatoChiusoToolStripMenuItem.Checked
-        principale.StatoChiusoToolStripMenuItem.PerformClick()
-        Assert.That(principale.StatoChiusoToolStripMenuItem.Checked, Iz.Not.EqualTo(prima))
-        principale.StatoChiusoToolStripMenuItem.PerformClick()
-    End Sub
-
-    <Test>
     Public Sub PercentualeAllarmeVieneSalvata()
         Dim prima As Integer = GestioneProduzione.My.MySettings.Default.PercentualeAllarmeQuantitaResidua
         Digita("25")

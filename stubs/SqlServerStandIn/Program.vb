@@ -2,7 +2,7 @@
 ' to PostgreSQL, so that the program's own System.Data.SqlClient code runs unchanged. Each SQL Server
 ' database is a PostgreSQL schema of one PostgreSQL database.
 '   SqlServerStandIn --port 14330 --pg "<Npgsql connection string>"
-'                    [--reset <Database>] [--load <Database> <file.sql>]... [--load-only]
+'                    [--reset <Database>] [--load <Database> <file.sql>]...
 ' --reset drops and recreates the database's schema; --load runs a T-SQL file (batches separated by
 ' lines GO) in the database, before listening.
 
@@ -17,7 +17,6 @@ Module Program
 
     Sub Main(ByVal args As String())
         Dim porta As Integer = 14330
-        Dim soloCaricamento As Boolean = False
         Dim operazioni As New List(Of String())
         Dim i As Integer = 0
         While i < args.Length
@@ -26,7 +25,6 @@ Module Program
                 Case "--pg" : StringaPg = args(i + 1) : i += 1
                 Case "--reset" : operazioni.Add({args(i + 1)}) : i += 1
                 Case "--load" : operazioni.Add({args(i + 1), args(i + 2)}) : i += 2
-                Case "--load-only" : soloCaricamento = True
             End Select
             i += 1
         End While
@@ -42,7 +40,6 @@ Module Program
                 End If
             Next
         End Using
-        If soloCaricamento Then Return
 
         Dim ascoltatori As New List(Of TcpListener) From {New TcpListener(IPAddress.Loopback, porta)}
         If Socket.OSSupportsIPv6 Then ascoltatori.Add(New TcpListener(IPAddress.IPv6Loopback, porta))
