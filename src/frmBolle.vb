@@ -59,8 +59,8 @@ Public Class frmBolle
         Cnn(0).Open()
 
 
-        cmdLeggiTestataBolla.Parameters.Item("@Codice").Value = CodBolla
-        dtr = cmdLeggiTestataBolla.ExecuteReader
+        cmdLeggiTestataBollaCliFor.Parameters.Item("@Codice").Value = CodBolla
+        dtr = cmdLeggiTestataBollaCliFor.ExecuteReader
 
         ' A non-null NumeroBolla marks a confirmed note, which cannot be deleted. If no header row
         ' is found, the deletion goes ahead.
@@ -155,8 +155,8 @@ Public Class frmBolle
         If (frmMain.mnuDisabilitaControlloModifiche.Checked = False) Then
             Cnn(0).Open()
 
-            cmdLeggiTestataBolla.Parameters.Item("@Codice").Value = CodBolla
-            dtr = cmdLeggiTestataBolla.ExecuteReader
+            cmdLeggiTestataBollaCliFor.Parameters.Item("@Codice").Value = CodBolla
+            dtr = cmdLeggiTestataBollaCliFor.ExecuteReader
 
             If dtr.Read Then
                 If (Not dtr.Item("NumeroBolla") Is System.Convert.DBNull) Then

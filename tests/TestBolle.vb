@@ -150,8 +150,9 @@ Public Class TestBolle
     <Test>
     Public Sub UnaBollaConfermataNonSiModificaNeSiCancella()
         Dim codice As Integer = nuovaBolla(Today)
-        Dati.Esegui("UPDATE TestataBolla SET NumeroBolla = 1 WHERE Codice = " & codice)
+        Dati.Esegui("UPDATE TestataBolla SET NumeroBolla = 1, Cliente = 'B7F1', Sede = '', TipoUtente = 3211265 WHERE Codice = " & codice)
         Dim bolle As frmBolle = apriBolle(codice)
+        Dialoghi.Quando(Of frmAddBolla)(Sub(f) f.Close())
         bolle.btnModifica.PerformClick()
         bolle.btnCancella.PerformClick()
 
