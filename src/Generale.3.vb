@@ -149,6 +149,7 @@ Partial Module Generale
             Cnn(0).Close()
         Catch ex As Exception
             MsgBox(ex.Message)
+            Exit Sub
         Finally
             If Cnn(0).State = ConnectionState.Open Then Cnn(0).Close()
         End Try
@@ -161,16 +162,18 @@ Partial Module Generale
 
         Dim cmdCercaCodiceOut As New SqlClient.SqlCommand("SELECT CodiceLottoOUT FROM AssociazioneLottiOUT WHERE CodiceLottoOUTAssociato = @CodiceLotto", Cnn(0))
         cmdCercaCodiceOut.Parameters.Add("@CodiceLotto", SqlDbType.NVarChar, 50)
-        ' Each pass moves to the lot that the current one is associated to. When no row is found,
-        ' ExecuteScalar gives Nothing, which equals "" in VB and ends the loop with Corrente at
-        ' the top of the chain. The chain must not loop back on itself, or this never ends.
-        Do
-            Corrente = UltimoLotto
-            cmdCercaCodiceOut.Parameters.Item("@CodiceLotto").Value = Corrente
-            UltimoLotto = cmdCercaCodiceOut.ExecuteScalar
-        Loop Until UltimoLotto = ""
-
-        Cnn(0).Close()
+        Try
+            ' Each pass moves to the lot that the current one is associated to. When no row is found,
+            ' ExecuteScalar gives Nothing, which equals "" in VB and ends the loop with Corrente at
+            ' the top of the chain. The chain must not loop back on itself, or this never ends.
+            Do
+                Corrente = UltimoLotto
+                cmdCercaCodiceOut.Parameters.Item("@CodiceLotto").Value = Corrente
+                UltimoLotto = cmdCercaCodiceOut.ExecuteScalar
+            Loop Until UltimoLotto = ""
+        Finally
+            Cnn(0).Close()
+        End Try
 
         Dim ordine As Long = 0
         Cnn(1).Open()
@@ -220,27 +223,30 @@ Partial Module Generale
         cmdQuantitaCaricataLottoOUT.Parameters.Item("@CodiceLottoOUT").Value = CodiceLottoOUT
         Dim Quantita As Decimal
         Dim QuantitaResidua As Decimal
-        Dim rs As SqlDataReader = cmdQuantitaCaricataLottoOUT.ExecuteReader
-        If rs.Read Then
-            If rs.Item("Quantita").ToString = "" Then
-                Quantita = 0
-            Else
-                Quantita = formattaDecimal(rs.Item("Quantita"))
+        Try
+            Dim rs As SqlDataReader = cmdQuantitaCaricataLottoOUT.ExecuteReader
+            If rs.Read Then
+                If rs.Item("Quantita").ToString = "" Then
+                    Quantita = 0
+                Else
+                    Quantita = formattaDecimal(rs.Item("Quantita"))
+                End If
             End If
-        End If
-        rs.Close()
+            rs.Close()
 
-        cmdQuantitaResiduaLottoOUT.Parameters.Item("@CodiceLottoOUT").Value = CodiceLottoOUT
-        rs = cmdQuantitaResiduaLottoOUT.ExecuteReader
-        If rs.Read Then
-            If rs.Item("Quantita").ToString = "" Then
-                QuantitaResidua = 0
-            Else
-                QuantitaResidua = formattaDecimal(rs.Item("Quantita"))
+            cmdQuantitaResiduaLottoOUT.Parameters.Item("@CodiceLottoOUT").Value = CodiceLottoOUT
+            rs = cmdQuantitaResiduaLottoOUT.ExecuteReader
+            If rs.Read Then
+                If rs.Item("Quantita").ToString = "" Then
+                    QuantitaResidua = 0
+                Else
+                    QuantitaResidua = formattaDecimal(rs.Item("Quantita"))
+                End If
             End If
-        End If
-        rs.Close()
-        Cnn(1).Close()
+            rs.Close()
+        Finally
+            Cnn(1).Close()
+        End Try
 
         Try
             Cnn(1).Open()
@@ -290,7 +296,7 @@ Partial Module Generale
         End Try
         Return ""
     End Function
-    Public Function saveTextToFile(ByVal strData As String, ByVal FullPath As String, Optional ByVal ErrInfo As String = "") As Boolean
+    Public Function saveTextToFile(ByVal strData As String, ByVal FullPath As String, Optional ByRef ErrInfo As String = "") As Boolean
 
         Dim bAns As Boolean = False
         Dim objReader As System.IO.StreamWriter

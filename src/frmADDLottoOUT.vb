@@ -64,11 +64,12 @@ Public Class frmADDLottoOUT
         If Nuovo = True Then 'AGGIUNTA DI UN NUOVO LOTTO
 
             Dim Codice As Long
-            ' A counter value of 0 is treated as failure, and Load stops before reading any data.
+            ' A counter value of 0 is treated as failure, and the form closes before reading any data.
             Codice = Generale.assegnaProgressivo("CodiceLotto")
 
             If Codice = 0 Then
                 MsgBox("Errore nella creazione del Codice Lotto !", MsgBoxStyle.Exclamation)
+                Me.Close()
                 Exit Sub
             Else
                 ' The counter is padded to 8 digits and followed by the two-digit year, so counter
@@ -475,11 +476,11 @@ Public Class frmADDLottoOUT
                     If Reader.Read Then
                         riga1 = Reader("riga1").ToString
                         riga2 = Reader("riga2").ToString
-                        etichetta = Reader("etichetta").ToString
+                        etichetta = Val(Reader("etichetta").ToString)
                     Else
                         riga1 = ""
                         riga2 = ""
-                        etichetta = ""
+                        etichetta = 0
                     End If
                     ' The reader is closed before the connection, and Cnn(1) is closed before the
                     ' label insert runs.
@@ -530,6 +531,7 @@ Public Class frmADDLottoOUT
                     ' Cnn(0) is closed only if it is still open, so a failed Open does not throw
                     ' again here.
                     If Connessione.Cnn(0).State = ConnectionState.Open Then Connessione.Cnn(0).Close()
+                    If Connessione.Cnn(1).State = ConnectionState.Open Then Connessione.Cnn(1).Close()
                 End Try
             Else
                 'LOTTO MODIFICATO
@@ -586,11 +588,11 @@ Public Class frmADDLottoOUT
                     If Reader.Read Then
                         riga1 = Reader("riga1").ToString
                         riga2 = Reader("riga2").ToString
-                        etichetta = Reader("etichetta").ToString
+                        etichetta = Val(Reader("etichetta").ToString)
                     Else
                         riga1 = ""
                         riga2 = ""
-                        etichetta = ""
+                        etichetta = 0
                     End If
                     Reader.Close()
                     Connessione.Cnn(1).Close()
@@ -624,6 +626,7 @@ Public Class frmADDLottoOUT
                     End Try
                 Finally
                     If Connessione.Cnn(0).State = ConnectionState.Open Then Connessione.Cnn(0).Close()
+                    If Connessione.Cnn(1).State = ConnectionState.Open Then Connessione.Cnn(1).Close()
                 End Try
 
             End If

@@ -46,10 +46,10 @@ Public Class frmAddLottoIN
         If Nuovo Then
             Dim Progressivo As Long
             Progressivo = assegnaProgressivo("CodiceLotto")
-            ' Zero from assegnaProgressivo is treated as failure. The lists are then not loaded
-            ' and BTCodiceLotto stays empty.
+            ' Zero from assegnaProgressivo is treated as failure, and the form closes.
             If Progressivo = 0 Then
                 MsgBox("Errore nella creazione del Codice Lotto !", MsgBoxStyle.Exclamation)
+                Me.Close()
                 Exit Sub
             Else
                 ' This is the eight-digit progressive followed by the last two digits of the

@@ -10,6 +10,10 @@ Public Class frmAddMovimenti
     ''' </summary>
     Private qtaAppoggio As Decimal = 0
     ''' <summary>
+    ''' Lot code of the movement being edited, as stored, set by caricaDati.
+    ''' </summary>
+    Private lottoAppoggio As String = ""
+    ''' <summary>
     ''' Fields are cleared first, because the same form instance can be shown again. ShowDialog
     ''' blocks until the dialog closes.
     ''' </summary>
@@ -29,10 +33,10 @@ Public Class frmAddMovimenti
             chkReso.Checked = False
             chkReso.Visible = True
         End If
+        Me.CodiceMovimento = Codice
         If Nuovo = True Then
             Me.ShowDialog()
         Else
-            Me.CodiceMovimento = Codice
             caricaDati(Codice)
             Me.ShowDialog()
         End If
@@ -52,6 +56,7 @@ Public Class frmAddMovimenti
             Else
                 BTCodiceLotto.Text = dr("CodiceLottoOut").ToString
             End If
+            lottoAppoggio = BTCodiceLotto.Text
             'caricamento del caricamento/scaricamento
             qtaAppoggio = formattaDecimal(CStr(dr("Quantita")))
             ' The sign of the stored quantity picks Carico or Scarico. The text box always shows
@@ -116,10 +121,10 @@ Public Class frmAddMovimenti
                     Exit Sub
                 End If
                 ' When editing, the stored signed quantity of this movement is taken back out of
-                ' the residual before checking. For example, with a residual of 10 and an old
-                ' unload of -4, up to 14 may be unloaded. If the old movement was a load of +4,
-                ' only 6 may be unloaded.
-                If Nuovo = False And rbtScarico.Checked = True And (CDec(formattaDecimal(CStr(dr("QuantitaResidua")))) - qtaAppoggio) < CDec(formattaDecimal(BTQuantitaPrelevata.Text)) Then
+                ' the residual of its own lot before checking. For example, with a residual of 10
+                ' and an old unload of -4, up to 14 may be unloaded. If the old movement was a load
+                ' of +4, only 6 may be unloaded. Another lot is checked against its own residual.
+                If Nuovo = False And rbtScarico.Checked = True And (CDec(formattaDecimal(CStr(dr("QuantitaResidua")))) - IIf(BTCodiceLotto.Text = lottoAppoggio, qtaAppoggio, 0)) < CDec(formattaDecimal(BTQuantitaPrelevata.Text)) Then
                     MsgBox("Quantità elevata: non ce ne a sufficienza!", MsgBoxStyle.Exclamation)
                     dr.Close()
                     Connessione.Cnn(1).Close()
@@ -145,7 +150,7 @@ Public Class frmAddMovimenti
                     Connessione.Cnn(0).Close()
                     Exit Sub
                 End If
-                If Nuovo = False And rbtScarico.Checked = True And (CDec(formattaDecimal(CStr(dr("QuantitaResidua")))) - qtaAppoggio) < CDec(formattaDecimal(BTQuantitaPrelevata.Text)) Then
+                If Nuovo = False And rbtScarico.Checked = True And (CDec(formattaDecimal(CStr(dr("QuantitaResidua")))) - IIf(BTCodiceLotto.Text = lottoAppoggio, qtaAppoggio, 0)) < CDec(formattaDecimal(BTQuantitaPrelevata.Text)) Then
                     MsgBox("Quantità elevata: non ce ne a sufficienza!", MsgBoxStyle.Exclamation)
                     dr.Close()
                     Connessione.Cnn(0).Close()
@@ -216,11 +221,13 @@ Public Class frmAddMovimenti
                     cmdModificaMovimento.Parameters("@CodiceLottoOUT").Value = ""
                     cmdModificaMovimento.ExecuteNonQuery()
                     settaQuantitaResiduaLottoIN(BTCodiceLotto.Text)
+                    If lottoAppoggio <> BTCodiceLotto.Text Then settaQuantitaResiduaLottoIN(lottoAppoggio)
                 Else
                     cmdModificaMovimento.Parameters("@CodiceLottoIN").Value = ""
                     cmdModificaMovimento.Parameters("@CodiceLottoOUT").Value = BTCodiceLotto.Text
                     cmdModificaMovimento.ExecuteNonQuery()
                     aggiornaQuantitaLottoOUT(BTCodiceLotto.Text)
+                    If lottoAppoggio <> BTCodiceLotto.Text Then aggiornaQuantitaLottoOUT(lottoAppoggio)
                 End If
                 Me.Close()
             Catch ex As Exception

@@ -53,48 +53,49 @@ Public Class frmAssociaArticoli_Nomi
         Dim drArticoli As SqlDataReader
 
         PRIRIMEXLibrary.Connessione.Cnn(0).Open()
+        Try
+            cmdCercaAssociazioneArticoloNomi.Parameters("@CodiceArticolo").Value = BTCodiceArticolo.Text
+            drArticoli = cmdCercaAssociazioneArticoloNomi.ExecuteReader
 
-        cmdCercaAssociazioneArticoloNomi.Parameters("@CodiceArticolo").Value = BTCodiceArticolo.Text
-        drArticoli = cmdCercaAssociazioneArticoloNomi.ExecuteReader
+            ' An existing row for the article code gets its names updated; otherwise a new row is
+            ' inserted, so each code keeps a single link.
+            If drArticoli.Read() Then
+                If Not drArticoli Is Nothing Then
+                    With drArticoli
+                        Try
+                            cmdModificaAssociazioneNomiArticolo.Parameters("@NomeItaliano").Value = BTNomeItaliano.Text
+                            cmdModificaAssociazioneNomiArticolo.Parameters("@NomeLatino").Value = BTNomeLatino.Text
+                            cmdModificaAssociazioneNomiArticolo.Parameters("@CodiceArticolo").Value = BTCodiceArticolo.Text
 
-        ' An existing row for the article code gets its names updated; otherwise a new row is
-        ' inserted, so each code keeps a single link.
-        If drArticoli.Read() Then
-            If Not drArticoli Is Nothing Then
-                With drArticoli
-                    Try
-                        cmdModificaAssociazioneNomiArticolo.Parameters("@NomeItaliano").Value = BTNomeItaliano.Text
-                        cmdModificaAssociazioneNomiArticolo.Parameters("@NomeLatino").Value = BTNomeLatino.Text
-                        cmdModificaAssociazioneNomiArticolo.Parameters("@CodiceArticolo").Value = BTCodiceArticolo.Text
+                            cmdModificaAssociazioneNomiArticolo.ExecuteNonQuery()
 
-                        cmdModificaAssociazioneNomiArticolo.ExecuteNonQuery()
+                            ' The fields are cleared only after a successful save; on failure they
+                            ' keep their values so the user can retry.
+                            pulisciCampi()
+                        Catch ex As Exception
+                            MsgBox("Associazione non riuscita!")
+                        End Try
+                    End With
+                End If
+            Else
+                Try
+                    cmdNuovaAssociazioneNomiArticolo.Parameters("@CodiceArticolo").Value = BTCodiceArticolo.Text
+                    cmdNuovaAssociazioneNomiArticolo.Parameters("@NomeItaliano").Value = BTNomeItaliano.Text
+                    cmdNuovaAssociazioneNomiArticolo.Parameters("@NomeLatino").Value = BTNomeLatino.Text
 
-                        ' The fields are cleared only after a successful save; on failure they
-                        ' keep their values so the user can retry.
-                        pulisciCampi()
-                    Catch ex As Exception
-                        MsgBox("Associazione non riuscita!")
-                    End Try
-                End With
+                    cmdNuovaAssociazioneNomiArticolo.ExecuteNonQuery()
+
+                    pulisciCampi()
+                Catch ex As Exception
+                    MsgBox("Associazione non riuscita!")
+                End Try
             End If
-        Else
-            Try
-                cmdNuovaAssociazioneNomiArticolo.Parameters("@CodiceArticolo").Value = BTCodiceArticolo.Text
-                cmdNuovaAssociazioneNomiArticolo.Parameters("@NomeItaliano").Value = BTNomeItaliano.Text
-                cmdNuovaAssociazioneNomiArticolo.Parameters("@NomeLatino").Value = BTNomeLatino.Text
 
-                cmdNuovaAssociazioneNomiArticolo.ExecuteNonQuery()
-
-                pulisciCampi()
-            Catch ex As Exception
-                MsgBox("Associazione non riuscita!")
-            End Try
-        End If
-
-        ' These run after either branch because save errors are caught inside them.
-        drArticoli.Close()
-
-        PRIRIMEXLibrary.Connessione.Cnn(0).Close()
+            ' This runs after either branch because save errors are caught inside them.
+            drArticoli.Close()
+        Finally
+            PRIRIMEXLibrary.Connessione.Cnn(0).Close()
+        End Try
     End Sub
 
     Private Sub pulisciCampi()

@@ -16,9 +16,12 @@ Public Class frmClienti
         Dim adapter As New SqlClient.SqlDataAdapter(cmdLeggiClienti)
         Dim dt As New DataTable
         PRIRIMEXLibrary.Connessione.Cnn(0).Open()
-        adapter.Fill(dt)
-        DBGClienti.DataSource = dt
-        PRIRIMEXLibrary.Connessione.Cnn(0).Close()
+        Try
+            adapter.Fill(dt)
+            DBGClienti.DataSource = dt
+        Finally
+            PRIRIMEXLibrary.Connessione.Cnn(0).Close()
+        End Try
     End Sub
 
     Private Sub frmClienti_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

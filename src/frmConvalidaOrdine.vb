@@ -1,8 +1,9 @@
 Public Class frmConvalidaOrdine
 
     Private Sub frmConvalidaOrdine_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' Any close, by OK or the window box, saves edits. GetChanges returns Nothing when nothing
-        ' changed, so Update is skipped.
+        ' Any close, by OK or the window box, saves edits, the row still being edited included.
+        ' GetChanges returns Nothing when nothing changed, so Update is skipped.
+        Me.MovimentoOrdineBindingSource.EndEdit()
         If Not Me.DBGestioneProduzioneDataSet.MovimentoOrdine Is Nothing AndAlso Not Me.DBGestioneProduzioneDataSet.MovimentoOrdine.GetChanges() Is Nothing Then
             Me.MovimentoOrdineTableAdapter.Update(Me.DBGestioneProduzioneDataSet.MovimentoOrdine)
             Me.DBGestioneProduzioneDataSet.MovimentoOrdine.AcceptChanges()

@@ -28,10 +28,12 @@ Public Class frmDatiBilancia
 		' is only hidden in the grid.
 		da.UpdateCommand = cb.GetUpdateCommand
 		PRIRIMEXLibrary.Connessione.Cnn(0).Open()
-		da.Fill(Tabella)			'carico il datatable
-		DBGDatiBilancia.DataSource = Tabella.DefaultView 'imposto il datatable come sorgente del datagrid
-
-		PRIRIMEXLibrary.Connessione.Cnn(0).Close()
+		Try
+			da.Fill(Tabella)			'carico il datatable
+			DBGDatiBilancia.DataSource = Tabella.DefaultView 'imposto il datatable come sorgente del datagrid
+		Finally
+			PRIRIMEXLibrary.Connessione.Cnn(0).Close()
+		End Try
 
 		DBGDatiBilancia.Columns("ID").Visible = False
 
@@ -43,8 +45,9 @@ Public Class frmDatiBilancia
 
 
 	Private Sub btnConferma_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConferma.Click
-		' Commits the cell still being edited so that Update sends it too.
+		' Commits the cell still being edited, and then its row, so that Update sends it too.
 		DBGDatiBilancia.EndEdit()
+		Me.BindingContext(DBGDatiBilancia.DataSource).EndCurrentEdit()
 		da.Update(Tabella)
 		Me.Close()
 

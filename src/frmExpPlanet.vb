@@ -44,13 +44,15 @@ Public Class frmExpPlanet
     End Sub
 
     Private Sub applicaModifiche()
+        ' The row still being edited is ended first, so GetChanges sees it.
+        Me.ProduzionePlanetBindingSource.EndEdit()
         Dim dtbModificati As DataTable = Me.DBGestioneProduzioneDataSet.ProduzionePlanet.GetChanges
         Dim dtrRigaCorrente As DataRow
 
         ' GetChanges returns Nothing when there are no pending inserts, edits or deletes, so no
         ' update is sent.
         If Not dtbModificati Is Nothing Then
-            For Each dtrRigaCorrente In dtbModificati.Rows
+            For Each dtrRigaCorrente In Me.DBGestioneProduzioneDataSet.ProduzionePlanet.Rows
                 If dtrRigaCorrente.RowState = DataRowState.Modified Then
                     With dtrRigaCorrente
                         .BeginEdit()
@@ -249,120 +251,123 @@ Public Class frmExpPlanet
 
         ' The reader must be closed before Cnn(0) is closed or opened again further down.
         Cnn(0).Open()
-        rdrExpPlanet = cmdLeggiProduzionePlanet.ExecuteReader()
-        While rdrExpPlanet.Read()
+        Try
+            rdrExpPlanet = cmdLeggiProduzionePlanet.ExecuteReader()
+            While rdrExpPlanet.Read()
 
-            ' Every field is padded on the left with spaces to a fixed width. PadLeft never
-            ' shortens, so a value longer than its width widens the record and shifts every later
-            ' field.
-            strPlanet01_IDORDINEPRODUZIONE = CStr(rdrExpPlanet.Item("IDOrdineProduzione")).PadLeft(10, " ")
+                ' Every field is padded on the left with spaces to a fixed width. PadLeft never
+                ' shortens, so a value longer than its width widens the record and shifts every later
+                ' field.
+                strPlanet01_IDORDINEPRODUZIONE = CStr(rdrExpPlanet.Item("IDOrdineProduzione")).PadLeft(10, " ")
 
-            ' Format uses the current culture, so a comma decimal separator is replaced by a
-            ' point. Example: 18 gives "18,0000", then "   18.0000" at width 10.
-            strPlanet10_QUANTITA = Format(rdrExpPlanet.Item("Quantita"), "##0.0000").Replace(",", ".").PadLeft(10, " ")
-            strPlanet12_FASCIA_PREZZO = CStr(rdrExpPlanet.Item("FasciaPrezzo")).PadLeft(70, " ")
-            strPlanet04_CODICELOTTO = CStr(rdrExpPlanet.Item("CodiceLotto")).PadLeft(15, " ")
-            strPlanet03_CODICEARTICOLO = CStr(rdrExpPlanet.Item("CodiceArticolo")).PadLeft(15, " ")
-            strPlanet05_BARCODE = CStr(rdrExpPlanet.Item("BarCode")).PadLeft(13, " ")
-            strPlanet09_DESCRIZIONE = CStr(rdrExpPlanet.Item("Italiano")).PadLeft(70, " ")
-            strPlanet093_DESCRIZ2 = CStr(rdrExpPlanet.Item("Latino")).PadLeft(70, " ")
+                ' Format uses the current culture, so a comma decimal separator is replaced by a
+                ' point. Example: 18 gives "18,0000", then "   18.0000" at width 10.
+                strPlanet10_QUANTITA = Format(rdrExpPlanet.Item("Quantita"), "##0.0000").Replace(",", ".").PadLeft(10, " ")
+                strPlanet12_FASCIA_PREZZO = CStr(rdrExpPlanet.Item("FasciaPrezzo")).PadLeft(70, " ")
+                strPlanet04_CODICELOTTO = CStr(rdrExpPlanet.Item("CodiceLotto")).PadLeft(15, " ")
+                strPlanet03_CODICEARTICOLO = CStr(rdrExpPlanet.Item("CodiceArticolo")).PadLeft(15, " ")
+                strPlanet05_BARCODE = CStr(rdrExpPlanet.Item("BarCode")).PadLeft(13, " ")
+                strPlanet09_DESCRIZIONE = CStr(rdrExpPlanet.Item("Italiano")).PadLeft(70, " ")
+                strPlanet093_DESCRIZ2 = CStr(rdrExpPlanet.Item("Latino")).PadLeft(70, " ")
 
-            strPlanet06_PREZZO_LISTINO = Format(rdrExpPlanet.Item("Prezzo"), "##0.0000").Replace(",", ".")
-            Dim dtmDataCongelamento As Date
-            ' The list price is raised by FasciaPrezzo percent, then by IVA percent. Example: 5.63
-            ' with 10 and 10 gives 6.193, then 6.8123, written as "    6.8123".
-            Dim dblPrezzoDeiCaspiacci As Decimal = rdrExpPlanet.Item("Prezzo") + ((rdrExpPlanet.Item("Prezzo") * rdrExpPlanet.Item("FasciaPrezzo")) / 100)
-            'Aggiungo l'Iva e ciò nonostante rmane incasinato il prezzo
-            dblPrezzoDeiCaspiacci = dblPrezzoDeiCaspiacci + ((dblPrezzoDeiCaspiacci * rdrExpPlanet.Item("IVA")) / 100)
-            strPlanet06_PREZZO = Format(dblPrezzoDeiCaspiacci, "##0.0000").Replace(",", ".").PadLeft(10, " ")
-
-
-            ' CStr throws on DBNull, so the query must return a non-null value for every column
-            ' read with CStr here. Only INGR1DataCongelamento is checked for null.
-            strDEFormat = CStr(rdrExpPlanet.Item("Stato")).PadLeft(70, " ")
-            strTemp_RIF = CStr(rdrExpPlanet.Item("Produzione")).PadLeft(70, " ")
-            strPlanet40_ETICHETTA = CStr(rdrExpPlanet.Item("Etichetta")).PadLeft(10, " ")
-
-            ' Repeats the article code. It is already at least 15 wide, so PadLeft adds nothing.
-            strEtic = strPlanet03_CODICEARTICOLO.PadLeft(15, " ")
-            strPlanet37_Data_Congel = CStr(rdrExpPlanet.Item("Temperatura")).PadLeft(70, " ")
-            strPlanet35_Congel = CStr(rdrExpPlanet.Item("Additivi")).PadLeft(70, " ")
-            strPlanet11_SCADENZA = CStr(rdrExpPlanet.Item("Scadenza")).PadLeft(10, " ")
-            strPlanet38_FLAGCONGELAM = CStr(rdrExpPlanet.Item("Glassatura")).PadLeft(70, " ")
-            strPlanet38_ScadDecongel = CStr(rdrExpPlanet.Item("ScadenzaDecongelato")).PadLeft(70, " ")
-
-            strPlanet38_NOMEMATPRIMA_Italiano = CStr(rdrExpPlanet.Item("INGR1Italiano")).PadLeft(70, " ")
-            strPlanet38_NOMEMATPRIMA_Latino = CStr(rdrExpPlanet.Item("INGR1Latino")).PadLeft(70, " ")
-            strPlanet36_Paese = CStr(rdrExpPlanet.Item("INGR1Paese")).PadLeft(70, " ")
-            strPlanet36_ZonaFAO = CStr(rdrExpPlanet.Item("INGR1ZonaFAO")).PadLeft(70, " ")
-            strPlanet36_Metodo = CStr(rdrExpPlanet.Item("INGR1Metodo")).PadLeft(70, " ")
-
-            ' DBNull and an empty string both give ten blanks, so the column width stays the same.
-            If Not rdrExpPlanet.Item("INGR1DataCongelamento") Is Convert.DBNull _
-                                AndAlso CStr(rdrExpPlanet.Item("INGR1DataCongelamento")) <> "" Then
-                dtmDataCongelamento = CType(rdrExpPlanet.Item("INGR1DataCongelamento"), Date)
-                ' The "/" in the pattern takes the current culture's date separator. A "."
-                ' separator would come out as ":". With "/" the field is exactly 10 characters,
-                ' e.g. "02/06/2012".
-                strPlanet92_DATACONS = Format(dtmDataCongelamento.Date, "dd/MM/yyyy").Replace(".", ":").ToString.PadLeft(10, " ")
-            Else
-                dtmDataCongelamento = Nothing
-                strPlanet92_DATACONS = "".PadLeft(10, " ")
-            End If
-
-            STRPlanet23_Temp_Stocc_Max_Amb = CStr(rdrExpPlanet.Item("INGR1Congelatore")).PadLeft(70, " ")
-            STRPlanet22_Temp_Conos_Prep_Trasp = CStr(rdrExpPlanet.Item("INGR1Sequenza")).PadLeft(70, " ")
+                strPlanet06_PREZZO_LISTINO = Format(rdrExpPlanet.Item("Prezzo"), "##0.0000").Replace(",", ".")
+                Dim dtmDataCongelamento As Date
+                ' The list price is raised by FasciaPrezzo percent, then by IVA percent. Example: 5.63
+                ' with 10 and 10 gives 6.193, then 6.8123, written as "    6.8123".
+                Dim dblPrezzoDeiCaspiacci As Decimal = rdrExpPlanet.Item("Prezzo") + ((rdrExpPlanet.Item("Prezzo") * rdrExpPlanet.Item("FasciaPrezzo")) / 100)
+                'Aggiungo l'Iva e ciò nonostante rmane incasinato il prezzo
+                dblPrezzoDeiCaspiacci = dblPrezzoDeiCaspiacci + ((dblPrezzoDeiCaspiacci * rdrExpPlanet.Item("IVA")) / 100)
+                strPlanet06_PREZZO = Format(dblPrezzoDeiCaspiacci, "##0.0000").Replace(",", ".").PadLeft(10, " ")
 
 
-            ' Width 5 here, and the order in the record below differs from the table above. The
-            ' concatenation is what is written.
-            strPlanet40_LINEAPROD = CStr(rdrExpPlanet.Item("LineaProduzione")).PadLeft(5, " ")
-            strPlanet08_CONFEZIONE = CStr(rdrExpPlanet.Item("Confezione")).PadLeft(15, " ")
-            strPlanet41_IDETICHETTACARTONE = CStr(rdrExpPlanet.Item("EtichettaCartone")).PadLeft(10, " ")
+                ' CStr throws on DBNull, so the query must return a non-null value for every column
+                ' read with CStr here. Only INGR1DataCongelamento is checked for null.
+                strDEFormat = CStr(rdrExpPlanet.Item("Stato")).PadLeft(70, " ")
+                strTemp_RIF = CStr(rdrExpPlanet.Item("Produzione")).PadLeft(70, " ")
+                strPlanet40_ETICHETTA = CStr(rdrExpPlanet.Item("Etichetta")).PadLeft(10, " ")
 
-            strPlanet_Ordinamento = CStr(rdrExpPlanet.Item("Ordinamento")).PadLeft(70, " ")
+                ' Repeats the article code. It is already at least 15 wide, so PadLeft adds nothing.
+                strEtic = strPlanet03_CODICEARTICOLO.PadLeft(15, " ")
+                strPlanet37_Data_Congel = CStr(rdrExpPlanet.Item("Temperatura")).PadLeft(70, " ")
+                strPlanet35_Congel = CStr(rdrExpPlanet.Item("Additivi")).PadLeft(70, " ")
+                strPlanet11_SCADENZA = CStr(rdrExpPlanet.Item("Scadenza")).PadLeft(10, " ")
+                strPlanet38_FLAGCONGELAM = CStr(rdrExpPlanet.Item("Glassatura")).PadLeft(70, " ")
+                strPlanet38_ScadDecongel = CStr(rdrExpPlanet.Item("ScadenzaDecongelato")).PadLeft(70, " ")
 
-            ' When every value fits its width, a record is 153 characters of short fields plus 17
-            ' fields of 70, so 1343 characters, then CRLF. Nothing is written between fields, so
-            ' the order must stay as it is.
-            strExpPlanet = strExpPlanet & strPlanet01_IDORDINEPRODUZIONE _
-                                        & strPlanet02_TIPORIGA _
-                                        & strPlanet07_UM1 _
-                                        & strPlanet40_LINEAPROD _
-                                        & strEtic _
-                                        & strPlanet03_CODICEARTICOLO _
-                                        & strPlanet04_CODICELOTTO _
-                                        & strPlanet08_CONFEZIONE _
-                                        & strPlanet05_BARCODE _
-                                        & strPlanet06_PREZZO _
-                                        & strPlanet40_ETICHETTA _
-                                        & strPlanet41_IDETICHETTACARTONE _
-                                        & strPlanet11_SCADENZA _
-                                        & strPlanet10_QUANTITA _
-                                        & strPlanet92_DATACONS _
-                                        & strPlanet09_DESCRIZIONE _
-                                        & strPlanet093_DESCRIZ2 _
-                                        & strDEFormat _
-                                        & strTemp_RIF _
-                                        & strPlanet36_Paese _
-                                        & strPlanet36_Metodo _
-                                        & strPlanet36_ZonaFAO _
-                                        & strPlanet37_Data_Congel _
-                                        & strPlanet35_Congel _
-                                        & STRPlanet23_Temp_Stocc_Max_Amb _
-                                        & strPlanet38_FLAGCONGELAM _
-                                        & strPlanet38_ScadDecongel _
-                                        & strPlanet38_NOMEMATPRIMA_Latino _
-                                        & strPlanet38_NOMEMATPRIMA_Italiano _
-                                        & STRPlanet22_Temp_Conos_Prep_Trasp _
-                                        & strPlanet12_FASCIA_PREZZO _
-                                        & strPlanet_Ordinamento _
-                                        & vbCrLf
+                strPlanet38_NOMEMATPRIMA_Italiano = CStr(rdrExpPlanet.Item("INGR1Italiano")).PadLeft(70, " ")
+                strPlanet38_NOMEMATPRIMA_Latino = CStr(rdrExpPlanet.Item("INGR1Latino")).PadLeft(70, " ")
+                strPlanet36_Paese = CStr(rdrExpPlanet.Item("INGR1Paese")).PadLeft(70, " ")
+                strPlanet36_ZonaFAO = CStr(rdrExpPlanet.Item("INGR1ZonaFAO")).PadLeft(70, " ")
+                strPlanet36_Metodo = CStr(rdrExpPlanet.Item("INGR1Metodo")).PadLeft(70, " ")
 
-        End While
+                ' DBNull and an empty string both give ten blanks, so the column width stays the same.
+                If Not rdrExpPlanet.Item("INGR1DataCongelamento") Is Convert.DBNull _
+                                    AndAlso CStr(rdrExpPlanet.Item("INGR1DataCongelamento")) <> "" Then
+                    dtmDataCongelamento = CType(rdrExpPlanet.Item("INGR1DataCongelamento"), Date)
+                    ' The "/" in the pattern takes the current culture's date separator. A "."
+                    ' separator would come out as ":". With "/" the field is exactly 10 characters,
+                    ' e.g. "02/06/2012".
+                    strPlanet92_DATACONS = Format(dtmDataCongelamento.Date, "dd/MM/yyyy").Replace(".", ":").ToString.PadLeft(10, " ")
+                Else
+                    dtmDataCongelamento = Nothing
+                    strPlanet92_DATACONS = "".PadLeft(10, " ")
+                End If
 
-        rdrExpPlanet.Close()
-        Cnn(0).Close()
+                STRPlanet23_Temp_Stocc_Max_Amb = CStr(rdrExpPlanet.Item("INGR1Congelatore")).PadLeft(70, " ")
+                STRPlanet22_Temp_Conos_Prep_Trasp = CStr(rdrExpPlanet.Item("INGR1Sequenza")).PadLeft(70, " ")
+
+
+                ' Width 5 here, and the order in the record below differs from the table above. The
+                ' concatenation is what is written.
+                strPlanet40_LINEAPROD = CStr(rdrExpPlanet.Item("LineaProduzione")).PadLeft(5, " ")
+                strPlanet08_CONFEZIONE = CStr(rdrExpPlanet.Item("Confezione")).PadLeft(15, " ")
+                strPlanet41_IDETICHETTACARTONE = CStr(rdrExpPlanet.Item("EtichettaCartone")).PadLeft(10, " ")
+
+                strPlanet_Ordinamento = CStr(rdrExpPlanet.Item("Ordinamento")).PadLeft(70, " ")
+
+                ' When every value fits its width, a record is 153 characters of short fields plus 17
+                ' fields of 70, so 1343 characters, then CRLF. Nothing is written between fields, so
+                ' the order must stay as it is.
+                strExpPlanet = strExpPlanet & strPlanet01_IDORDINEPRODUZIONE _
+                                            & strPlanet02_TIPORIGA _
+                                            & strPlanet07_UM1 _
+                                            & strPlanet40_LINEAPROD _
+                                            & strEtic _
+                                            & strPlanet03_CODICEARTICOLO _
+                                            & strPlanet04_CODICELOTTO _
+                                            & strPlanet08_CONFEZIONE _
+                                            & strPlanet05_BARCODE _
+                                            & strPlanet06_PREZZO _
+                                            & strPlanet40_ETICHETTA _
+                                            & strPlanet41_IDETICHETTACARTONE _
+                                            & strPlanet11_SCADENZA _
+                                            & strPlanet10_QUANTITA _
+                                            & strPlanet92_DATACONS _
+                                            & strPlanet09_DESCRIZIONE _
+                                            & strPlanet093_DESCRIZ2 _
+                                            & strDEFormat _
+                                            & strTemp_RIF _
+                                            & strPlanet36_Paese _
+                                            & strPlanet36_Metodo _
+                                            & strPlanet36_ZonaFAO _
+                                            & strPlanet37_Data_Congel _
+                                            & strPlanet35_Congel _
+                                            & STRPlanet23_Temp_Stocc_Max_Amb _
+                                            & strPlanet38_FLAGCONGELAM _
+                                            & strPlanet38_ScadDecongel _
+                                            & strPlanet38_NOMEMATPRIMA_Latino _
+                                            & strPlanet38_NOMEMATPRIMA_Italiano _
+                                            & STRPlanet22_Temp_Conos_Prep_Trasp _
+                                            & strPlanet12_FASCIA_PREZZO _
+                                            & strPlanet_Ordinamento _
+                                            & vbCrLf
+
+            End While
+
+            rdrExpPlanet.Close()
+        Finally
+            Cnn(0).Close()
+        End Try
 
         ' ExpPlanetFolder is joined without a separator, so the setting must end with one. If
         ' IMPORT.SEM exists, nothing is written or marked as exported. Mono's File.Exists does not
@@ -373,11 +378,14 @@ Public Class frmExpPlanet
             ' written.
             File.WriteAllText(My.Settings.ExpPlanetFolder & "IMPORT.TXT", strExpPlanet, Encoding.GetEncoding(1252))
             Cnn(0).Open()
-            ' Runs after IMPORT.TXT is written. If either update throws, the text file stays on
-            ' disk without IMPORT.SEM.
-            cmdAggiornaMovOrdiniEsportati.ExecuteNonQuery()
-            cmdAggiornaMovProduzioneEsportate.ExecuteNonQuery()
-            Cnn(0).Close()
+            Try
+                ' Runs after IMPORT.TXT is written. If either update throws, the text file stays on
+                ' disk without IMPORT.SEM.
+                cmdAggiornaMovOrdiniEsportati.ExecuteNonQuery()
+                cmdAggiornaMovProduzioneEsportate.ExecuteNonQuery()
+            Finally
+                Cnn(0).Close()
+            End Try
 
             ' The empty lock file is written last, so it only appears once the data file is
             ' complete and the rows are marked.

@@ -20,9 +20,12 @@ Public Class frmFornitori
         Dim DA As New SqlDataAdapter(cmdLeggiFornitori)
         Dim DT As New DataTable
         Cnn(0).Open()
-        DA.Fill(DT)
-        Me.DBGFornitori.DataSource = DT
-        Cnn(0).Close()
+        Try
+            DA.Fill(DT)
+            Me.DBGFornitori.DataSource = DT
+        Finally
+            Cnn(0).Close()
+        End Try
     End Sub
 
     Private Sub btnConferma_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConferma.Click

@@ -232,6 +232,7 @@ Public Class frmLottiIN
                     TransactionReadCommitted.Commit()
 
                 Catch exc_rb As Exception
+                    MsgBox("Errore nella cancellazione del LottoIN : " & exc_rb.Message)
                     Try
                         TransactionReadCommitted.Rollback()
                     Catch exc2 As Exception
@@ -381,31 +382,34 @@ Public Class frmLottiIN
         End If
 
         Connessione.Cnn(1).Open()
-        cmdLeggiLottoIN.Parameters("@CodiceLotto").Value = Codice
-        drLett = cmdLeggiLottoIN.ExecuteReader
-        If drLett.Read() Then
-            ' The lot code must be numeric, because CLng throws otherwise.
-            CodProd = CLng(Codice).ToString
-            ' These fields are assigned straight to strings and dates, so a NULL in any of them
-            ' throws. DataCongelamento is the only one checked for NULL.
-            nomeArticolo = drLett("Articolo")
-            NomeProdLat = drLett("NomeLatino")
-            metodo = drLett("MetodoCattura")
-            paeseOrigine = drLett("PaeseDiOrigine")
-            zonaFAO = drLett("ZonaFAO")
-            DataProd = drLett("DataArrivo")
-            ScadenzaStr = drLett("DataScadenza")
-            If Not drLett("DataCongelamento") Is DBNull.Value Then
-                DataCongel = drLett("DataCongelamento")
-            Else
-                DataCongel = New Date()
-            End If
-            statoFisico = drLett("StatoFisico")
-            taglia = drLett("Taglia")
+        Try
+            cmdLeggiLottoIN.Parameters("@CodiceLotto").Value = Codice
+            drLett = cmdLeggiLottoIN.ExecuteReader
+            If drLett.Read() Then
+                ' The lot code must be numeric, because CLng throws otherwise.
+                CodProd = CLng(Codice).ToString
+                ' These fields are assigned straight to strings and dates, so a NULL in any of them
+                ' throws. DataCongelamento is the only one checked for NULL.
+                nomeArticolo = drLett("Articolo")
+                NomeProdLat = drLett("NomeLatino")
+                metodo = drLett("MetodoCattura")
+                paeseOrigine = drLett("PaeseDiOrigine")
+                zonaFAO = drLett("ZonaFAO")
+                DataProd = drLett("DataArrivo")
+                ScadenzaStr = drLett("DataScadenza")
+                If Not drLett("DataCongelamento") Is DBNull.Value Then
+                    DataCongel = drLett("DataCongelamento")
+                Else
+                    DataCongel = New Date()
+                End If
+                statoFisico = drLett("StatoFisico")
+                taglia = drLett("Taglia")
 
-        End If
-        drLett.Close()
-        Connessione.Cnn(1).Close()
+            End If
+            drLett.Close()
+        Finally
+            Connessione.Cnn(1).Close()
+        End Try
 
         ' Only an empty devicecontext after reading the template counts as success. Any other
         ' value skips the label without a message.

@@ -13,7 +13,7 @@ Public Class frmLottiOUT
         Dim CodiceLotto As String
 
         ' The two menu flags give four queries. The three inline ones keep only lots produced in
-        ' the last 356 days, add Chiuso = 0 when StatoChiuso is checked, and add QuantitaResidua
+        ' the last 365 days, add Chiuso = 0 when StatoChiuso is checked, and add QuantitaResidua
         ' <> 0 when QuantitaResidueNulle is checked.
         If Not frmMain.QuantitaResidueNulleToolStripMenuItem.Checked And Not frmMain.StatoChiusoToolStripMenuItem.Checked Then
             Dad = New SqlClient.SqlDataAdapter(cmdLeggiLottiOUT)
@@ -21,13 +21,13 @@ Public Class frmLottiOUT
         ElseIf Not frmMain.QuantitaResidueNulleToolStripMenuItem.Checked And frmMain.StatoChiusoToolStripMenuItem.Checked Then
             ' DataScad is DataProduzione plus DataScadenza days. For example, a lot produced on
             ' day 1 with DataScadenza 10 gets DataScad on day 11.
-            Dad = New SqlClient.SqlDataAdapter(New SqlClient.SqlCommand("SELECT CodiceLotto, DataProduzione, CodiceArticolo, Articolo, NomeItaliano, NomeLatino, DataScadenza, dateadd(dd,cast(DataScadenza as int),DataProduzione) as DataScad, Quantita, Prezzo, Pezzi, QuantitaResidua, TipologiaProduzione, Glassatura, Temperatura, Additivi, Colli, Note FROM LottoOUT WHERE ( Chiuso = 0  AND DataProduzione >= dateadd(dd,-356,getdate()) )  ORDER BY CodiceLotto ", Connessione.Cnn(0)))
+            Dad = New SqlClient.SqlDataAdapter(New SqlClient.SqlCommand("SELECT CodiceLotto, DataProduzione, CodiceArticolo, Articolo, NomeItaliano, NomeLatino, DataScadenza, dateadd(dd,cast(DataScadenza as int),DataProduzione) as DataScad, Quantita, Prezzo, Pezzi, QuantitaResidua, TipologiaProduzione, Glassatura, Temperatura, Additivi, Colli, Note FROM LottoOUT WHERE ( Chiuso = 0  AND DataProduzione >= dateadd(dd,-365,getdate()) )  ORDER BY CodiceLotto ", Connessione.Cnn(0)))
 
         ElseIf frmMain.QuantitaResidueNulleToolStripMenuItem.Checked And frmMain.StatoChiusoToolStripMenuItem.Checked Then
-            Dad = New SqlClient.SqlDataAdapter(New SqlClient.SqlCommand("SELECT CodiceLotto, DataProduzione, CodiceArticolo, Articolo, NomeItaliano, NomeLatino, DataScadenza, dateadd(dd,cast(DataScadenza as int),DataProduzione) as DataScad ,Quantita, Prezzo, Pezzi, QuantitaResidua, TipologiaProduzione, Glassatura, Temperatura, Additivi, Colli, Note FROM LottoOUT WHERE ( Chiuso = 0 AND QuantitaResidua <> 0 AND DataProduzione >= dateadd(dd,-356,getdate()) ) ORDER BY CodiceLotto ", Connessione.Cnn(0)))
+            Dad = New SqlClient.SqlDataAdapter(New SqlClient.SqlCommand("SELECT CodiceLotto, DataProduzione, CodiceArticolo, Articolo, NomeItaliano, NomeLatino, DataScadenza, dateadd(dd,cast(DataScadenza as int),DataProduzione) as DataScad ,Quantita, Prezzo, Pezzi, QuantitaResidua, TipologiaProduzione, Glassatura, Temperatura, Additivi, Colli, Note FROM LottoOUT WHERE ( Chiuso = 0 AND QuantitaResidua <> 0 AND DataProduzione >= dateadd(dd,-365,getdate()) ) ORDER BY CodiceLotto ", Connessione.Cnn(0)))
 
         ElseIf frmMain.QuantitaResidueNulleToolStripMenuItem.Checked And Not frmMain.StatoChiusoToolStripMenuItem.Checked Then
-            Dad = New SqlClient.SqlDataAdapter(New SqlClient.SqlCommand("SELECT CodiceLotto, DataProduzione, CodiceArticolo, Articolo, NomeItaliano, NomeLatino, DataScadenza, dateadd(dd,cast(DataScadenza as int),DataProduzione) as DataScad ,Quantita, Prezzo, Pezzi, QuantitaResidua, TipologiaProduzione, Glassatura, Temperatura, Additivi, Colli, Note FROM LottoOUT WHERE ( QuantitaResidua <> 0 AND DataProduzione >= dateadd(dd,-356,getdate()) ) ORDER BY CodiceLotto ", Connessione.Cnn(0)))
+            Dad = New SqlClient.SqlDataAdapter(New SqlClient.SqlCommand("SELECT CodiceLotto, DataProduzione, CodiceArticolo, Articolo, NomeItaliano, NomeLatino, DataScadenza, dateadd(dd,cast(DataScadenza as int),DataProduzione) as DataScad ,Quantita, Prezzo, Pezzi, QuantitaResidua, TipologiaProduzione, Glassatura, Temperatura, Additivi, Colli, Note FROM LottoOUT WHERE ( QuantitaResidua <> 0 AND DataProduzione >= dateadd(dd,-365,getdate()) ) ORDER BY CodiceLotto ", Connessione.Cnn(0)))
 
         End If
 
@@ -40,11 +40,14 @@ Public Class frmLottiOUT
         End If
 
         Connessione.Cnn(0).Open()
-        Dad.Fill(Dt)
-        ' A new DataTable brings a new DefaultView, so any RowFilter set from the article filter
-        ' box is dropped on every refresh.
-        DBGLottiOUT.DataSource = Dt.DefaultView
-        Connessione.Cnn(0).Close()
+        Try
+            Dad.Fill(Dt)
+            ' A new DataTable brings a new DefaultView, so any RowFilter set from the article filter
+            ' box is dropped on every refresh.
+            DBGLottiOUT.DataSource = Dt.DefaultView
+        Finally
+            Connessione.Cnn(0).Close()
+        End Try
 
         If CodiceLotto <> "" Then
             Dim r As Long
@@ -250,41 +253,42 @@ RIPETI:
 
                 Connessione.Cnn(0).Open()
 
-                ' All deletions share one transaction on Cnn(0). A failed commit is rolled back,
-                ' and the connection is closed in every case.
-                TransactionReadCommitted = Connessione.Cnn(0).BeginTransaction(IsolationLevel.ReadCommitted)
-
-                'CANCELLAZIONE LOTTO
-                cmdCancellaLottoOUT.Transaction = TransactionReadCommitted
-                cmdCancellaLottoOUT.Parameters("@CodiceLotto").Value = CodiceLotto
-                cmdCancellaLottoOUT.ExecuteNonQuery()
-
-                'CANCELLAZIONE ASSOCIAZIONI LOTTO
-                cmdCancellaAssociazioniLotto.Transaction = TransactionReadCommitted
-                cmdCancellaAssociazioniLotto.Parameters("@CodiceLottoOUT").Value = CodiceLotto
-                cmdCancellaAssociazioniLotto.ExecuteNonQuery()
-
-                'CANCELLAZIONE ASSOCIAZIONI LOTTOOUT
-                cmdCancellaAssociazioniLottoOUT.Transaction = TransactionReadCommitted
-                cmdCancellaAssociazioniLottoOUT.Parameters("@CodiceLottoOUTAssociato").Value = CodiceLotto
-                cmdCancellaAssociazioniLottoOUT.ExecuteNonQuery()
-
-                'CANCELLAZIONE MOVIMENTI LOTTO
-                cmdCancellaMovimentiAssociazioneCodiceOUT.Transaction = TransactionReadCommitted
-                cmdCancellaMovimentiAssociazioneCodiceOUT.Parameters("@CodiceLottoOUT").Value = CodiceLotto
-                cmdCancellaMovimentiAssociazioneCodiceOUT.ExecuteNonQuery()
-
-                cmdCancellaEtichetta.Transaction = TransactionReadCommitted
-                cmdCancellaEtichetta.Parameters("@CodiceLotto").Value = CodiceLotto
-                cmdCancellaEtichetta.ExecuteNonQuery()
-
-                cmdCancellaIngredienti.Transaction = TransactionReadCommitted
-                cmdCancellaIngredienti.Parameters("@CodiceLotto").Value = CodiceLotto
-                cmdCancellaIngredienti.ExecuteNonQuery()
-
                 Try
+                    ' All deletions share one transaction on Cnn(0). A failed deletion or commit is
+                    ' rolled back and shown, and the connection is closed in every case.
+                    TransactionReadCommitted = Connessione.Cnn(0).BeginTransaction(IsolationLevel.ReadCommitted)
+
+                    'CANCELLAZIONE LOTTO
+                    cmdCancellaLottoOUT.Transaction = TransactionReadCommitted
+                    cmdCancellaLottoOUT.Parameters("@CodiceLotto").Value = CodiceLotto
+                    cmdCancellaLottoOUT.ExecuteNonQuery()
+
+                    'CANCELLAZIONE ASSOCIAZIONI LOTTO
+                    cmdCancellaAssociazioniLotto.Transaction = TransactionReadCommitted
+                    cmdCancellaAssociazioniLotto.Parameters("@CodiceLottoOUT").Value = CodiceLotto
+                    cmdCancellaAssociazioniLotto.ExecuteNonQuery()
+
+                    'CANCELLAZIONE ASSOCIAZIONI LOTTOOUT
+                    cmdCancellaAssociazioniLottoOUT.Transaction = TransactionReadCommitted
+                    cmdCancellaAssociazioniLottoOUT.Parameters("@CodiceLottoOUTAssociato").Value = CodiceLotto
+                    cmdCancellaAssociazioniLottoOUT.ExecuteNonQuery()
+
+                    'CANCELLAZIONE MOVIMENTI LOTTO
+                    cmdCancellaMovimentiAssociazioneCodiceOUT.Transaction = TransactionReadCommitted
+                    cmdCancellaMovimentiAssociazioneCodiceOUT.Parameters("@CodiceLottoOUT").Value = CodiceLotto
+                    cmdCancellaMovimentiAssociazioneCodiceOUT.ExecuteNonQuery()
+
+                    cmdCancellaEtichetta.Transaction = TransactionReadCommitted
+                    cmdCancellaEtichetta.Parameters("@CodiceLotto").Value = CodiceLotto
+                    cmdCancellaEtichetta.ExecuteNonQuery()
+
+                    cmdCancellaIngredienti.Transaction = TransactionReadCommitted
+                    cmdCancellaIngredienti.Parameters("@CodiceLotto").Value = CodiceLotto
+                    cmdCancellaIngredienti.ExecuteNonQuery()
+
                     TransactionReadCommitted.Commit()
                 Catch ex As Exception
+                    MsgBox("Errore nella cancellazione del LottoOUT : " & ex.Message)
                     Try
                         TransactionReadCommitted.Rollback()
                     Catch ex1 As Exception

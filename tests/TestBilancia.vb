@@ -69,6 +69,18 @@ Public Class TestBilancia
     End Sub
 
     <Test>
+    Public Sub LaCellaInModificaSiSalvaConConferma()
+        pesate("'B10002', 'BL02', 'Trancio bilancia', '2', '1.0', '8', '03/03/2026', '11:00'")
+        carica(Sub(f)
+                   f.DBGDatiBilancia.CurrentCell = f.DBGDatiBilancia.Rows(0).Cells("TotalePeso")
+                   f.DBGDatiBilancia.BeginEdit(True)
+                   f.DBGDatiBilancia.EditingControl.Text = "1.4"
+               End Sub)
+
+        Assert.That(valore("SELECT COUNT(*) FROM Tracciabilita WHERE CodiceLotto = 'B10002' AND Data = '03/03/2026 11:00' AND TotalePeso = '1.4'"), Iz.EqualTo(1))
+    End Sub
+
+    <Test>
     Public Sub OgniPesataSiAggiungeAlLottoUnaVolta()
         pesate("'B10002', 'BL02', 'Trancio bilancia', '4', '1.0', '8', '02/03/2026', '09:00'")
         carica()
@@ -127,6 +139,9 @@ Public Class TestBilancia
     <Test>
     Public Sub IlRecordHaLarghezzeFisse()
         Dim record As String = esporta(Sub(f)
+                                           ' Rows last changed long ago: the edit below dates them anew.
+                                           esegui("UPDATE ProduzionePlanet SET DataMod = '20000101'")
+                                           f.ProduzionePlanetTableAdapter.Fill(f.DBGestioneProduzioneDataSet.ProduzionePlanet)
                                            For Each riga As DataGridViewRow In f.GRDProduzione.Rows
                                                If riga.Cells("CodiceLotto").Value = "B10001" Then riga.Cells("LineaProduzione").Value = "Linea tre"
                                            Next
@@ -134,6 +149,7 @@ Public Class TestBilancia
                                        End Sub)
 
         Assert.That(record.Length, Iz.EqualTo(1343))
+        Assert.That(CDate(valore("SELECT DataMod FROM ProduzionePlanet WHERE IDOrdineProduzione = " & CInt(record.Substring(0, 10)))), Iz.EqualTo(Now).Within(1).Minutes)
         Assert.That(record.Substring(10, 4), Iz.EqualTo("   1"))
         Assert.That(record.Substring(14, 1), Iz.EqualTo("0"))
         Assert.That(record.Substring(15, 5), Iz.EqualTo("    3"))

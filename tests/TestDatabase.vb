@@ -23,6 +23,30 @@ Public Class TestDatabase
         End Try
     End Sub
 
+    ''' <summary>A read that fails on the shared connection leaves it closed for the next one.</summary>
+    <Test>
+    Public Sub UnaLetturaFallitaChiudeLaConnessione()
+        Dim nomi As New frmAssociaArticoli_Nomi
+        Dim prove As New Dictionary(Of SqlClient.SqlCommand, TestDelegate) From {
+            {Generale.cmdLeggiClienti, Sub() Call New frmClienti().aggiornaDBG()},
+            {Generale.cmdCercaAssociazioneArticoloNomi, Sub() nomi.btnAssocia.PerformClick()}}
+        nomi.Show()
+        Try
+            For Each prova As KeyValuePair(Of SqlClient.SqlCommand, TestDelegate) In prove
+                Dim testo As String = prova.Key.CommandText
+                prova.Key.CommandText = "SELECT Manca FROM Manca"
+                Try
+                    Assert.Catch(prova.Value)
+                Finally
+                    prova.Key.CommandText = testo
+                End Try
+                Assert.That(Cnn(0).State, Iz.EqualTo(ConnectionState.Closed), testo)
+            Next
+        Finally
+            nomi.Close()
+        End Try
+    End Sub
+
     <Test>
     Public Sub UnUpdateFromCambiaSoloLeRigheDellArticolo()
         Dati.Esegui("INSERT INTO LottoOUT (CodiceLotto, CodiceArticolo, Quantita) VALUES ('DB-A', 'ART-A', 0)")

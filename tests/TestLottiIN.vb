@@ -222,6 +222,20 @@ Public Class TestLottiIN
     End Sub
 
     <Test>
+    Public Sub UnaTagliaMancanteNonBloccaLeEtichetteSeguenti()
+        Dim codice As String = NuovoLotto("5")
+        Esegui("UPDATE LottoIN SET Taglia = NULL WHERE CodiceLotto = '" & codice & "'")
+        Seleziona(codice)
+        Dialoghi.Quando(Of frmQuantitaColli)(Sub(f)
+                                                 f.BTColli.Text = "1"
+                                                 f.btnConferma.PerformClick()
+                                             End Sub)
+        Assert.Catch(Sub() Lista.btnEtichetta.PerformClick())
+
+        Assert.That(PRIRIMEXLibrary.Connessione.Cnn(1).State, Iz.EqualTo(ConnectionState.Closed))
+    End Sub
+
+    <Test>
     Public Sub FiltroArticoloConInvio()
         NuovoLotto("5")
         NuovoLotto("5", Sub(f) f.BBArticolo.PRIRIMEX_SetValoreBomboBox("T-SPIGOLA"))

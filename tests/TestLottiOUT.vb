@@ -353,6 +353,38 @@ Public Class TestLottiOUT
         Assert.That(Ingredienti(C), Iz.EqualTo({"Orata " & IN1, "Spigola " & IN2}))
     End Sub
 
+    <Test>
+    Public Sub UnaTipologiaSenzaEtichettaNonFermaIlLotto()
+        Esegui("UPDATE TipologiaProduzione SET etichetta = NULL WHERE ID = @p0", Tipologia)
+        Try
+            Dim OUT As String = NuovoLottoOUT(NuovoLottoIN("Orata", 100), 40)
+            Modifica(OUT, Sub(f) f.BTNote.Text = "senza etichetta")
+
+            Assert.That(Dialoghi.Messaggi, Iz.Empty)
+            Assert.That(Valore("SELECT Note FROM LottoOUT WHERE CodiceLotto = @p0", OUT), Iz.EqualTo("senza etichetta"))
+            Assert.That(Valore("SELECT Etichetta FROM Lotto WHERE CodiceLotto = @p0", OUT), Iz.EqualTo(0))
+        Finally
+            Esegui("UPDATE TipologiaProduzione SET etichetta = 1 WHERE ID = @p0", Tipologia)
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub UnaCancellazioneFallitaTornaIndietroEDiceLErrore()
+        Dim OUT As String = NuovoLottoOUT(NuovoLottoIN("Orata", 100), 40)
+        Dim testo As String = Generale.cmdCancellaIngredienti.CommandText
+        Generale.cmdCancellaIngredienti.CommandText = "DELETE FROM Manca WHERE CodiceLotto = @CodiceLotto"
+        Try
+            Dialoghi.Rispondi(DialogResult.Yes)
+            Lotti(OUT).btnCancella.PerformClick()
+        Finally
+            Generale.cmdCancellaIngredienti.CommandText = testo
+        End Try
+
+        Assert.That(Dialoghi.Messaggi, Has.Some.StartsWith("Errore nella cancellazione del LottoOUT"))
+        Assert.That(Valore("SELECT COUNT(*) FROM LottoOUT WHERE CodiceLotto = @p0", OUT), Iz.EqualTo(1))
+        Assert.That(Connessione.Cnn(0).State, Iz.EqualTo(ConnectionState.Closed))
+    End Sub
+
     ' ---------------------------------------------------------------- how the tests drive the forms
 
     ''' <summary>
@@ -399,7 +431,11 @@ Public Class TestLottiOUT
                                                 f.BBTipologiaProduzione.SelectedValue = Tipologia
                                                 f.BBArticolo.PRIRIMEX_SetValoreBomboBox(Articolo)
                                                 f.BTPrezzo.Text = "5"
-                                                f.btnConferma.PerformClick()
+                                                Try
+                                                    f.btnConferma.PerformClick()
+                                                Finally
+                                                    If f.Visible Then f.Close()
+                                                End Try
                                             End Sub)
         Lotti("").btnNuovo.PerformClick()
         Return codice
@@ -426,7 +462,11 @@ Public Class TestLottiOUT
     Private Sub Modifica(ByVal Codice As String, ByVal cambia As Action(Of frmADDLottoOUT))
         Dialoghi.Quando(Of frmADDLottoOUT)(Sub(f)
                                                cambia(f)
-                                               f.btnConferma.PerformClick()
+                                               Try
+                                                   f.btnConferma.PerformClick()
+                                               Finally
+                                                   If f.Visible Then f.Close()
+                                               End Try
                                            End Sub)
         Lotti(Codice).btnModifica.PerformClick()
     End Sub

@@ -7,14 +7,15 @@ Public Class TestMovimenti
 
     Private Const LOTTO_IN As String = "9100000001"
     Private Const LOTTO_OUT As String = "9100000002"
+    Private Const LOTTO_IN_2 As String = "9100000003"
     Private Lista As frmMovimenti
 
     <SetUp>
     Public Sub Prepara()
         Dialoghi.Azzera()
         Avvio.FinestraPrincipale()
-        Dati.Esegui("DELETE FROM Movimento WHERE CodiceLottoIN = '" & LOTTO_IN & "' OR CodiceLottoOUT = '" & LOTTO_OUT & "'")
-        Dati.Esegui("DELETE FROM LottoIN WHERE CodiceLotto = '" & LOTTO_IN & "'")
+        Dati.Esegui("DELETE FROM Movimento WHERE CodiceLottoIN IN ('" & LOTTO_IN & "', '" & LOTTO_IN_2 & "') OR CodiceLottoOUT = '" & LOTTO_OUT & "'")
+        Dati.Esegui("DELETE FROM LottoIN WHERE CodiceLotto IN ('" & LOTTO_IN & "', '" & LOTTO_IN_2 & "')")
         Dati.Esegui("DELETE FROM LottoOUT WHERE CodiceLotto = '" & LOTTO_OUT & "'")
         Dati.Esegui("INSERT INTO LottoIN (CodiceLotto, Quantita, QuantitaResidua, DataArrivo, DataScadenza, Articolo, CodiceArticolo, NomeItaliano, NomeLatino, NomeVariante, CodiceFornitore, DDTFornitore, LottoFornitore, Prezzo, Colli, Note, Congelatore, Additivi, Chiuso) " &
                     "VALUES ('" & LOTTO_IN & "', 10, 10, GETDATE(), 10, 'Orata', 'T-ORATA', '', '', '', '', '', '', 0, 0, '', '', '', 0)")
@@ -84,6 +85,26 @@ Public Class TestMovimenti
         Lista.btnModifica.PerformClick()
         Assert.That(Dati.Valore("SELECT Quantita FROM Movimento WHERE CodiceLottoIN = '" & LOTTO_IN & "' AND Stato = 'M'"), Iz.EqualTo(-4))
         Assert.That(Residuo("LottoIN", LOTTO_IN), Iz.EqualTo(6))
+    End Sub
+
+    <Test>
+    Public Sub UnMovimentoSpostatoSuUnAltroLotto()
+        Dati.Esegui("INSERT INTO LottoIN (CodiceLotto, Quantita, QuantitaResidua, DataArrivo, DataScadenza, Articolo, CodiceArticolo, Chiuso) VALUES ('" & LOTTO_IN_2 & "', 2, 2, GETDATE(), 10, 'Orata', 'T-ORATA', 0)")
+        Dati.Esegui("INSERT INTO Movimento (Codice, CodiceLottoIN, CodiceLottoOUT, Quantita, Stato) VALUES (-93, '" & LOTTO_IN_2 & "', '', 2, 'I')")
+        Apri("IN")
+        Compila(LOTTO_IN, "3", False)
+        Lista.btnNuovo.PerformClick()
+        ' The other lot holds 2: the 3 the movement took from the first lot do not count there.
+        Seleziona(-3)
+        Compila(LOTTO_IN_2, "4", False)
+        Lista.btnModifica.PerformClick()
+        Seleziona(-3)
+        Compila(LOTTO_IN_2, "1", False)
+        Lista.btnModifica.PerformClick()
+
+        Assert.That(Dialoghi.Messaggi, Iz.EqualTo(New String() {"Quantità elevata: non ce ne a sufficienza!"}))
+        Assert.That(Residuo("LottoIN", LOTTO_IN), Iz.EqualTo(10))
+        Assert.That(Residuo("LottoIN", LOTTO_IN_2), Iz.EqualTo(1))
     End Sub
 
     <Test>
