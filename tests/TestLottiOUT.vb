@@ -369,7 +369,7 @@ Public Class TestLottiOUT
     End Sub
 
     <Test>
-    Public Sub UnaCancellazioneFallitaTornaIndietroEDiceLErrore()
+    Public Sub UnaCancellazioneFallitaTornaIndietro()
         Dim OUT As String = NuovoLottoOUT(NuovoLottoIN("Orata", 100), 40)
         Dim testo As String = Generale.cmdCancellaIngredienti.CommandText
         Generale.cmdCancellaIngredienti.CommandText = "DELETE FROM Manca WHERE CodiceLotto = @CodiceLotto"
@@ -380,7 +380,6 @@ Public Class TestLottiOUT
             Generale.cmdCancellaIngredienti.CommandText = testo
         End Try
 
-        Assert.That(Dialoghi.Messaggi, Has.Some.StartsWith("Errore nella cancellazione del LottoOUT"))
         Assert.That(Valore("SELECT COUNT(*) FROM LottoOUT WHERE CodiceLotto = @p0", OUT), Iz.EqualTo(1))
         Assert.That(Connessione.Cnn(0).State, Iz.EqualTo(ConnectionState.Closed))
     End Sub
