@@ -222,20 +222,6 @@ Public Class TestLottiIN
     End Sub
 
     <Test>
-    Public Sub UnaTagliaMancanteNonBloccaLeEtichetteSeguenti()
-        Dim codice As String = NuovoLotto("5")
-        Esegui("UPDATE LottoIN SET Taglia = NULL WHERE CodiceLotto = '" & codice & "'")
-        Seleziona(codice)
-        Dialoghi.Quando(Of frmQuantitaColli)(Sub(f)
-                                                 f.BTColli.Text = "1"
-                                                 f.btnConferma.PerformClick()
-                                             End Sub)
-        Assert.Catch(Sub() Lista.btnEtichetta.PerformClick())
-
-        Assert.That(PRIRIMEXLibrary.Connessione.Cnn(1).State, Iz.EqualTo(ConnectionState.Closed))
-    End Sub
-
-    <Test>
     Public Sub FiltroArticoloConInvio()
         NuovoLotto("5")
         NuovoLotto("5", Sub(f) f.BBArticolo.PRIRIMEX_SetValoreBomboBox("T-SPIGOLA"))
@@ -405,6 +391,20 @@ Public Class TestLottiIN
                                               End Sub)
         Seleziona(codice)
         Assert.That(Lista.DBGLottiIN.CurrentRow.Cells("DataScadenza").Value, Iz.EqualTo(New Date(2026, 2, 4)))
+    End Sub
+
+    <Test>
+    Public Sub UnaTagliaMancanteNonBloccaLeEtichetteSeguenti()
+        Dim codice As String = NuovoLotto("5")
+        Esegui("UPDATE LottoIN SET Taglia = NULL WHERE CodiceLotto = '" & codice & "'")
+        Seleziona(codice)
+        Dialoghi.Quando(Of frmQuantitaColli)(Sub(f)
+                                                 f.BTColli.Text = "1"
+                                                 f.btnConferma.PerformClick()
+                                             End Sub)
+        Assert.Catch(Sub() Lista.btnEtichetta.PerformClick())
+
+        Assert.That(PRIRIMEXLibrary.Connessione.Cnn(1).State, Iz.EqualTo(ConnectionState.Closed))
     End Sub
 
 End Class
