@@ -76,9 +76,9 @@ Partial Module Generale
     End Function
 
     Public Sub settaQuantitaResiduaLottoIN(ByVal CodiceLotto As String)
-        ' The residue is computed before Cnn(1) is opened here, because cancolaQuantitaResidua
+        ' The residue is computed before Cnn(1) is opened here, because calcolaQuantitaResidua
         ' opens and closes Cnn(1) itself.
-        Dim QuantitaResidua As Decimal = cancolaQuantitaResidua(CodiceLotto, "IN")
+        Dim QuantitaResidua As Decimal = calcolaQuantitaResidua(CodiceLotto, "IN")
 
         Try
             Cnn(1).Open()
@@ -96,7 +96,7 @@ Partial Module Generale
     ''' <summary>
     ''' TipoLotto must be "IN" or "OUT". Any other value, no row or a NULL quantity gives 0.
     ''' </summary>
-    Public Function cancolaQuantitaResidua(ByVal CodiceLotto As String, ByVal TipoLotto As String) As Decimal
+    Public Function calcolaQuantitaResidua(ByVal CodiceLotto As String, ByVal TipoLotto As String) As Decimal
         Dim QuantitaResidua As Decimal = 0
         Dim rs As SqlDataReader
         Try
@@ -133,7 +133,7 @@ Partial Module Generale
         Finally
             If Cnn(1).State = ConnectionState.Open Then Cnn(1).Close()
             If Cnn(0).State = ConnectionState.Open Then Cnn(0).Close()
-            cancolaQuantitaResidua = QuantitaResidua
+            calcolaQuantitaResidua = QuantitaResidua
         End Try
 
     End Function
@@ -156,7 +156,6 @@ Partial Module Generale
 
         Cnn(0).Open()
 
-        Dim PrimoLotto As String = CodiceLottoOut
         Dim UltimoLotto As String = CodiceLottoOut
         Dim Corrente As String
 
@@ -299,12 +298,12 @@ Partial Module Generale
     Public Function saveTextToFile(ByVal strData As String, ByVal FullPath As String, Optional ByRef ErrInfo As String = "") As Boolean
 
         Dim bAns As Boolean = False
-        Dim objReader As System.IO.StreamWriter
+        Dim objWriter As System.IO.StreamWriter
         Try
             ' StreamWriter replaces any existing file at FullPath.
-            objReader = New System.IO.StreamWriter(FullPath)
-            objReader.Write(strData)
-            objReader.Close()
+            objWriter = New System.IO.StreamWriter(FullPath)
+            objWriter.Write(strData)
+            objWriter.Close()
             bAns = True
         Catch Ex As Exception
             ErrInfo = Ex.Message
@@ -448,14 +447,13 @@ Partial Module Generale
         If tot = 0 Then tot = 1
         Dim rs As SqlDataReader
 
-        Dim [to] As New TransactionOptions
-        [to].IsolationLevel = System.Transactions.IsolationLevel.ReadCommitted
-        Dim ti As New TimeSpan(0, 2, 0)
+        Dim opzioniTransazione As New TransactionOptions
+        opzioniTransazione.IsolationLevel = System.Transactions.IsolationLevel.ReadCommitted
         ' The whole export must finish within two minutes or the transaction is aborted.
-        [to].Timeout = ti
+        opzioniTransazione.Timeout = New TimeSpan(0, 2, 0)
 
         Application.DoEvents()
-        Using scope As New TransactionScope(TransactionScopeOption.Required, [to])
+        Using scope As New TransactionScope(TransactionScopeOption.Required, opzioniTransazione)
             Try
                 ' Both connections open inside the scope so they enlist in it. Two connections in
                 ' one scope need a distributed transaction.

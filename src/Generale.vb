@@ -274,7 +274,7 @@ Partial Module Generale
 
     Public cmdLeggiPrenConfT As SqlCommand
     Public cmdNuovoPrenConfT As SqlCommand
-    Public cmdModifcaPrenConfT As SqlCommand
+    Public cmdModificaPrenConfT As SqlCommand
     Public cmdCancellaPrenConfT As SqlCommand
     Public cmdLeggiPrenConfD As SqlCommand
     Public cmdNuovoPrenConfD As SqlCommand

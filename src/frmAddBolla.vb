@@ -363,7 +363,7 @@ Public Class frmAddBolla
         Cnn(0).Close()
 
         ' The line's own quantity is still out of the lot, so it counts as available.
-        If CDec(BTQuantita.Text) > cancolaQuantitaResidua(Lotto, "OUT") + VecchiaQuantita Then
+        If CDec(BTQuantita.Text) > calcolaQuantitaResidua(Lotto, "OUT") + VecchiaQuantita Then
             MsgBox("La quantità supera la quantità residua del lotto!", MsgBoxStyle.Exclamation)
             Exit Sub
         End If

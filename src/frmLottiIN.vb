@@ -740,8 +740,8 @@ ciSiamoIn:
         result = frmQuantita.avvia(Codice, "IN")
         ' Both availabilities are computed before the cancel check, and only disponibilita limits
         ' the request.
-        disponibilita = cancolaQuantitaResidua(Codice, "IN")
-        giaLavorato = cancolaQuantitaResidua(Codice, "OUT")
+        disponibilita = calcolaQuantitaResidua(Codice, "IN")
+        giaLavorato = calcolaQuantitaResidua(Codice, "OUT")
 
         If result = 0 Then
             Exit Sub

@@ -10,7 +10,7 @@ Public Class frmQuantita
     Private Residua As Decimal
 
     Public Function avvia(ByVal Codice As String, ByVal TipoLotto As String) As Decimal
-        Residua = cancolaQuantitaResidua(Codice, TipoLotto)
+        Residua = calcolaQuantitaResidua(Codice, TipoLotto)
         lblLotto.Text = "Lotto " & Codice & " - quantità residua: " & formattaDecimal(Residua)
         BTQuantita.Text = formattaDecimal(Residua)
         Me.ShowDialog()
