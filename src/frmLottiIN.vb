@@ -183,7 +183,7 @@ Public Class frmLottiIN
 
         Dim codice As String
         Dim N As Object
-        Dim product As Long
+        Dim NumeroAssociazioni As Long
 
 
         If DBGLottiIN.CurrentRow Is Nothing Then
@@ -211,10 +211,10 @@ Public Class frmLottiIN
 
             Connessione.Cnn(0).Open()
             cmdTrovaAssociazioneLottoIN.Parameters("@CodiceLottoIN").Value = codice
-            product = cmdTrovaAssociazioneLottoIN.ExecuteScalar()
+            NumeroAssociazioni = cmdTrovaAssociazioneLottoIN.ExecuteScalar()
             Connessione.Cnn(0).Close()
 
-            If product = 0 Then
+            If NumeroAssociazioni = 0 Then
 
                 Try
                     Connessione.Cnn(0).Open()
@@ -330,15 +330,14 @@ Public Class frmLottiIN
         Dim nomeArticolo As String
         Dim DataProd As DateTime
         Dim DataCongel As DateTime
-        Dim NomeProd As String
         Dim NomeProdLat As String
         Dim CodProd As String
         Dim dataScad As DateTime
-        Dim devicecontext As String
+        Dim errore As String
         Dim metodo As String
         Dim paeseOrigine As String
         Dim zonaFAO As String
-        Dim idNuovo As Long
+        Dim numeroColli As Long
         Dim statoFisico As String
         Dim taglia As String
         Dim ScadenzaStr As String
@@ -355,7 +354,7 @@ Public Class frmLottiIN
         datiEtichetta = ""
         NomeProdLat = ""
         CodProd = ""
-        devicecontext = ""
+        errore = ""
         metodo = ""
         nomeArticolo = ""
         paeseOrigine = ""
@@ -376,8 +375,8 @@ Public Class frmLottiIN
         ' frmQuantitaColli returns the value used for the P88 token; a 0 cancels the label before
         ' any database read.
         frmQuantitaColli = Nothing
-        idNuovo = frmQuantitaColli.avvia(Codice)
-        If idNuovo = 0 Then
+        numeroColli = frmQuantitaColli.avvia(Codice)
+        If numeroColli = 0 Then
             Exit Sub
         End If
 
@@ -411,10 +410,10 @@ Public Class frmLottiIN
             Connessione.Cnn(1).Close()
         End Try
 
-        ' Only an empty devicecontext after reading the template counts as success. Any other
+        ' Only an empty errore after reading the template counts as success. Any other
         ' value skips the label without a message.
-        datiEtichetta = getFileContents(My.Settings.PathEtichetta & etichetta2, devicecontext)
-        If devicecontext = "" Then
+        datiEtichetta = getFileContents(My.Settings.PathEtichetta & etichetta2, errore)
+        If errore = "" Then
 
             nomeArticolo = nomeArticolo.ToUpper
             ' The article name is upper-cased and capped at 27 characters, so a 30-character name
@@ -431,11 +430,7 @@ Public Class frmLottiIN
             End If
             datiEtichetta = datiEtichetta.Replace("$congelamento", "")
             datiEtichetta = datiEtichetta.Replace("$stato", statoFisico)
-            Dim NomeProdTrim As String = nomeArticolo
-            If NomeProdTrim.Length > 27 Then
-                NomeProdTrim = NomeProdTrim.Substring(0, 27)
-            End If
-            datiEtichetta = datiEtichetta.Replace("$nomePesce", NomeProdTrim)
+            datiEtichetta = datiEtichetta.Replace("$nomePesce", nomeArticolo)
             datiEtichetta = datiEtichetta.Replace("$nomeLatino", "(" & NomeProdLat & ")")
             datiEtichetta = datiEtichetta.Replace("$paeseOrigine", paeseOrigine)
             datiEtichetta = datiEtichetta.Replace("$zonaFAO", zonaFAO)
@@ -454,11 +449,11 @@ Public Class frmLottiIN
             End If
 
             ' These literal sequences are replaced wherever they occur in the template, so the
-            ' template must not contain them anywhere else. With idNuovo 3, P88 becomes P3.
+            ' template must not contain them anywhere else. With numeroColli 3, P88 becomes P3.
             datiEtichetta = datiEtichetta.Replace("1234567890", Codice)
-            datiEtichetta = datiEtichetta.Replace("P88", "P" & idNuovo.ToString)
+            datiEtichetta = datiEtichetta.Replace("P88", "P" & numeroColli.ToString)
 
-            If saveTextToFile(datiEtichetta, My.Settings.PathEtichetta & etichetta2_tmp, devicecontext) Then
+            If saveTextToFile(datiEtichetta, My.Settings.PathEtichetta & etichetta2_tmp, errore) Then
                 ' The printed file is Etichetta_1.prn, copied over any previous final file,
                 ' followed by the filled-in body. PathEtichetta is joined by plain concatenation,
                 ' so the setting must end with a path separator.
@@ -504,10 +499,10 @@ Public Class frmLottiIN
     Private Sub btnStampaLottiIN_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStampaLottiIN.Click
         Me.Cursor = Cursors.WaitCursor
         Application.DoEvents()
-        Dim tempD = frmScegliLottoINXStampa.avvia()
+        Dim lottiScelti = frmScegliLottoINXStampa.avvia()
         Application.DoEvents()
-        If Not tempD Is Nothing Then
-            frmStampa.avvia(Nothing, "LSTIN", Nothing, Nothing, "Default", tempD)
+        If Not lottiScelti Is Nothing Then
+            frmStampa.avvia(Nothing, "LSTIN", Nothing, Nothing, "Default", lottiScelti)
         End If
         Me.Cursor = Cursors.Default
     End Sub
@@ -665,7 +660,7 @@ Public Class frmLottiIN
                 cmdAggiungiMovimento.Parameters("@Codice").Value = idmovimento
                 cmdAggiungiMovimento.Parameters("@CodiceLottoIN").Value = Codice
                 cmdAggiungiMovimento.Parameters("@CodiceLottoOUT").Value = Codice
-                cmdAggiungiMovimento.Parameters("@Quantita").Value = formattaDecimal(CDec(result) * -1)
+                cmdAggiungiMovimento.Parameters("@Quantita").Value = formattaDecimal(result * -1)
                 cmdAggiungiMovimento.Parameters("@Data").Value = Now
                 cmdAggiungiMovimento.Parameters("@Stato").Value = "I"
                 cmdAggiungiMovimento.Parameters("@CodBolla").Value = Convert.DBNull
@@ -767,7 +762,7 @@ ciSiamoIn:
                     ' cmdAggiornaMovimentoAssociazione with the negated quantity rather than a new
                     ' "I" row.
                     cmdAggiornaMovimentoAssociazione.Transaction = TransactionReadCommitted
-                    cmdAggiornaMovimentoAssociazione.Parameters("@Quantita").Value = formattaDecimal(CDec(result) * -1)
+                    cmdAggiornaMovimentoAssociazione.Parameters("@Quantita").Value = formattaDecimal(result * -1)
                     cmdAggiornaMovimentoAssociazione.Parameters("@CodiceLottoIN").Value = Codice
                     cmdAggiornaMovimentoAssociazione.Parameters("@CodiceLottoOUT").Value = Codice
                     cmdAggiornaMovimentoAssociazione.ExecuteNonQuery()
@@ -776,7 +771,7 @@ ciSiamoIn:
                     cmdAggiungiMovimento.Parameters("@Codice").Value = idmovimento2
                     cmdAggiungiMovimento.Parameters("@CodiceLottoIN").Value = ""
                     cmdAggiungiMovimento.Parameters("@CodiceLottoOUT").Value = Codice
-                    cmdAggiungiMovimento.Parameters("@Quantita").Value = formattaDecimal(CDec(result))
+                    cmdAggiungiMovimento.Parameters("@Quantita").Value = formattaDecimal(result)
                     cmdAggiungiMovimento.Parameters("@Data").Value = Now
                     cmdAggiungiMovimento.Parameters("@Stato").Value = "M"
                     cmdAggiungiMovimento.Parameters("@CodBolla").Value = Convert.DBNull
