@@ -21,7 +21,7 @@ Partial Class frmAddLottoIN
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmAddLottoIN))
         Me.Panel2 = New System.Windows.Forms.Panel
-        Me.chkAbilitaDataScadenza = New System.Windows.Forms.CheckBox
+        Me.chkAbilitaDataCongelamento = New System.Windows.Forms.CheckBox
         Me.btnAiutoDT = New System.Windows.Forms.Button
         Me.btnDTappoggio = New System.Windows.Forms.Button
         Me.DTappoggio = New System.Windows.Forms.DateTimePicker
@@ -93,7 +93,7 @@ Partial Class frmAddLottoIN
         Me.Panel2.BackColor = System.Drawing.Color.LightGray
         Me.Panel2.Controls.Add(Me.Label19)
         Me.Panel2.Controls.Add(Me.BTAdditivi)
-        Me.Panel2.Controls.Add(Me.chkAbilitaDataScadenza)
+        Me.Panel2.Controls.Add(Me.chkAbilitaDataCongelamento)
         Me.Panel2.Controls.Add(Me.btnAiutoDT)
         Me.Panel2.Controls.Add(Me.btnDTappoggio)
         Me.Panel2.Controls.Add(Me.DTappoggio)
@@ -157,15 +157,15 @@ Partial Class frmAddLottoIN
         Me.Panel2.Size = New System.Drawing.Size(947, 606)
         Me.Panel2.TabIndex = 0
         '
-        'chkAbilitaDataScadenza
+        'chkAbilitaDataCongelamento
         '
-        Me.chkAbilitaDataScadenza.AutoSize = True
-        Me.chkAbilitaDataScadenza.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.chkAbilitaDataScadenza.Location = New System.Drawing.Point(609, 336)
-        Me.chkAbilitaDataScadenza.Name = "chkAbilitaDataScadenza"
-        Me.chkAbilitaDataScadenza.Size = New System.Drawing.Size(15, 14)
-        Me.chkAbilitaDataScadenza.TabIndex = 55
-        Me.chkAbilitaDataScadenza.UseVisualStyleBackColor = True
+        Me.chkAbilitaDataCongelamento.AutoSize = True
+        Me.chkAbilitaDataCongelamento.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chkAbilitaDataCongelamento.Location = New System.Drawing.Point(609, 336)
+        Me.chkAbilitaDataCongelamento.Name = "chkAbilitaDataCongelamento"
+        Me.chkAbilitaDataCongelamento.Size = New System.Drawing.Size(15, 14)
+        Me.chkAbilitaDataCongelamento.TabIndex = 55
+        Me.chkAbilitaDataCongelamento.UseVisualStyleBackColor = True
         '
         'btnAiutoDT
         '
@@ -1006,7 +1006,7 @@ Partial Class frmAddLottoIN
     Friend WithEvents DTappoggio As System.Windows.Forms.DateTimePicker
     Friend WithEvents btnAiutoDT As System.Windows.Forms.Button
     Friend WithEvents btnDTappoggio As System.Windows.Forms.Button
-    Friend WithEvents chkAbilitaDataScadenza As System.Windows.Forms.CheckBox
+    Friend WithEvents chkAbilitaDataCongelamento As System.Windows.Forms.CheckBox
     Friend WithEvents Label19 As System.Windows.Forms.Label
     Friend WithEvents BTAdditivi As PRIRIMEXLibrary.BomboTextBox
 End Class

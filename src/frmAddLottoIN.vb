@@ -118,9 +118,9 @@ Public Class frmAddLottoIN
             ' A null DataCongelamento stores "no freezing date". The checkbox carries that state,
             ' and the save paths write DBNull when it is unchecked.
             If reader("DataCongelamento") Is Convert.DBNull Then
-                chkAbilitaDataScadenza.Checked = False
+                chkAbilitaDataCongelamento.Checked = False
             Else
-                chkAbilitaDataScadenza.Checked = True
+                chkAbilitaDataCongelamento.Checked = True
                 DTCongelamento.Value = reader("DataCongelamento")
             End If
             ' This is taken from the field, not the row, so a copy shows the code just assigned in
@@ -193,7 +193,7 @@ Public Class frmAddLottoIN
         BTPrezzo.Text = 0
         BTColli.Text = 0
         BTNote.Text = ""
-        chkAbilitaDataScadenza.Checked = False
+        chkAbilitaDataCongelamento.Checked = False
         ' Setting Checked to False when it is already False raises no CheckedChanged, so the
         ' picker is hidden here directly.
         DTCongelamento.Visible = False
@@ -241,7 +241,7 @@ Public Class frmAddLottoIN
                 cmdModificaLimitataLottoIN.Parameters("@Note").Value = BTNote.Text
                 cmdModificaLimitataLottoIN.Parameters("@CodiceLotto").Value = BTCodiceLotto.Text
                 cmdModificaLimitataLottoIN.Parameters("@Congelatore").Value = BTCongelante.Text
-                If chkAbilitaDataScadenza.Checked Then
+                If chkAbilitaDataCongelamento.Checked Then
                     cmdModificaLimitataLottoIN.Parameters("@DataCongelamento").Value = DTCongelamento.Value.Date
                 Else
                     cmdModificaLimitataLottoIN.Parameters("@DataCongelamento").Value = System.Convert.DBNull
@@ -291,7 +291,7 @@ Public Class frmAddLottoIN
                 ' A new lot starts with its residual equal to its full weight;
                 ' settaQuantitaResiduaLottoIN recalculates it after the commit.
                 cmdAggiungiLottoIN.Parameters("@QuantitaResidua").Value = formattaDecimal(BTQuantita.Text)
-                If chkAbilitaDataScadenza.Checked Then
+                If chkAbilitaDataCongelamento.Checked Then
                     cmdAggiungiLottoIN.Parameters("@DataCongelamento").Value = DTCongelamento.Value.Date
                 Else
                     cmdAggiungiLottoIN.Parameters("@DataCongelamento").Value = System.Convert.DBNull
@@ -371,14 +371,14 @@ Public Class frmAddLottoIN
 
             Dim reader As SqlClient.SqlDataReader
             Dim Index As Long
-            Dim nomi As New List(Of String)
+            Dim lottiOUT As New List(Of String)
             'ricerchiamo se il lotto in è già stato utilizzato nello scarico di altri lotti in
             Cnn(0).Open()
             cmdTrovaLottiOUTAssociati.Parameters("@CodiceLottoIN").Value = BTCodiceLotto.Text
             reader = cmdTrovaLottiOUTAssociati.ExecuteReader
-            nomi.Clear()
+            lottiOUT.Clear()
             While reader.Read
-                nomi.Add(reader("CodiceLottoOUT"))
+                lottiOUT.Add(reader("CodiceLottoOUT"))
             End While
 
             ' Closing the connection also closes the reader.
@@ -415,7 +415,7 @@ Public Class frmAddLottoIN
                 ' As for a new lot, the residual is reset to the full weight and recalculated
                 ' after the commit.
                 cmdModificaLottoIN.Parameters("@QuantitaResidua").Value = formattaDecimal(BTQuantita.Text)
-                If chkAbilitaDataScadenza.Checked Then
+                If chkAbilitaDataCongelamento.Checked Then
                     cmdModificaLottoIN.Parameters("@DataCongelamento").Value = DTCongelamento.Value.Date
                 Else
                     cmdModificaLottoIN.Parameters("@DataCongelamento").Value = System.Convert.DBNull
@@ -453,8 +453,8 @@ Public Class frmAddLottoIN
 
             ' This runs whether or not the update above succeeded, once for each output lot found
             ' before the transaction.
-            For Index = 0 To nomi.Count - 1 Step 1
-                aggiornaIngredienti(nomi(Index))
+            For Index = 0 To lottiOUT.Count - 1 Step 1
+                aggiornaIngredienti(lottiOUT(Index))
             Next
         End If
     End Sub 'pulsante conferma
@@ -594,8 +594,8 @@ Public Class frmAddLottoIN
         BTgg.Visible = True
     End Sub
 
-    Private Sub chkAbilitaDataScadenza_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkAbilitaDataScadenza.CheckedChanged
+    Private Sub chkAbilitaDataCongelamento_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkAbilitaDataCongelamento.CheckedChanged
         ' The same checkbox decides whether DataCongelamento is saved or written as null.
-        DTCongelamento.Visible = chkAbilitaDataScadenza.Checked
+        DTCongelamento.Visible = chkAbilitaDataCongelamento.Checked
     End Sub
 End Class

@@ -206,7 +206,7 @@ Public Class TestLottiIN
                                                    f.DTArrivo.Value = New Date(2026, 3, 2)
                                                    f.BTgg.Text = "10"
                                                    f.BBStatoFisico.Text = "Congelato"
-                                                   f.chkAbilitaDataScadenza.Checked = True
+                                                   f.chkAbilitaDataCongelamento.Checked = True
                                                    f.DTCongelamento.Value = New Date(2026, 2, 20)
                                                End Sub)
         Seleziona(codice)
