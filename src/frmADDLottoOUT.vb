@@ -663,7 +663,7 @@ Public Class frmADDLottoOUT
             BTCodiceArticolo.Text = Selezione.Valore_1
             ' Setting the combo fires SelectedIndexChanged, which writes the code back into
             ' BTCodiceArticolo.
-            BBArticolo.PRIRIMEX_SetValoreBomboBox((Selezione.Valore_1))
+            BBArticolo.PRIRIMEX_SetValoreBomboBox(Selezione.Valore_1)
 
             Dim Reader As SqlClient.SqlDataReader
 
@@ -718,8 +718,8 @@ Public Class frmADDLottoOUT
 
         If frmMain.mnuEditaCampi.Checked = True Then
 
-            Dim c As New frmModificaDesVar
-            c.avvia(BBTipologiaProduzione)
+            Dim frm As New frmModificaDesVar
+            frm.avvia(BBTipologiaProduzione)
             BBTipologiaProduzione.PRIRIMEX_LoadBomboBox()
             BBTipologiaProduzione.Refresh()
         End If
@@ -760,17 +760,17 @@ Public Class frmADDLottoOUT
         btnAiutoDT.Visible = False
         BTgg.Visible = False
 
-        Dim B As String = ""
+        Dim Giorni As String = ""
 
         If BTgg.Text <> "" Then
-            B = BTgg.Text
+            Giorni = BTgg.Text
         Else
-            B = "0"
+            Giorni = "0"
         End If
 
         ' The days text is converted to a number, so with 10 days the picker shows the production
         ' date plus 10. Text that does not parse throws.
-        DTappoggio.Value = DTProduzione.Value.Date.AddDays(B)
+        DTappoggio.Value = DTProduzione.Value.Date.AddDays(Giorni)
     End Sub
 
     Private Sub btnDTappoggio_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDTappoggio.Click
@@ -789,8 +789,8 @@ Public Class frmADDLottoOUT
 
         If frmMain.mnuEditaCampi.Checked = True Then
 
-            Dim c As New frmModificaDesVar
-            c.avvia(BBScadenzaDecongelato)
+            Dim frm As New frmModificaDesVar
+            frm.avvia(BBScadenzaDecongelato)
             BBScadenzaDecongelato.PRIRIMEX_LoadBomboBox()
             BBScadenzaDecongelato.Refresh()
         End If
