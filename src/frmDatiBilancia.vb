@@ -39,7 +39,7 @@ Public Class frmDatiBilancia
 
 
 	End Sub
-	Private Sub frmLottiIN_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+	Private Sub frmDatiBilancia_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
 		Me.WindowState = FormWindowState.Maximized
 	End Sub
 

@@ -307,7 +307,7 @@ Public Class frmExpPlanet
                     ' The "/" in the pattern takes the current culture's date separator. A "."
                     ' separator would come out as ":". With "/" the field is exactly 10 characters,
                     ' e.g. "02/06/2012".
-                    strPlanet92_DATACONS = Format(dtmDataCongelamento.Date, "dd/MM/yyyy").Replace(".", ":").ToString.PadLeft(10, " ")
+                    strPlanet92_DATACONS = Format(dtmDataCongelamento.Date, "dd/MM/yyyy").Replace(".", ":").PadLeft(10, " ")
                 Else
                     dtmDataCongelamento = Nothing
                     strPlanet92_DATACONS = "".PadLeft(10, " ")
@@ -422,12 +422,12 @@ Public Class frmExpPlanet
     End Sub
 
     Private Sub btnDuplica_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDuplica.Click
-        Dim rigaDaDuplicare As DBGestioneProduzioneDataSet.ProduzionePlanetRow
+        Dim rigaDuplicata As DBGestioneProduzioneDataSet.ProduzionePlanetRow
         Dim rigaDaDuplicareCorrente As DBGestioneProduzioneDataSet.ProduzionePlanetRow
 
         ' A negative value means no data row is current.
         If Me.GRDProduzione.Row >= 0 Then
-            rigaDaDuplicare = Me.DBGestioneProduzioneDataSet.ProduzionePlanet.NewProduzionePlanetRow
+            rigaDuplicata = Me.DBGestioneProduzioneDataSet.ProduzionePlanet.NewProduzionePlanetRow
 
             ' The source row is taken from the binding source, not from the grid, so grid sorting
             ' does not change which row is copied.
@@ -436,46 +436,46 @@ Public Class frmExpPlanet
 
             ' Columns are copied by position, so this depends on the dataset's column order.
             ' Column 0 is not copied and keeps what NewProduzionePlanetRow gives it.
-            rigaDaDuplicare.Item(1) = rigaDaDuplicareCorrente.Item(1)
-            rigaDaDuplicare.Item(2) = rigaDaDuplicareCorrente.Item(2)
-            rigaDaDuplicare.Item(3) = rigaDaDuplicareCorrente.Item(3)
-            rigaDaDuplicare.Item(4) = rigaDaDuplicareCorrente.Item(4)
-            rigaDaDuplicare.Item(5) = rigaDaDuplicareCorrente.Item(5)
-            rigaDaDuplicare.Item(6) = rigaDaDuplicareCorrente.Item(6)
-            rigaDaDuplicare.Item(7) = rigaDaDuplicareCorrente.Item(7)
-            rigaDaDuplicare.Item(8) = rigaDaDuplicareCorrente.Item(8)
-            rigaDaDuplicare.Item(9) = rigaDaDuplicareCorrente.Item(9)
-            rigaDaDuplicare.Item(10) = rigaDaDuplicareCorrente.Item(10)
-            rigaDaDuplicare.Item(11) = rigaDaDuplicareCorrente.Item(11)
-            rigaDaDuplicare.Item(12) = rigaDaDuplicareCorrente.Item(12)
-            rigaDaDuplicare.Item(13) = rigaDaDuplicareCorrente.Item(13)
-            rigaDaDuplicare.Item(14) = rigaDaDuplicareCorrente.Item(14)
-            rigaDaDuplicare.Item(15) = rigaDaDuplicareCorrente.Item(15)
-            rigaDaDuplicare.Item(16) = rigaDaDuplicareCorrente.Item(16)
-            rigaDaDuplicare.Item(17) = rigaDaDuplicareCorrente.Item(17)
-            rigaDaDuplicare.Item(18) = rigaDaDuplicareCorrente.Item(18)
-            rigaDaDuplicare.Item(19) = rigaDaDuplicareCorrente.Item(19)
-            rigaDaDuplicare.Item(20) = rigaDaDuplicareCorrente.Item(20)
-            rigaDaDuplicare.Item(21) = rigaDaDuplicareCorrente.Item(21)
-            rigaDaDuplicare.Item(22) = rigaDaDuplicareCorrente.Item(22)
+            rigaDuplicata.Item(1) = rigaDaDuplicareCorrente.Item(1)
+            rigaDuplicata.Item(2) = rigaDaDuplicareCorrente.Item(2)
+            rigaDuplicata.Item(3) = rigaDaDuplicareCorrente.Item(3)
+            rigaDuplicata.Item(4) = rigaDaDuplicareCorrente.Item(4)
+            rigaDuplicata.Item(5) = rigaDaDuplicareCorrente.Item(5)
+            rigaDuplicata.Item(6) = rigaDaDuplicareCorrente.Item(6)
+            rigaDuplicata.Item(7) = rigaDaDuplicareCorrente.Item(7)
+            rigaDuplicata.Item(8) = rigaDaDuplicareCorrente.Item(8)
+            rigaDuplicata.Item(9) = rigaDaDuplicareCorrente.Item(9)
+            rigaDuplicata.Item(10) = rigaDaDuplicareCorrente.Item(10)
+            rigaDuplicata.Item(11) = rigaDaDuplicareCorrente.Item(11)
+            rigaDuplicata.Item(12) = rigaDaDuplicareCorrente.Item(12)
+            rigaDuplicata.Item(13) = rigaDaDuplicareCorrente.Item(13)
+            rigaDuplicata.Item(14) = rigaDaDuplicareCorrente.Item(14)
+            rigaDuplicata.Item(15) = rigaDaDuplicareCorrente.Item(15)
+            rigaDuplicata.Item(16) = rigaDaDuplicareCorrente.Item(16)
+            rigaDuplicata.Item(17) = rigaDaDuplicareCorrente.Item(17)
+            rigaDuplicata.Item(18) = rigaDaDuplicareCorrente.Item(18)
+            rigaDuplicata.Item(19) = rigaDaDuplicareCorrente.Item(19)
+            rigaDuplicata.Item(20) = rigaDaDuplicareCorrente.Item(20)
+            rigaDuplicata.Item(21) = rigaDaDuplicareCorrente.Item(21)
+            rigaDuplicata.Item(22) = rigaDaDuplicareCorrente.Item(22)
             ' These two columns get fixed values instead of the source values.
-            rigaDaDuplicare.Item(23) = "1000000"
-            rigaDaDuplicare.Item(24) = "0"
-            rigaDaDuplicare.Item(25) = rigaDaDuplicareCorrente.Item(25)
-            rigaDaDuplicare.Item(26) = rigaDaDuplicareCorrente.Item(26)
-            rigaDaDuplicare.Item(27) = rigaDaDuplicareCorrente.Item(27)
-            rigaDaDuplicare.Item(28) = rigaDaDuplicareCorrente.Item(28)
-            rigaDaDuplicare.Item(29) = rigaDaDuplicareCorrente.Item(29)
-            rigaDaDuplicare.Item(30) = rigaDaDuplicareCorrente.Item(30)
-            rigaDaDuplicare.Item(31) = rigaDaDuplicareCorrente.Item(31)
-            rigaDaDuplicare.Item(32) = rigaDaDuplicareCorrente.Item(32)
-            rigaDaDuplicare.Item(33) = rigaDaDuplicareCorrente.Item(33)
+            rigaDuplicata.Item(23) = "1000000"
+            rigaDuplicata.Item(24) = "0"
+            rigaDuplicata.Item(25) = rigaDaDuplicareCorrente.Item(25)
+            rigaDuplicata.Item(26) = rigaDaDuplicareCorrente.Item(26)
+            rigaDuplicata.Item(27) = rigaDaDuplicareCorrente.Item(27)
+            rigaDuplicata.Item(28) = rigaDaDuplicareCorrente.Item(28)
+            rigaDuplicata.Item(29) = rigaDaDuplicareCorrente.Item(29)
+            rigaDuplicata.Item(30) = rigaDaDuplicareCorrente.Item(30)
+            rigaDuplicata.Item(31) = rigaDaDuplicareCorrente.Item(31)
+            rigaDuplicata.Item(32) = rigaDaDuplicareCorrente.Item(32)
+            rigaDuplicata.Item(33) = rigaDaDuplicareCorrente.Item(33)
             ' DataIns and DataMod are set by name, so they stay correct if positions change.
-            rigaDaDuplicare.Item("DataIns") = Now
-            rigaDaDuplicare.Item("DataMod") = Now
+            rigaDuplicata.Item("DataIns") = Now
+            rigaDuplicata.Item("DataMod") = Now
 
             ' The copy exists only in the dataset until Applica or Esporta saves it.
-            Me.DBGestioneProduzioneDataSet.ProduzionePlanet.Rows.Add(rigaDaDuplicare)
+            Me.DBGestioneProduzioneDataSet.ProduzionePlanet.Rows.Add(rigaDuplicata)
         Else
             MsgBox("Seleziona una riga!")
         End If

@@ -301,7 +301,7 @@ RIPETI:
             End If
             ' When the user declines the deletion, lottiIN stays empty and this loop does nothing.
             For ii = 0 To lottiIN.Count - 1
-                settaQuantitaResiduaLottoIN(lottiIN(CInt(ii)).ToString)
+                settaQuantitaResiduaLottoIN(lottiIN(CInt(ii)))
             Next
 
             aggiornaDBG()
