@@ -481,12 +481,7 @@ Partial Public Class DBGestioneProduzioneDataSet
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property ID() As System.Guid
             Get
-                Dim value As Object = Me(Me.tableLineaProduzione.IDColumn)
-                If (value Is Nothing) Then
-                    Return Nothing
-                Else
-                    Return CType(value,System.Guid)
-                End If
+                Return CType(Me(Me.tableLineaProduzione.IDColumn),System.Guid)
             End Get
             Set
                 Me(Me.tableLineaProduzione.IDColumn) = value
